@@ -1,0 +1,56 @@
+Partial Class frmPictures
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents List1_1 As System.Windows.Forms.ListBox
+    Public WithEvents List2_1 As System.Windows.Forms.ListBox
+    Public WithEvents List3_1 As System.Windows.Forms.ListBox
+    Friend WithEvents cmdCopyChild As System.Windows.Forms.Button
+    Friend WithEvents cmdImportBirth As System.Windows.Forms.Button
+    Friend WithEvents cmdImportInfant As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteBirth As System.Windows.Forms.Button
+    Friend WithEvents cmdNewBirth As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteInfant As System.Windows.Forms.Button
+    Friend WithEvents cmdNewInfant As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteChild As System.Windows.Forms.Button
+    Friend WithEvents cmdNewChild As System.Windows.Forms.Button
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtChild As System.Windows.Forms.TextBox
+    Friend WithEvents lstChild As System.Windows.Forms.ListBox
+    Friend WithEvents cboChild As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdInfantPicShow As System.Windows.Forms.Button
+    Friend WithEvents cmdInfantPicPaste As System.Windows.Forms.Button
+    Friend WithEvents cmdInfantPicCopy As System.Windows.Forms.Button
+    Friend WithEvents cmdInfantPicDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdInfantPicLoad As System.Windows.Forms.Button
+    Friend WithEvents cmdChildShowPic As System.Windows.Forms.Button
+    Friend WithEvents cmdChildPastePic As System.Windows.Forms.Button
+    Friend WithEvents cmdChildCopyPic As System.Windows.Forms.Button
+    Friend WithEvents cmdChildDeletePic As System.Windows.Forms.Button
+    Friend WithEvents cmdChildPicLoad As System.Windows.Forms.Button
+    Friend WithEvents cmdBirthPath As System.Windows.Forms.Button
+    Friend WithEvents cmdInfantPath As System.Windows.Forms.Button
+    Friend WithEvents cmdChildPath As System.Windows.Forms.Button
+    Friend WithEvents cmdShowPic As System.Windows.Forms.Button
+    Friend WithEvents cmdPastePic As System.Windows.Forms.Button
+    Friend WithEvents cmdCopyPic As System.Windows.Forms.Button
+    Friend WithEvents cmdDeletePic As System.Windows.Forms.Button
+    Friend WithEvents cmdNewPic As System.Windows.Forms.Button
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents txtBirthName As System.Windows.Forms.TextBox
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents txtInfantName As System.Windows.Forms.TextBox
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents txtChildName As System.Windows.Forms.TextBox
+    Friend WithEvents cmdHelp As System.Windows.Forms.Button
+    Friend WithEvents dpBirthDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dpInfantDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dpChildDate As System.Windows.Forms.DateTimePicker
+    Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+End Class
