@@ -1,6 +1,5 @@
 Imports System.io
 Imports System.Data.OleDb
-Imports System.Data.SqlDbType
 
 Partial Public Class frmPrint
     Inherits System.Windows.Forms.Form

@@ -1,0 +1,6 @@
+''' <summary>
+''' The About window: program name, version and maker.
+''' </summary>
+Public Class frmAbout
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The father's dated notes for the baptism, per child.
+''' </summary>
+Public Class frmFathersNotesBaptism
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The father's dated notes for the infancy, per child.
+''' </summary>
+Public Class frmFathersNotesInfancy
+
+End Class

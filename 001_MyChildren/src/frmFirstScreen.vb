@@ -1,0 +1,6 @@
+''' <summary>
+''' The first-run window.
+''' </summary>
+Public Class frmFirstScreen
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The child's food habits.
+''' </summary>
+Public Class frmFoodHabits
+
+End Class

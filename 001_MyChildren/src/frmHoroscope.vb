@@ -1,0 +1,6 @@
+''' <summary>
+''' The twelve star signs per language.
+''' </summary>
+Public Class frmHoroscope
+
+End Class

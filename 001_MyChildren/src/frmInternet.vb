@@ -1,0 +1,6 @@
+''' <summary>
+''' Named web addresses with a note.
+''' </summary>
+Public Class frmInternet
+
+End Class

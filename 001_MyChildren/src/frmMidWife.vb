@@ -1,0 +1,6 @@
+''' <summary>
+''' Midwives and doctors with their details.
+''' </summary>
+Public Class frmMidWife
+
+End Class

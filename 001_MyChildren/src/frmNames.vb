@@ -1,0 +1,6 @@
+''' <summary>
+''' First names and what they mean.
+''' </summary>
+Public Class frmNames
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Dated pregnancy check-ups, per child.
+''' </summary>
+Public Class frmPregnancyControl
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The trial and registration window.
+''' </summary>
+Public Class frmRegister
+
+End Class

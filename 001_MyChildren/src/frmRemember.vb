@@ -1,0 +1,6 @@
+''' <summary>
+''' Dated reminders, per child.
+''' </summary>
+Public Class frmRemember
+
+End Class

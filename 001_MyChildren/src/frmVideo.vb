@@ -1,0 +1,6 @@
+''' <summary>
+''' The child's videos per section.
+''' </summary>
+Public Class frmVideo
+
+End Class
