@@ -224,7 +224,7 @@ Public Class cPrintClass
 #Region " Output "
 
     ''' <summary>
-    ''' Text at x on the current line (x = -1: nothing drawn, e.g. a blank line). sameLine = True
+    ''' Text at x on the current line (x below 0: the left margin; pPrint("", -1) is a blank line). sameLine = True
     ''' keeps the line open for the next column; False moves below the tallest column of the line.
     ''' </summary>
     Public Sub pPrint(ByVal text As String, ByVal x As Single, Optional ByVal sameLine As Boolean = False)
@@ -376,18 +376,21 @@ Public Class cPrintClass
                 End Using
             ElseIf Not op.Image Is Nothing Then
                 g.DrawImage(op.Image, op.X, op.Y, op.W, op.H)
-            ElseIf g.DpiX < 150 Then
-                g.DrawString(op.Text, op.Font, Brushes.Black, op.X, op.Y)
             Else
-                ' On a printer page the text goes out as outlines: there Mono's DrawString puts
-                ' the text 100/72 too far and too large, while paths land where they should.
+                ' Text goes out as outlines, built 100 times larger and drawn scaled down. Mono's
+                ' DrawString puts text on a printer page 100/72 too far and too large, and its
+                ' FillPath also strokes the outline one unit wide, which the scaling makes thin.
+                ' The em size comes from the line height on this page, as MeasureString sees it.
+                Dim ff As FontFamily = op.Font.FontFamily
+                Dim sngEm As Single = op.Font.GetHeight(g) * ff.GetEmHeight(op.Font.Style) / ff.GetLineSpacing(op.Font.Style)
                 Using gp As New Drawing2D.GraphicsPath
-                    gp.AddString(op.Text, op.Font.FontFamily, CInt(op.Font.Style), op.Font.SizeInPoints * 100.0F / 72.0F, _
-                                 New PointF(op.X, op.Y), StringFormat.GenericDefault)
-                    Dim mode As Drawing2D.SmoothingMode = g.SmoothingMode
+                    gp.AddString(op.Text, ff, CInt(op.Font.Style), sngEm * 100.0F, _
+                                 New PointF(op.X * 100.0F, op.Y * 100.0F), StringFormat.GenericDefault)
+                    Dim state As Drawing2D.GraphicsState = g.Save()
                     g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+                    g.ScaleTransform(0.01F, 0.01F)
                     g.FillPath(Brushes.Black, gp)
-                    g.SmoothingMode = mode
+                    g.Restore(state)
                 End Using
             End If
         Catch ex As Exception

@@ -133,17 +133,11 @@ Friend Class frmMyChildren
             If dsRemember.Tables("ToRemember").Rows.Count > 0 Then
                 For x As Integer = 0 To dsRemember.Tables("ToRemember").Rows.Count - 1
                     DayAdd = DateAdd(DateInterval.Day, -1, dsRemember.Tables("ToRemember").Rows(x).Item("WhenToRember"))
-                    strDateTypeDate = DayAdd
-                    strDateTypeStr = Strings.Left(strDateTypeDate, 2)
-                    strDateTypeStr = Val(strDateTypeStr)
-                    intDay = CInt(strDateTypeStr)
+                    intDay = DateAndTime.Day(DayAdd)
                     intMonth = DateAndTime.Month(DayAdd)
                     intYear = DateAndTime.Year(DayAdd)
 
-                    strDateTypeDate = Now.ToShortDateString
-                    strDateTypeStr = Strings.Left(strDateTypeDate, 2)
-                    strDateTypeStr = Val(strDateTypeStr)
-                    Dim Nowday As Integer = CInt(strDateTypeStr)
+                    Dim Nowday As Integer = DateAndTime.Day(Now)
                     Dim Nowmonth As Integer = DateAndTime.Month(Now)
                     Dim NowYear As Integer = DateAndTime.Year(Now)
 
@@ -1241,6 +1235,8 @@ Friend Class frmMyChildren
             ConKidPic = New OleDbConnection(strSql)
             ConKidPic.Open()
             Me_Activate()
+            LoadForm()
+            CheckToRemember()
         Catch ex As Exception
             System.Diagnostics.Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
             Beep()

@@ -1,0 +1,43 @@
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' Fresh copies of the three databases in the program folder, and plain SQLite access to read
+''' back what the program wrote and to set up rows.
+''' </summary>
+Friend Module Db
+
+    Friend ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
+
+    Friend Sub Fresh()
+        For Each con In {MyChildren.MasterKid.ConKids, MyChildren.MasterKid.ConKidLang, MyChildren.MasterKid.ConKidPic}
+            If con IsNot Nothing Then con.Close()
+        Next
+        For Each name As String In {"MyChildren", "MyChildrenLang", "MyChildrenPic"}
+            File.Copy(Path.Combine(AppDir, "Database", name & ".accdb"), Path.Combine(AppDir, name & ".accdb"), True)
+        Next
+    End Sub
+
+    Friend Function Exec(ByVal file As String, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Using con As New SqliteConnection("Data Source=" & Path.Combine(AppDir, file & ".accdb"))
+            con.Open()
+            Using cmd As New SqliteCommand(sql, con)
+                For Each v As Object In values
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+                Next
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
+
+    Friend Function Scalar(ByVal file As String, ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using con As New SqliteConnection("Data Source=" & Path.Combine(AppDir, file & ".accdb"))
+            con.Open()
+            Using cmd As New SqliteCommand(sql, con)
+                For Each v As Object In values
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+End Module
