@@ -414,7 +414,7 @@ Friend Class frmMyChildren
     ''' data. An empty table throws here and leaves the m_ values unchanged. Me_Activate then fails
     ''' on Rows(0) and skips the rest of startup.
     ''' </summary>
-    Private Sub LoadMyRec()
+    Friend Sub LoadMyRec()
         Try
             strSql = "SELECT * from MyRecord"
             daMyRec = New OleDbDataAdapter(strSql, ConKids)
@@ -428,7 +428,7 @@ Friend Class frmMyChildren
         End Try
     End Sub
 
-    Private Function MatchRegistration() As Boolean
+    Friend Function MatchRegistration() As Boolean
         Try
             Dim strMatch As String = ""
             Dim strCode As String = ""

@@ -214,8 +214,8 @@ Public Class frmRegistration
 
             ' A non-null SMTPserver is used even when it is empty. Only DBNull falls back to the
             ' supplier's server.
-            If Not IsDBNull(dsMyRec.Tables("MyRecord").Rows(0).Item("SMTPserver")) Then
-                strSMTPserver = dsMyRec.Tables("MyRecord").Rows(0).Item("SMTPserver").ToString
+            If Not IsDBNull(dsMyRec.Tables("MyRecord").Rows(0).Item("SMPTServerName")) Then
+                strSMTPserver = dsMyRec.Tables("MyRecord").Rows(0).Item("SMPTServerName").ToString
             Else
                 strSMTPserver = CStr(dsSupplier.Tables("Supplier").Rows(0).Item("SupplierSMTPServer"))
             End If

@@ -5,7 +5,7 @@ Imports MyChildren
 Public Class StartTests
 
     Private Shared Function Main() As frmMyChildren
-        Dim f As frmMyChildren = My.MyProject.Forms.frmMyChildren
+        Dim f As frmMyChildren = Global.MyChildren.My.MyProject.Forms.frmMyChildren
         f.Show()
         Ui.Pump()
         Return f
@@ -40,13 +40,13 @@ Public Class StartTests
         Db.Exec("MyChildren", "INSERT INTO ToRemember (ChildNo, WhenToRember, Purpose, ToRemember) VALUES (1, ?, 'Later', 'not yet')", Today.AddDays(2).ToString("yyyy-MM-dd HH:mm:ss"))
         Ui.Run(Sub()
                    Main()
-                   Assert.False(My.MyProject.Forms.frmAlarm.Visible)
+                   Assert.False(Global.MyChildren.My.MyProject.Forms.frmAlarm.Visible)
                End Sub)
         Db.Fresh()
         Db.Exec("MyChildren", "INSERT INTO ToRemember (ChildNo, WhenToRember, Purpose, ToRemember) VALUES (1, ?, 'Doctor', 'Bring the card')", Today.AddDays(1).ToString("yyyy-MM-dd HH:mm:ss"))
         Ui.Run(Sub()
                    Main()
-                   Dim alarm As frmAlarm = My.MyProject.Forms.frmAlarm
+                   Dim alarm As frmAlarm = Global.MyChildren.My.MyProject.Forms.frmAlarm
                    Assert.True(alarm.Visible)
                    Assert.Equal("Doctor", alarm.txtPurpose.Text)
                    Assert.Equal(Today.AddDays(1).ToShortDateString, alarm.txtDateAlarm.Text)

@@ -751,14 +751,18 @@ CREATE TABLE frmFirstScreen (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1 TEXT,
+    cmdOK TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFirstScreen (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, cmdOK, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Welcome to MyChildren', -- Form
+    'Welcome to MyChildren, the memory book for your child from the pregnancy to the childhood. You can try the program for 21 days; then please register it. Click OK to start the trial.', -- Label1
+    'OK', -- cmdOK
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Welcome to MyChildren}\par
 \par Welcome. Fill in your own information and choose the language before you start.
@@ -876,7 +880,7 @@ CREATE TABLE frmHealth (
     Label19              TEXT,
     Label20              TEXT,
     Label21              TEXT,
-    No                   TEXT,
+    "No"                 TEXT,
     TabPage1             TEXT,
     TabPage2             TEXT,
     TabPage3             TEXT,
@@ -892,7 +896,7 @@ INSERT INTO frmHealth (
     RecordID, MyLanguage, Form, chkChildCalledIll, chkInfantCalledIll, FormName1, FormName2,
     FormName3, FrameBackgroundColor, FrameForegroundColor, Label1, Label2, Label3, Label4, Label5,
     Label6, Label7, Label8, Label9, Label10, Label11, Label12, Label13, Label14, Label15, Label16,
-    Label17, Label18, Label19, Label20, Label21, No, TabPage1, TabPage2, TabPage3, TabPage4,
+    Label17, Label18, Label19, Label20, Label21, "No", TabPage1, TabPage2, TabPage3, TabPage4,
     TabPage7, TabPage8, TabPage9, TabPage10, Yes, MyHelp
 ) VALUES (
     1, -- RecordID
@@ -1369,7 +1373,7 @@ CREATE TABLE frmPictures (
     cmdCopyChild    TEXT,
     cmdImportBirth  TEXT,
     cmdImportInfant TEXT,
-    label1          TEXT,
+    Label1          TEXT,
     Label2          TEXT,
     Label3          TEXT,
     Label4          TEXT,
@@ -1406,7 +1410,7 @@ CREATE TABLE frmPictures (
     MyHelp          TEXT
 );
 INSERT INTO frmPictures (
-    RecordID, MyLanguage, Form, cmdCopyChild, cmdImportBirth, cmdImportInfant, label1, Label2,
+    RecordID, MyLanguage, Form, cmdCopyChild, cmdImportBirth, cmdImportInfant, Label1, Label2,
     Label3, Label4, Label5, Label6, Label7, Label8, Label9, Label10, Label11, Label12, Label13,
     Label14, Label15, Label16, Label17, Label18, Label19, Label20, Label21, Label22, Label23,
     Label24, Label25, Label26, Label27, Label28, Label29, TabPage1, TabPage2, TabPage3, TabPage7,
@@ -1418,7 +1422,7 @@ INSERT INTO frmPictures (
     'Import Selected Pictures From Disk', -- cmdCopyChild
     'Import Selected Pictures From Disk', -- cmdImportBirth
     'Import Selected Pictures From Disk', -- cmdImportInfant
-    'Picture in Database:', -- label1
+    'Picture in Database:', -- Label1
     'Picture Path:', -- Label2
     'Picture Note:', -- Label3
     'Picture date:', -- Label4
@@ -1660,14 +1664,32 @@ CREATE TABLE frmRegister (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1 TEXT,
+    Label2 TEXT,
+    Label3 TEXT,
+    Label4 TEXT,
+    lblTrialEnd TEXT,
+    cmdRegister TEXT,
+    cmdMail TEXT,
+    MsgRegistered TEXT,
+    MsgWrongKey TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmRegister (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, lblTrialEnd, cmdRegister, cmdMail, MsgRegistered, MsgWrongKey, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Register Program', -- Form
+    'Days used:', -- Label1
+    'Days left:', -- Label2
+    'SoftwareKey:', -- Label3
+    'Registration key:', -- Label4
+    'The trial period has ended. Please register the program.', -- lblTrialEnd
+    'Register', -- cmdRegister
+    'Registration mail', -- cmdMail
+    'Thank you for registering MyChildren.', -- MsgRegistered
+    'The registration key does not match this machine. Please check the key, or send the SoftwareKey to the maker.', -- MsgWrongKey
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Register Program}\par
 \par Register the program with the registration key you received from its maker.
