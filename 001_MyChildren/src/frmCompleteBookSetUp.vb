@@ -131,16 +131,16 @@ Public Class frmCompleteBookSetUp
                 txtFrontPage.Text = .Item("ReportName").ToString & ""
                 txtFrontTextFont.Text = .Item("FrontPageFontName").ToString & ""
                 cboBackColor.Text = .Item("ReportBackColor").ToString & ""
-                ' Value must stay within the designer range of 8 to 72, so a stored 0 is shown as
-                ' the minimum, 8.
-                If CInt(.Item("FrontPageFontSize")) = 0 Then
+                ' Value must stay within the designer range of 8 to 72, so a stored 0, or no size
+                ' yet (a new row), is shown as the minimum, 8.
+                If Val(.Item("FrontPageFontSize").ToString) = 0 Then
                     numFrontText.Value = 8
                 Else
                     numFrontText.Value = CInt(.Item("FrontPageFontSize"))
                 End If
                 cboFrontTextColor.Text = .Item("FrontPageFontColor").ToString & ""
                 txtOtherTextFont.Text = .Item("SecondPageFontName").ToString & ""
-                If CInt(.Item("SecondPageFontSize")) = 0 Then
+                If Val(.Item("SecondPageFontSize").ToString) = 0 Then
                     numOtherText.Value = 8
                 Else
                     numOtherText.Value = CInt(.Item("SecondPageFontSize"))
@@ -345,7 +345,7 @@ Public Class frmCompleteBookSetUp
                     "SET FrontPagePicture = ?" & _
                     " WHERE ChildNo = ?"
 
-                cmd.Parameters.AddWithValue("@FrontPagePicture", "")
+                cmd.Parameters.AddWithValue("@FrontPagePicture", DBNull.Value)
                 cmd.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
                 cmd.ExecuteNonQuery()
                 ' The stored picture is cleared first, and disposing releases the image before the
@@ -423,7 +423,7 @@ Public Class frmCompleteBookSetUp
                 ' The clipboard image is re-encoded as JPEG into a temp file under m_Path,
                 ' overwritten on each paste. That file's bytes are what get stored, so a pasted
                 ' picture is always saved as JPEG, whatever the clipboard held.
-                picFrontPicture.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                picFrontPicture.Image.Save(System.IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim stream As New System.IO.FileStream(m_Path & "\TempPicture.jpeg", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim reader As New System.IO.StreamReader(stream)
                 ReDim iData(CInt(stream.Length) - 1)
@@ -454,7 +454,7 @@ Public Class frmCompleteBookSetUp
             If picFrontPicture.Image Is Nothing = False Then
                 ' The shown picture is written to the same temp file used by paste, then opened
                 ' with the program the shell associates with that file.
-                picFrontPicture.Image.Save(m_Path & "\TempPicture.jpeg")
+                picFrontPicture.Image.Save(System.IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 Dim filePath As String = m_Path & "\TempPicture.jpeg"
                 Dim pic2show As New Process()
                 pic2show.StartInfo.FileName = filePath
