@@ -174,7 +174,7 @@ Partial Public Class frmCompleteMemoryBook
                                 ' Picture2.Image is saved, not b, so the file holds whatever
                                 ' Picture2 shows after the stretch call. Save with only a path
                                 ' does not take the format from the ".jpg" extension.
-                                Picture2.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                                Picture2.Image.Save(System.IO.Path.Combine(m_Path, strPictureName & ".jpg"))
                                 UploadFTPFile(strPictureName & ".jpg")
                                 ' The local jpg exists only for the upload. If the upload throws,
                                 ' this delete and the rest of the page are skipped, and the file

@@ -134,7 +134,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' The local image file exists only long enough to be uploaded and is
                         ' deleted straight after. Two toys whose names map to the same text share
                         ' one image file name, so both rows point to the same uploaded file.
-                        Picture2.Image.Save(m_Path & "\" & strTempToyName & ".jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strTempToyName & ".jpg"))
                         UploadFTPFile(strTempToyName & ".jpg")
                         System.IO.File.Delete(m_Path & "\" & strTempToyName & ".jpg")
                         ' Clears the picture box so the next toy row starts without the previous

@@ -75,7 +75,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' Image.Save with only a path does not choose its encoder from the ".jpg"
                         ' extension. The local copy exists only between this save and the delete
                         ' below, so the order save, upload, delete must hold.
-                        Picture2.Image.Save(m_Path + "\" + strName + ".jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName + ".jpg"))
 
 
                         UploadFTPFile(strName + ".jpg")
@@ -96,7 +96,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' StretchSourcePictureFromPicture like database pictures.
                         Picture2.SizeMode = PictureBoxSizeMode.AutoSize
 
-                        Picture2.Image.Save(m_Path + "\" + strName + ".jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName + ".jpg"))
 
                         imgInfancyPicture.Dispose()
 
@@ -216,7 +216,7 @@ Partial Public Class frmCompleteMemoryBook
 
                                         ' As on the infant page, the local jpg lives only until
                                         ' the upload below has been called.
-                                        Picture2.Image.Save(m_Path + "\" + strPicTemp + ".jpg")
+                                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strPicTemp + ".jpg"))
 
                                         myPath = m_Path + "/" + strPicTemp + ".jpg"
 
@@ -234,7 +234,7 @@ Partial Public Class frmCompleteMemoryBook
 
                                         Picture2.SizeMode = PictureBoxSizeMode.AutoSize
 
-                                        Picture2.Image.Save(m_Path + "\" + strPicTemp + ".jpg")
+                                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strPicTemp + ".jpg"))
 
                                         imgBirthday.Dispose()
 

@@ -554,7 +554,7 @@ Partial Public Class frmCompleteMemoryBook
                         StretchSourcePictureFromPicture(Bitmap, Picture2)
                         ' The file is saved under m_Path with the cleaned toy name and the .jpg
                         ' extension. The img tag written below must use that same name.
-                        Picture2.Image.Save(m_Path & "\" & strNewPicture & ".jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, strNewPicture & ".jpg"))
 
                         ' Upload first, then delete. The local copy must exist until UploadFTPFile
                         ' has been called with its name. After deletion only the uploaded copy

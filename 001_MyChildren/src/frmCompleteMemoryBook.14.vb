@@ -88,7 +88,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' The jpg exists locally only so it can be uploaded, and it is deleted
                         ' right after. Two rows whose PictureName maps to the same file name end
                         ' up pointing their img tags at the same file.
-                        Me.Picture2.Image.Save(m_Path & "\" & strName & ".jpg")
+                        Me.Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName & ".jpg"))
                         UploadFTPFile(strName & ".jpg")
                         File.Delete(M_Path & "\" & strName & ".jpg")
                         Me.Picture2.Image = Nothing
@@ -102,7 +102,7 @@ Partial Public Class frmCompleteMemoryBook
                         Dim bmp As New Bitmap(dtrDT("PicturePath").ToString)
                         Me.Picture2.Image = bmp
                         Me.Picture2.SizeMode = PictureBoxSizeMode.AutoSize
-                        Me.Picture2.Image.Save(M_Path & "\" & strName & ".jpg")
+                        Me.Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName & ".jpg"))
                         ' A Bitmap loaded from a path keeps that file open until disposed, so it
                         ' is disposed right after the copy is saved. Picture2 still refers to it
                         ' until it is cleared below.

@@ -138,7 +138,7 @@ Partial Public Class frmCompleteMemoryBook
                             ' The file is saved from Picture2.Image, not from bm, so the uploaded
                             ' file is whatever StretchSourcePictureFromPicture leaves in Picture2.
                             ' The name Scan_Picture.jpg must match the img src below.
-                            Picture2.Image.Save(m_Path + "\Scan_Picture.jpg")
+                            Picture2.Image.Save(System.IO.Path.Combine(m_Path, "Scan_Picture.jpg"))
 
                             UploadFTPFile("Scan_Picture.jpg")
                             ' The upload must come before the delete. Only the uploaded copy of

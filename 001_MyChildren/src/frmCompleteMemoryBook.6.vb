@@ -67,7 +67,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' This file name must match the name passed to UploadFTPFile and the img
                         ' src below. Otherwise the page points at a picture that was never
                         ' uploaded.
-                        Picture2.Image.Save(m_Path & "\OurCarPic.jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, "OurCarPic.jpg"))
 
                         UploadFTPFile("OurCarPic.jpg")
 
@@ -90,16 +90,14 @@ Partial Public Class frmCompleteMemoryBook
                         ms.Close()
                         Picture2.Image = bmpPic
                         Picture2.Refresh()
-                        Picture2.Image.Save(m_Path & "\HospitalPic.jpg")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, "HospitalPic.jpg"))
 
                         UploadFTPFile("HospitalPic.jpg")
 
                         System.IO.File.Delete(m_Path & "\HospitalPic.jpg")
                         Picture2.Image = Nothing
 
-                        ' This caption is read from the Language table, not from Language2 like
-                        ' the other rows.
-                        strHTMLDocument = strHTMLDocument + "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage.Tables("Language").Rows(0).Item("Label13").ToString + "</font></b></td><td><img src=" & strHtmlFolderPath & "HospitalPic.jpg width=""200"" height=""210""></td></tr>"
+                        strHTMLDocument = strHTMLDocument + "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString + "</font></b></td><td><img src=" & strHtmlFolderPath & "HospitalPic.jpg width=""200"" height=""210""></td></tr>"
                     End If
 
                     strHTMLDocument = strHTMLDocument & "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Frame4").ToString + "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2""> </font></b></td>" & _
@@ -207,7 +205,7 @@ Partial Public Class frmCompleteMemoryBook
                             ms.Close()
                             Picture2.Image = bmpPic
                             Picture2.Refresh()
-                            Picture2.Image.Save(m_Path & "\Pram_Picture.jpg")
+                            Picture2.Image.Save(System.IO.Path.Combine(m_Path, "Pram_Picture.jpg"))
 
                             UploadFTPFile("Pram_Picture.jpg")
 

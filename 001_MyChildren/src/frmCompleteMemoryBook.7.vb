@@ -106,7 +106,7 @@ Partial Public Class frmCompleteMemoryBook
             ' --- refresh screen
             Picture2.Refresh()
             ' --- save the picture file
-            Picture2.Image.Save(m_Path & "\FashionPic.jpg")
+            Picture2.Image.Save(System.IO.Path.Combine(m_Path, "FashionPic.jpg"))
             ' --- ftp upload
             UploadFTPFile("FashionPic.jpg")
             ' --- after upload, delete it
@@ -285,7 +285,7 @@ Partial Public Class frmCompleteMemoryBook
               ' --- refresh screen
               Picture2.Refresh()
               ' --- save the picture file
-              Picture2.Image.Save(m_Path & "\" & strName & ".jpg")
+              Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName & ".jpg"))
               ' --- ftp upload
               UploadFTPFile(strName & ".jpg")
               ' --- after upload, delete it
@@ -301,7 +301,7 @@ Partial Public Class frmCompleteMemoryBook
                 myBmp = New Bitmap(.Item("PicturePath").ToString)
                 Picture2.Image = myBmp
                 ' --- save the picture file
-                Picture2.Image.Save(m_Path & "\" & strName & ".jpg")
+                Picture2.Image.Save(System.IO.Path.Combine(m_Path, strName & ".jpg"))
                 ' --- release the memory the object is using
                 myBmp.Dispose()
                 ' --- ftp upload

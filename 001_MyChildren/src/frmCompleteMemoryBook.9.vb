@@ -242,7 +242,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' The picture name does not include the child name, so every child's teeth
                         ' photo uses the same baby_teeth.bmp, both locally and in the page's img
                         ' link.
-                        Picture2.Image.Save(m_Path & "\baby_teeth.bmp")
+                        Picture2.Image.Save(System.IO.Path.Combine(m_Path, "baby_teeth.bmp"))
                         UploadFTPFile("baby_teeth.bmp")
                         ' The delete comes only after UploadFTPFile returns, so the file exists
                         ' while it is uploaded. Afterwards no local copy remains.

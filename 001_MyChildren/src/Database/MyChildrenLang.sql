@@ -393,12 +393,11 @@ CREATE TABLE frmCompleteMemoryBook (
     Label2        TEXT,
     Label3        TEXT,
     Label4        TEXT,
-    Label13       TEXT,
     MyHelp        TEXT
 );
 INSERT INTO frmCompleteMemoryBook (
     RecordID, MyLanguage, Form, cmdStartPrint, Frame1, Home, Label1, Label2, Label3, Label4,
-    Label13, MyHelp
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -410,7 +409,6 @@ INSERT INTO frmCompleteMemoryBook (
     'Print to a MS Word file (.doc)', -- Label2
     'Print to a PDF-File (.pdf)', -- Label3
     'Print to a HTML-File (internet)', -- Label4
-    'Hospital picture:', -- Label13
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Print Complete MemoryBook}\par
 \par Choose the child and the kind of output and click Start Printing to make the complete memory book.
