@@ -706,7 +706,7 @@ Partial Friend Class frmBaptism
     Private Sub cmdHelp_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
 
         With frmHelp
-            .Label1.Text = "frmItems"
+            .Label1.Text = "frmBaptism"
             .Show()
         End With
 

@@ -45,13 +45,13 @@ Public Class frmCountry
 
                 With dataSet
 
-                    If .Tables("Country").Rows(i).Item("CountryLanguage").ToString = "" Then
+                    If .Tables("Country").Rows(i).Item("CountryLanguage").ToString = "" Or .Tables("Country").Rows(i).Item("CountryLanguage").ToString = "N/A" Then
 
                     Else
 
                         ' Rows are ordered by CountryLanguage, so equal languages are adjacent.
                         ' Comparing with the previous entry adds each language only once. Empty
-                        ' languages are skipped.
+                        ' languages and the "N/A" of a new country are skipped.
                         If Not strFileExt = .Tables("Country").Rows(i).Item("CountryLanguage").ToString Then
 
                             List1.Items.Add(.Tables("Country").Rows(i).Item("CountryLanguage").ToString)
@@ -453,17 +453,17 @@ Public Class frmCountry
 
                 dbadapter.Fill(dbdataset, "CountryLanguage")
 
-                ' The language already has screen texts, so only the stored choice in MyRec row 1
+                ' The language already has screen texts, so only the stored choice in MyRecord row 1
                 ' changes. Both screen and print language are set.
                 If dbdataset.Tables("CountryLanguage").Rows.Count >= 1 Then
 
                     m_FileExt = Trim(List1.SelectedItem.ToString)
 
-                    Dim command As New OleDbCommand("Select * from MyRec")
+                    Dim command As New OleDbCommand("Select * from MyRecord")
 
                     command.Connection = ConKids
 
-                    command.CommandText = "UPDATE MyRec SET LanguageScreen = ?, LanguagePrint = ? WHERE RecID = ?"
+                    command.CommandText = "UPDATE MyRecord SET LanguageScreen = ?, LanguagePrint = ? WHERE RecID = ?"
 
                     command.Parameters.AddWithValue("@LanguageScreen", m_FileExt)
                     command.Parameters.AddWithValue("@LanguagePrint", m_FileExt)
@@ -512,13 +512,14 @@ Public Class frmCountry
 
                         engAdapter.Fill(EngDataSet, "EnglishLanguage")
 
+                        strSql = "SELECT * FROM " & strTableName
+
+                        adapter = New OleDbDataAdapter(strSql, ConKidLang)
+                        dataset = New DataSet
+
+                        adapter.Fill(dataset, "NewLanguage")
+
                         For ii As Integer = 0 To EngDataSet.Tables("EnglishLanguage").Rows.Count - 1
-
-                            strSql = "SELECT * FROM " & strTableName
-
-                            adapter = New OleDbDataAdapter(strSql, ConKidLang)
-
-                            adapter.Fill(dataset, "NewLanguage")
 
                             Dim row As DataRow = dataset.Tables("NewLanguage").NewRow
 
@@ -551,17 +552,18 @@ Public Class frmCountry
 
                 m_FileExt = Trim(List1.SelectedItem.ToString)
 
-                Dim command2 As New OleDbCommand("Select * from MyRec")
+                Dim command2 As New OleDbCommand("Select * from MyRecord")
 
                 command2.Connection = ConKids
 
-                command2.CommandText = "UPDATE MyRec SET LanguageScreen = ?, LanguagePrint = ? WHERE RecID = ?"
+                command2.CommandText = "UPDATE MyRecord SET LanguageScreen = ?, LanguagePrint = ? WHERE RecID = ?"
 
                 command2.Parameters.AddWithValue("@LanguageScreen", m_FileExt)
                 command2.Parameters.AddWithValue("@LanguagePrint", m_FileExt)
                 command2.Parameters.AddWithValue("@RecID", 1)
                 command2.ExecuteNonQuery()
 
+                frmMyChildren.ReadText()
                 frmScreenText.Show()
 
                 Me.Close()
@@ -649,10 +651,10 @@ Public Class frmCountry
 
                 command.Connection = ConKids
 
-                command.CommandText = "UPDATE Country SET CountryFlag = ? WHERE [Country] = ?"
+                command.CommandText = "UPDATE Country SET CountryFlag = ? WHERE CountryID = ?"
 
                 command.Parameters.AddWithValue("@CountryFlag", "")
-                command.Parameters.AddWithValue("@Country", List2.SelectedItem.ToString)
+                command.Parameters.AddWithValue("@CountryID", CLng(List2_1.SelectedItem))
 
                 command.ExecuteNonQuery()
 
@@ -777,7 +779,7 @@ Public Class frmCountry
 
                 LoadList2()
 
-                List2.SelectedIndex = List2.Items.Count - 1
+                List2.SelectedIndex = List2.FindStringExact(Trim(Text1.Text))
 
                 m_NewRecord = False
 

@@ -97,13 +97,11 @@ Public Class frmEditHelp
     Private Sub LoadcmbLanguage()
         Try
             Dim I As Integer
-            ' The lists are cleared first because this runs on each activation; otherwise they
-            ' would grow every time.
             cmbLanguage0.Items.Clear()
             cmbLanguage1.Items.Clear()
             cmbLanguage0.Items.Add("English")
-            For I = 0 To dsLanguage2.Tables("Language2").Rows.Count - 1
-                cmbLanguage1.Items.Add(dsLanguage2.Tables("Language2").Rows(I).Item("MyLanguage").ToString)
+            For I = 0 To dsLanguage1.Tables("Language1").Rows.Count - 1
+                cmbLanguage1.Items.Add(dsLanguage1.Tables("Language1").Rows(I).Item("MyLanguage").ToString)
             Next
             'Now put the help there
             'Our Language text 
@@ -120,11 +118,9 @@ Public Class frmEditHelp
         End Try
     End Sub
     ''' <summary>
-    ''' This runs on every activation, not just once, so it also runs when the form regains focus
-    ''' after the font and color dialogs close. Each run overwrites both boxes from the stored rows.
     ''' ReadText must run before LoadcmbLanguage, which reads the data sets that ReadText fills.
     ''' </summary>
-    Private Sub frmEditHelp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmEditHelp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReadText()
         ShowColors()
         LoadcmbLanguage()
@@ -202,14 +198,14 @@ Public Class frmEditHelp
     End Sub
     Private Sub cmbLanguage1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLanguage1.SelectedIndexChanged
         Try
-            For i As Integer = 0 To dsLanguage2.Tables("Language2").Rows.Count - 1
+            For i As Integer = 0 To dsLanguage1.Tables("Language1").Rows.Count - 1
                 ' Both sides are trimmed, so padding in the stored name or the combo text does not
                 ' stop a match. The first matching row wins.
-                If Trim(dsLanguage2.Tables("Language2").Rows(i).Item("MyLanguage").ToString) = Trim(cmbLanguage1.Text) Then
+                If Trim(dsLanguage1.Tables("Language1").Rows(i).Item("MyLanguage").ToString) = Trim(cmbLanguage1.Text) Then
                     ' Rtf expects RTF markup, so an empty field clears the box through Text
                     ' instead.
-                    If dsLanguage2.Tables("Language2").Rows(i).Item("MyHelp").ToString <> "" Then
-                        Text1_1.Rtf = dsLanguage2.Tables("Language2").Rows(i).Item("MyHelp").ToString
+                    If dsLanguage1.Tables("Language1").Rows(i).Item("MyHelp").ToString <> "" Then
+                        Text1_1.Rtf = dsLanguage1.Tables("Language1").Rows(i).Item("MyHelp").ToString
                     Else
                         Text1_1.Text = ""
                     End If
@@ -222,11 +218,11 @@ Public Class frmEditHelp
     End Sub
     Private Sub cmbLanguage0_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLanguage0.SelectedIndexChanged
         Try
-            For I As Integer = 0 To dsLanguage1.Tables("Language1").Rows.Count - 1
+            For I As Integer = 0 To dsLanguage2.Tables("Language2").Rows.Count - 1
                 ' Unlike the cmbLanguage1 handler, this match is exact, without Trim.
-                If dsLanguage1.Tables("Language1").Rows(I).Item("MyLanguage").ToString = cmbLanguage0.Text Then
-                    If dsLanguage1.Tables("Language1").Rows(I).Item("MyHelp").ToString <> "" Then
-                        Text1_0.Rtf = dsLanguage1.Tables("Language1").Rows(I).Item("MyHelp").ToString
+                If dsLanguage2.Tables("Language2").Rows(I).Item("MyLanguage").ToString = cmbLanguage0.Text Then
+                    If dsLanguage2.Tables("Language2").Rows(I).Item("MyHelp").ToString <> "" Then
+                        Text1_0.Rtf = dsLanguage2.Tables("Language2").Rows(I).Item("MyHelp").ToString
                     Else
                         Text1_0.Text = ""
                     End If

@@ -30,7 +30,7 @@ Public Class frmHelp
     Private Sub frmHelp_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         strSql = "SELECT * FROM "
         ' The table is named by Label1's text, so Label1 must be set before the form is activated.
-        strSql &= "'" & Label1.Text & "'"
+        strSql &= Label1.Text
         strSql &= " WHERE CStr(MyLanguage) ="
         strSql &= "?"
         Dim da As New OleDbDataAdapter(strSql, ConKidLang)
@@ -40,7 +40,7 @@ Public Class frmHelp
 
         If dsLanguage2.Tables("Language2").Rows.Count <= 0 Then
             strSql = "SELECT * FROM "
-            strSql &= "'" & Label1.Text & "'"
+            strSql &= Label1.Text
             strSql &= " WHERE CStr(MyLanguage) ="
             strSql &= "'" & "English" & "'"
             da = New OleDbDataAdapter(strSql, ConKidLang)
@@ -80,7 +80,7 @@ Public Class frmHelp
         If Len(Me.Text1.Text) Then
 
             strSql = "SELECT * FROM "
-            strSql &= "'" & Label1.Text & "'"
+            strSql &= Label1.Text
             strSql &= " WHERE CStr(MyLanguage) ="
             strSql &= "?"
             Dim da As New OleDbDataAdapter(strSql, ConKidLang)

@@ -1777,14 +1777,22 @@ CREATE TABLE frmScreenText (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    colName    TEXT,
+    colEnglish TEXT,
+    colOwn     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmScreenText (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, colName, colEnglish, colOwn, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Edit Screen Text', -- Form
+    'Window:', -- Label1
+    'Text', -- colName
+    'The English Text', -- colEnglish
+    'Your Language Text', -- colOwn
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Edit Screen Text}\par
 \par Edit the screen texts of every window for your language.
