@@ -116,6 +116,8 @@ CREATE TABLE Midwife (
 );
 
 -- frmCountry: countries and the screen languages (CountryLanguage).
+-- ExchangeRate defaults to 0 as an Access number column does: frmCountry's INSERT leaves it out
+-- and shows it with CDbl.
 -- frmWhenIWasBorn.LoadCurrency reads this table's currency as Currency; the column is CountryCurrency.
 CREATE TABLE Country (
     CountryID           INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -124,7 +126,7 @@ CREATE TABLE Country (
     CountryFix          TEXT,
     CountryLanguage     TEXT,
     CountryCapital      TEXT,
-    ExchangeRate        DOUBLE,
+    ExchangeRate        DOUBLE DEFAULT 0,
     CountryPrefix       INTEGER,
     ContryDescription   TEXT,
     CountryFlag         BLOB,
