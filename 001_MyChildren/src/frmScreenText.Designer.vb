@@ -46,7 +46,7 @@ Partial Class frmScreenText
         Me.List1.FormattingEnabled = True
         Me.List1.Location = New System.Drawing.Point(12, 30)
         Me.List1.Name = "List1"
-        Me.List1.Size = New System.Drawing.Size(180, 470)
+        Me.List1.Size = New System.Drawing.Size(180, 392)
         Me.List1.TabIndex = 1
         '
         'Grid1
@@ -60,7 +60,7 @@ Partial Class frmScreenText
         Me.Grid1.Location = New System.Drawing.Point(204, 30)
         Me.Grid1.Name = "Grid1"
         Me.Grid1.RowHeadersVisible = False
-        Me.Grid1.Size = New System.Drawing.Size(584, 470)
+        Me.Grid1.Size = New System.Drawing.Size(584, 392)
         Me.Grid1.TabIndex = 2
         '
         'colName
@@ -88,7 +88,7 @@ Partial Class frmScreenText
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Silver
-        Me.ClientSize = New System.Drawing.Size(800, 512)
+        Me.ClientSize = New System.Drawing.Size(800, 434)
         Me.Controls.Add(Me.Grid1)
         Me.Controls.Add(Me.List1)
         Me.Controls.Add(Me.Label1)
