@@ -224,7 +224,7 @@ Friend Class frmMyChildren
                             StretchSourcePictureFromPicture(curPicture, picToolstripBackPicture)
                             ' The stretched image is also written to the program folder as a file.
                             ' This overwrites any earlier file of the same name.
-                            picToolstripBackPicture.Image.Save(My.Application.Info.DirectoryPath & "\ToolStripPicture.jpg")
+                            picToolstripBackPicture.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "ToolStripPicture.jpg"))
                             Me.MainMenu1.BackgroundImage = picToolstripBackPicture.Image
                             Me.mnuFiles.ForeColor = SelectColors(strForecolor)
                             mnuPregnancy.ForeColor = SelectColors(strForecolor)
@@ -252,14 +252,14 @@ Friend Class frmMyChildren
                             ab = CType(dr("ButtonPicture"), Byte())
                             ms = New IO.MemoryStream(ab)
                             img = Image.FromStream(ms)
-                            picToolstripBackPicture.Image = img
+                            picButtonBackPicture.Image = img
                             Dim curPicture As Bitmap
                             curPicture = New Bitmap(ms)
                             ms.Close()
-                            picToolstripBackPicture.Image = curPicture
-                            picToolstripBackPicture.Refresh()
+                            picButtonBackPicture.Image = curPicture
+                            picButtonBackPicture.Refresh()
                             StretchSourcePictureFromPicture(curPicture, picButtonBackPicture)
-                            picButtonBackPicture.Image.Save(My.Application.Info.DirectoryPath & "\ButtonPicture.jpg")
+                            picButtonBackPicture.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "ButtonPicture.jpg"))
                         Else
                             picButtonBackPicture.Image = Nothing
                         End If
@@ -278,14 +278,14 @@ Friend Class frmMyChildren
                             ab = CType(dr("ButtonPicture"), Byte())
                             ms = New IO.MemoryStream(ab)
                             img = Image.FromStream(ms)
-                            picToolstripBackPicture.Image = img
+                            picStatusbackPicture.Image = img
                             Dim curPicture As Bitmap
                             curPicture = New Bitmap(ms)
                             ms.Close()
-                            picToolstripBackPicture.Image = curPicture
-                            picToolstripBackPicture.Refresh()
+                            picStatusbackPicture.Image = curPicture
+                            picStatusbackPicture.Refresh()
                             StretchSourcePictureFromPicture(curPicture, picStatusbackPicture)
-                            picStatusbackPicture.Image.Save(My.Application.Info.DirectoryPath & "\StatusStripPicture.jpg")
+                            picStatusbackPicture.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "StatusStripPicture.jpg"))
                             StatusBar1.BackgroundImage = picStatusbackPicture.Image
                             ToolStripStatusLabel1.BackgroundImage = picStatusbackPicture.Image
                             StatusBar1_Panel1.BackgroundImage = picStatusbackPicture.Image

@@ -25,6 +25,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Start_ShowsEachBackgroundPictureInItsOwnPlace()
+        Db.Fresh()
+        Dim png As Byte()
+        Using bmp As New System.Drawing.Bitmap(8, 8), ms As New MemoryStream
+            bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+            png = ms.ToArray()
+        End Using
+        Db.Exec("MyChildren", "INSERT INTO ButtonPictures (ButtonPictureID, ButtonPicture) VALUES (7, ?)", png)
+        Db.Exec("MyChildren", "UPDATE FormSetUp SET ButtonPictureID = 7, StatusStrip1PictureID = 7")
+        Ui.Run(Sub()
+                   Dim f As frmMyChildren = Main()
+                   Assert.Null(f.picToolstripBackPicture.Image)
+                   Assert.NotNull(f.picButtonBackPicture.Image)
+                   Assert.Same(f.picStatusbackPicture.Image, f.StatusBar1.BackgroundImage)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Start_ReopensTheFormClosedLast()
         Db.Fresh()
         Db.Exec("MyChildren", "UPDATE MyRecord SET LastForm='frmTerm'")
