@@ -57,7 +57,7 @@ Friend Class frmMyChildren
         ' succeeds for a file fetched in this call.
         If File.Exists(dbURL) Then Kill(dbURL)
         Try
-            My.Computer.Network.DownloadFile("http://www.ralvarix.example/Downloads/MyChildren_updates.txt", m_Path & "\MyChildren_updates.txt", "anonymous", "")
+            My.Computer.Network.DownloadFile(My.Settings.UpdateAddress & "MyChildren_updates.txt", m_Path & "\MyChildren_updates.txt", "anonymous", "")
             If File.Exists(dbURL) Then
                 Dim MajorOwn As Integer
                 Dim MinorOwn As Integer
@@ -1130,7 +1130,7 @@ Friend Class frmMyChildren
             ' was opened from the menu rather than the startup check.
             frm = New frmUpdate
             frm.MdiParent = Me
-            frmUpdate.chkFromfrmMyChildren.Checked = False
+            CType(frm, frmUpdate).chkFromfrmMyChildren.Checked = False
             frm.Show()
         Catch ex As Exception
             System.Diagnostics.Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
@@ -1250,6 +1250,15 @@ Friend Class frmMyChildren
         Return "\" & URL.Substring(URL.LastIndexOf("/"c) + 1)
     End Function
 
+    ''' <summary>
+    ''' Called by frmUpdate: the download reports its progress through the _Downloader handlers
+    ''' below.
+    ''' </summary>
+    Friend Function DownloadUpdate(ByVal URL As String, ByVal Location As String) As Boolean
+        _Downloader = New WebFileDownloader
+        Return _Downloader.DownloadFileWithProgress(URL, Location)
+    End Function
+
     Private Sub _Downloader_FileDownloadSizeObtained(ByVal iFileSize As Long) Handles _Downloader.FileDownloadSizeObtained
 
         ' Convert.ToInt32 throws OverflowException for sizes above Int32.MaxValue, about 2 GB, so
@@ -1275,6 +1284,7 @@ Friend Class frmMyChildren
 
         ' The total shown comes from the progress bar maximum set when the size was obtained.
         StatusBar1_Panel1.Text = WebFileDownloader.FormatFileSize(iNewProgress) & " of " & WebFileDownloader.FormatFileSize(ToolStripProgressBar1.Maximum) & " downloaded"
+        ToolStripProgressBar1.Value = Convert.ToInt32(iNewProgress)
         ' DoEvents handles pending window messages so the status text repaints before this handler
         ' returns.
         Application.DoEvents()

@@ -148,9 +148,9 @@ Friend Class frmWriteToMe
             ' and ends in the Catch below.
             If CBool(dsMyRecord.Tables("MyRecord").Rows(0)("UseOutlook")) Then
 
-                ' The class is looked up by CLSID at run time. If it is not registered,
-                ' CreateInstance throws and no mail is sent.
-                myOutlook = Activator.CreateInstance(System.Type.GetTypeFromCLSID(New System.Guid("0006F03A-0000-0000-C000-000000000046")))
+                ' Outlook is made from its ProgId at run time. If it is not registered,
+                ' CreateObject throws and no mail is sent.
+                myOutlook = CreateObject("Outlook.Application")
                 myNamespace = myOutlook.GetNamespace("MAPI")
                 ' Lets Outlook show its profile dialog and start a new session.
                 myNamespace.Logon(, , True, True)
@@ -168,9 +168,9 @@ Friend Class frmWriteToMe
 
                 Dim mail As New System.Net.Mail.MailMessage
 
-                ' A server name stored in MyRecord wins. Otherwise the first Supplier row supplies
-                ' it, so Supplier then needs at least one row.
-                If IsDBNull(dsMyRecord.Tables("MyRecord").Rows(0)("SMPTServerName")) = False Then
+                ' A server name stored in MyRecord wins. Otherwise (NULL or empty) the first
+                ' Supplier row supplies it, so Supplier then needs at least one row.
+                If dsMyRecord.Tables("MyRecord").Rows(0)("SMPTServerName").ToString <> "" Then
                     strServer = dsMyRecord.Tables("MyRecord").Rows(0)("SMPTServerName").ToString()
                 Else
                     strServer = dsSupplier.Tables("Supplier").Rows(0)("SupplierSMTPServer").ToString

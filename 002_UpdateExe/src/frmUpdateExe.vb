@@ -67,7 +67,7 @@ Public Class frmUpdateExe
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'launch myChildren
         Try
-            Dim myChildren_path As String = m_Path & "\MyChildren.exe"
+            Dim myChildren_path As String = Path.Combine(m_Path, "MyChildren.exe")
 
             Dim zProcess As New Process
             With zProcess

@@ -1930,17 +1930,21 @@ INSERT INTO frmToys (
 );
 
 CREATE TABLE frmUpdate (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    MyHelp     TEXT
+    RecordID    INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage  TEXT,
+    Form        TEXT,
+    btnDownload TEXT,
+    Text1       TEXT,
+    MyHelp      TEXT
 );
 INSERT INTO frmUpdate (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, btnDownload, Text1, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Update Program', -- Form
+    'Download', -- btnDownload
+    'Download fetches the newest edition of MyChildren (MyChildren_update.zip) into the program folder. MyChildren then closes, the update is installed and MyChildren starts again.', -- Text1
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Update Program}\par
 \par Download and install a new version of the program.
