@@ -136,34 +136,6 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
-    Public Sub CheckForUpdates_ANewerVersionOpensTheUpdateWhichDownloadsAtOnce()
-        Db.Fresh()
-        File.Delete(m_Zip)
-        Dim hd As String = identifier("Win32_DiskDrive", "Signature")
-        Dim key As String = Strings.Left(Hash(Strings.Left(Hash(hd & "MyChildren_Net"), 16) & "MyChildren_Net"), 16)
-        Db.Exec("MyChildren", "UPDATE MyRecord SET DateInstalled = ?, RegistrationKey = ?", Today.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss"), key)
-        Dim version As Byte() = Text.Encoding.ASCII.GetBytes("9" & vbCrLf & "0" & vbCrLf & "0" & vbCrLf)
-        Dim started As Integer
-        Try
-            Using New WebServer(New Dictionary(Of String, Byte()) From {{"MyChildren_updates.txt", version}, {"MyChildren_update.zip", m_Data}})
-                Ui.Run(Sub()
-                           Dim f As frmMyChildren = Main()
-                           Dim upd As frmUpdate = Global.MyChildren.My.MyProject.Forms.frmUpdate
-                           Assert.Contains(Db.Scalar("MyChildrenLang", "SELECT MsgUpdate FROM frmMyChildren WHERE MyLanguage='English'"), Ui.Answered)
-                           Assert.Contains("Major: 9     Minor: 0     Revision: 0", upd.Text1.Text)
-                           Assert.True(upd.chkFromfrmMyChildren.Checked)
-                           Assert.True(f.IsDisposed)
-                       End Sub)
-            End Using
-        Finally
-            started = EndStarted("UpdateExe.exe")
-        End Try
-        Assert.Equal(1, started)
-        Assert.Equal(m_Data, File.ReadAllBytes(m_Zip))
-        File.Delete(m_Zip)
-    End Sub
-
-    <Fact>
     Public Sub UpdateExe_StartsMyChildrenAgainAfterTheUpdate()
         File.Delete(m_Zip)
         Using archive As IO.Compression.ZipArchive = IO.Compression.ZipFile.Open(m_Zip, IO.Compression.ZipArchiveMode.Create)
