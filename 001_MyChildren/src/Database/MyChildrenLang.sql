@@ -76,18 +76,22 @@ CREATE TABLE frmAntenatal (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
     Label2     TEXT,
     Label3     TEXT,
+    Label4     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmAntenatal (
-    RecordID, MyLanguage, Form, Label2, Label3, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Antenatal Classes', -- Form
+    'Previous Classes', -- Label1
     'Date', -- Label2
     'Notes', -- Label3
+    'Child Name:', -- Label4
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Antenatal Classes}\par
 \par Keep dated notes from the antenatal classes.
@@ -1754,22 +1758,26 @@ CREATE TABLE frmRemember (
     MyLanguage TEXT,
     Form       TEXT,
     Label1     TEXT,
+    Label2     TEXT,
     Label3     TEXT,
+    Label4     TEXT,
     Label7     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmRemember (
-    RecordID, MyLanguage, Form, Label1, Label3, Label7, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label7, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'To Remember', -- Form
     'Purpose', -- Label1
+    'Reminders', -- Label2
     'Date', -- Label3
+    'Child Name:', -- Label4
     'To remember', -- Label7
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b To Remember}\par
-\par Keep dated reminders for your child. A reminder is shown on its date.
+\par Keep dated reminders for your child. A reminder is shown the day before its date.
 }' -- MyHelp
 );
 
