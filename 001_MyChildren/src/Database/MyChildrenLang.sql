@@ -1478,11 +1478,13 @@ CREATE TABLE frmPregnancyControl (
     Label6     TEXT,
     Label7     TEXT,
     Label8     TEXT,
+    Label9     TEXT,
+    Label10    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmPregnancyControl (
     RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8,
-    MyHelp
+    Label9, Label10, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1495,6 +1497,8 @@ INSERT INTO frmPregnancyControl (
     'My tummy', -- Label6
     'Questions', -- Label7
     'Own notes', -- Label8
+    'Previous Controls', -- Label9
+    'Child Name:', -- Label10
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Pregnancy Control}\par
 \par Keep each pregnancy control: date, midwife, results, comments, weight, tummy, questions and your own notes.

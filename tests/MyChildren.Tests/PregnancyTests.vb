@@ -1,0 +1,167 @@
+Imports MyChildren
+
+''' <summary>The Pregnancy menu: I am Pregnant, Pregnancy Control, Pregnancy Notes, Antenatal Classes, Term, To Remember, Fathers Notes, and the alarm notice.</summary>
+<Collection("Windows")>
+Public Class PregnancyTests
+
+    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
+        Return Global.MyChildren.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Two children, Anna (1) chosen in MyRecord and Ben (2).</summary>
+    Private Shared Sub TwoChildren()
+        Db.Fresh()
+        Db.Exec("MyChildren", "INSERT INTO Children (ChildNo, ChildCallingName) VALUES (1, 'Anna'), (2, 'Ben')")
+        Db.Exec("MyChildren", "UPDATE MyRecord SET ChildID = 1, ChildName = 'Anna', DateInstalled = ?", Today.ToString("yyyy-MM-dd HH:mm:ss"))
+    End Sub
+
+    ''' <summary>Opens the main window and clicks the menu item; returns the MDI child it opened.</summary>
+    Private Shared Function Open(Of T As Form)(ByVal item As Func(Of frmMyChildren, ToolStripMenuItem)) As T
+        Dim main As frmMyChildren = Forms.frmMyChildren
+        If Not main.Visible Then main.Show()
+        Ui.Pump()
+        item(main).PerformClick()
+        Ui.Pump()
+        Return main.MdiChildren.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Leaves a date picker, as the user does by clicking elsewhere.</summary>
+    Private Shared Sub Leave(ByVal dp As DateTimePicker, ByVal value As Date)
+        dp.Value = value
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dp, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub PregnancyNotes_KeepsTheChosenChildsNotes()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim f As frmPregnancyNotes = Open(Of frmPregnancyNotes)(Function(m) m.mnuPregnancyNotes)
+                   Assert.Equal("Pregnancy Notes", f.Text)
+                   Assert.Equal("Anna", f.cboChild.Text)
+                   f.cmdNewBaptism.PerformClick()
+                   Leave(f.dpDate, #3/5/2024#)
+                   f.txtNote.Text = "First kick"
+                   f.Close()
+               End Sub)
+        Assert.Equal("First kick", Db.Scalar("MyChildren", "SELECT PregnancyNote FROM PregnancyNotes WHERE ChildNo = 1"))
+    End Sub
+    <Fact>
+    Public Sub AntenatalClasses_CreateEditKeepAndDeleteForTheChosenChild()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim f As frmAntenatal = Open(Of frmAntenatal)(Function(m) m.mnuAntenatal)
+                   Assert.Equal("Antenatal Classes", f.Text)
+                   Assert.Equal("Child Name:", f.Label4.Text)
+                   f.cmdNew.PerformClick()
+                   Leave(f.dpDate, #3/5/2024#)
+                   f.txtNote.Text = "Breathing"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.ListBox1.Items)
+                   f.cboChild.SelectedIndex = 0
+                   f.ListBox1.SelectedIndex = 0
+                   Assert.Equal("Breathing", f.txtNote.Text)
+                   f.txtNote.Text = "Breathing and pushing"
+                   f.Close()
+                   Assert.Equal("Breathing and pushing", Db.Scalar("MyChildren", "SELECT AntenatalNotes FROM AntenatalClasses WHERE ChildNo = 1"))
+                   Assert.Equal("frmAntenatal", Db.Scalar("MyChildren", "SELECT LastForm FROM MyRecord"))
+                   f = Open(Of frmAntenatal)(Function(m) m.mnuAntenatal)
+                   Assert.Equal(#3/5/2024#.ToShortDateString, f.txtDate.Text)
+                   Assert.Equal("Breathing and pushing", f.txtNote.Text)
+                   f.cmdDelete.PerformClick()
+                   Assert.Empty(f.ListBox1.Items)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM AntenatalClasses"))
+    End Sub
+
+    <Fact>
+    Public Sub ToRemember_BothMenusOpenTheRemindersOfTheChosenChild()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim f As frmRemember = Open(Of frmRemember)(Function(m) m.mnuPregToRemember)
+                   Assert.Equal("Purpose", f.Label1.Text)
+                   f.cboChild.SelectedIndex = 1
+                   f.cmdNew.PerformClick()
+                   Leave(f.dpDate, #6/1/2024#)
+                   f.txtPurpose.Text = "Scan"
+                   f.txtNote.Text = "Bring the papers"
+                   f = Open(Of frmRemember)(Function(m) m.mnuBirthRem)
+                   Assert.Empty(f.ListBox1.Items)
+                   f.cboChild.SelectedIndex = 1
+                   f.ListBox1.SelectedIndex = 0
+                   Assert.Equal("Scan", f.txtPurpose.Text)
+                   f.txtPurpose.Text = "Second scan"
+                   f.Close()
+                   Assert.Equal("Second scan", Db.Scalar("MyChildren", "SELECT Purpose FROM ToRemember WHERE ChildNo = 2"))
+                   Assert.Equal("Bring the papers", Db.Scalar("MyChildren", "SELECT ToRemember FROM ToRemember WHERE ChildNo = 2"))
+                   f = Open(Of frmRemember)(Function(m) m.mnuPregToRemember)
+                   f.cboChild.SelectedIndex = 1
+                   f.ListBox1.SelectedIndex = 0
+                   f.cmdDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM ToRemember"))
+    End Sub
+
+    <Fact>
+    Public Sub FathersNotes_ANewChildWithoutNotesShowsNoneOfTheOthers()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim f As frmFathersNotesPregnancy = Open(Of frmFathersNotesPregnancy)(Function(m) m.mnuPregFaNotes)
+                   Assert.Equal("Fathers Pregnancy Notes", f.Text)
+                   f.cmdNewNote.PerformClick()
+                   Leave(f.dpNoteDate, #2/2/2024#)
+                   f.txtNoteText.Text = "Heard the heart"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.List1.Items)
+                   Assert.Equal("", f.txtNoteText.Text)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("Heard the heart", f.txtNoteText.Text)
+                   f.txtNoteText.Text = "Heard the heart beat"
+                   f.Close()
+                   Assert.Equal("Heard the heart beat", Db.Scalar("MyChildren", "SELECT FathersNote FROM FathersNotesPregnancy WHERE ChildNo = 1"))
+                   f = Open(Of frmFathersNotesPregnancy)(Function(m) m.mnuPregFaNotes)
+                   Assert.Equal("Heard the heart beat", f.txtNoteText.Text)
+                   f.cmdDeleteNote.PerformClick()
+                   Assert.Empty(f.List1.Items)
+                   Assert.Equal("", f.txtNoteText.Text)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FathersNotesPregnancy"))
+    End Sub
+
+    <Fact>
+    Public Sub PregnancyControl_KeepsMidwifeUnitsAndMeasures()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO Midwife (FirstName, LastName) VALUES ('Eva', 'Berg')")
+        Ui.Run(Sub()
+                   Dim f As frmPregnancyControl = Open(Of frmPregnancyControl)(Function(m) m.mnuPregnancyControl)
+                   Assert.Equal("Own notes", f.Label8.Text)
+                   Assert.Equal({"Eva Berg"}, f.cboMidwife.Items.Cast(Of String))
+                   Assert.Equal({"g", "kg", "lb"}, f.cboWeightDim.Items.Cast(Of String))
+                   Assert.Equal({"cm", "inch"}, f.cboTommyDim.Items.Cast(Of String))
+                   f.cmdNew.PerformClick()
+                   Leave(f.dpDate, #4/10/2024#)
+                   f.cboMidwife.SelectedIndex = 0
+                   f.txtResults.Text = "All well"
+                   f.txtComments.Text = "Rest"
+                   f.txtWeight.Text = (68.5).ToString
+                   f.cboWeightDim.Text = "kg"
+                   f.txtTommy.Text = "92"
+                   f.cboTommyDim.Text = "cm"
+                   f.txtQuestions.Text = "Iron?"
+                   f.txtOwnNotes.Text = "Tired"
+                   f.Close()
+                   f = Open(Of frmPregnancyControl)(Function(m) m.mnuPregnancyControl)
+                   Assert.Equal("Eva Berg", f.cboMidwife.Text)
+                   Assert.Equal((68.5).ToString, f.txtWeight.Text)
+                   Assert.Equal("Tired", f.txtOwnNotes.Text)
+                   f.txtTommy.Text = ""
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.ListBox1.Items)
+                   Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT MyTommy FROM PregnancyControl"))
+                   Assert.Equal(68.5, Db.Scalar("MyChildren", "SELECT MyWeight FROM PregnancyControl"))
+                   f.cboChild.SelectedIndex = 0
+                   f.ListBox1.SelectedIndex = 0
+                   f.cmdDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyControl"))
+    End Sub
+End Class
