@@ -128,6 +128,7 @@ Partial Class frmFertilityCalc
         'numYear
         '
         Me.numYear.Location = New System.Drawing.Point(367, 40)
+        Me.numYear.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.numYear.Name = "numYear"
         Me.numYear.Size = New System.Drawing.Size(49, 20)
         Me.numYear.TabIndex = 2

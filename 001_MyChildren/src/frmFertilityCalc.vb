@@ -46,6 +46,24 @@ Public Class frmFertilityCalc
     End Sub
 
     ''' <summary>
+    ''' Works from the first day of the last period and the cycle length: ovulation comes 14 days
+    ''' before the next period, the fertile days are the five days before ovulation and its day,
+    ''' and the term is 280 days after the period for a 28-day cycle, a day later for each longer
+    ''' day. A day that is not in the month makes New Date throw, and the labels stay as they were.
+    ''' </summary>
+    Private Sub cmdCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalc.Click
+        Try
+            Dim datPeriod As New Date(CInt(numYear.Value), CInt(numMonth.Value), CInt(numDay.Value))
+            Dim datOvulation As Date = datPeriod.AddDays(numCyklus.Value - 14)
+            lblFertility.Text = datOvulation.AddDays(-5).ToShortDateString & " - " & datOvulation.ToShortDateString
+            lblOvulation.Text = datOvulation.ToShortDateString
+            lblTerm.Text = datPeriod.AddDays(280 + numCyklus.Value - 28).ToShortDateString
+        Catch ex As Exception
+            Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Runs on every activation, so saved colour changes appear when the user returns here, and the
     ''' database is queried each time.
     ''' </summary>

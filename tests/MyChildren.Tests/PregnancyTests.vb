@@ -164,4 +164,85 @@ Public Class PregnancyTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyControl"))
     End Sub
+
+    ''' <summary>Picks the file in the program's open-file dialog once it shows (Mono's dialog).</summary>
+    Private Shared Sub Choose(ByVal dialog As FileDialog, ByVal file As String)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim name As ComboBox = GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog)
+                               If Not name.Visible Then Return
+                               t.Stop()
+                               name.Text = file
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub IamPregnant_OneRecordPerChildWithItsScanPicture()
+        TwoChildren()
+        Dim file As String = Path.Combine(Db.AppDir, "scan.png")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(file, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Ui.Run(Sub()
+                   Dim f As frmIamPregnant = Open(Of frmIamPregnant)(Function(m) m.mnuIamPregnant)
+                   Assert.Equal("Scan picture", f.TabPage2.Text)
+                   f.cmdNewRecord.PerformClick()
+                   f.cmdNewRecord.PerformClick()
+                   Leave(f.dpConfirmationDate, #1/15/2024#)
+                   f.txtFirstPersonToKnow.Text = "Tom"
+                   Choose(f.Cmd1, file)
+                   f.Tab1.SelectedTab = f.TabPage2
+                   f.cmdNewPic.PerformClick()
+                   Assert.NotNull(f.picScan.Image)
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtFirstPersonToKnow.Text)
+                   Assert.Null(f.picScan.Image)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal(#1/15/2024#.ToShortDateString, f.txtConfirmationDate.Text)
+                   f.txtConfirmationDate.Text = ""
+                   f.Close()
+               End Sub)
+        Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM IamPregnant"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT ConfirmationDate FROM IamPregnant WHERE ChildNo = 1"))
+        Assert.Equal("Tom", Db.Scalar("MyChildren", "SELECT FirstPersonToKnow FROM IamPregnant WHERE ChildNo = 1"))
+        Assert.Equal(IO.File.ReadAllBytes(file), Db.Scalar("MyChildren", "SELECT ScanPicture FROM IamPregnant"))
+        Ui.Run(Sub()
+                   Dim f As frmIamPregnant = Open(Of frmIamPregnant)(Function(m) m.mnuIamPregnant)
+                   Assert.Equal("Tom", f.txtFirstPersonToKnow.Text)
+                   Assert.NotNull(f.picScan.Image)
+                   f.Tab1.SelectedTab = f.TabPage2
+                   f.cmdDeletePic.PerformClick()
+                   Assert.Null(f.picScan.Image)
+                   Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT ScanPicture FROM IamPregnant"))
+                   f.Tab1.SelectedTab = f.TabPage1
+                   f.cmdDeleteRecord.PerformClick()
+                   Assert.Equal("", f.txtFirstPersonToKnow.Text)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM IamPregnant"))
+    End Sub
+
+    <Fact>
+    Public Sub FertilityCalc_OpensFromIamPregnantAndTakesTheCycleLength()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Open(Of frmIamPregnant)(Function(m) m.mnuIamPregnant).cmdFertility.PerformClick()
+                   Dim c As frmFertilityCalc = Forms.frmFertilityCalc
+                   Assert.True(c.Visible)
+                   c.numYear.Value = 2024
+                   c.numMonth.Value = 3
+                   c.numDay.Value = 1
+                   c.numCyklus.Value = 28
+                   c.cmdCalc.PerformClick()
+                   Assert.Equal(#3/15/2024#.ToShortDateString, c.lblOvulation.Text)
+                   Assert.Equal(#3/10/2024#.ToShortDateString & " - " & #3/15/2024#.ToShortDateString, c.lblFertility.Text)
+                   Assert.Equal(#12/6/2024#.ToShortDateString, c.lblTerm.Text)
+                   c.numCyklus.Value = 35
+                   c.cmdCalc.PerformClick()
+                   Assert.Equal(#3/22/2024#.ToShortDateString, c.lblOvulation.Text)
+                   Assert.Equal(#12/13/2024#.ToShortDateString, c.lblTerm.Text)
+               End Sub)
+    End Sub
 End Class

@@ -1047,24 +1047,27 @@ INSERT INTO frmHospital (
 );
 
 CREATE TABLE frmIamPregnant (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    FormName   TEXT,
-    Frame1     TEXT,
-    Frame2     TEXT,
-    Frame3     TEXT,
-    Frame4     TEXT,
-    Frame5     TEXT,
-    Frame6     TEXT,
-    Label2     TEXT,
-    Label4     TEXT,
-    TabPage2   TEXT,
-    MyHelp     TEXT
+    RecordID     INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage   TEXT,
+    Form         TEXT,
+    FormName     TEXT,
+    Frame1       TEXT,
+    Frame2       TEXT,
+    Frame3       TEXT,
+    Frame4       TEXT,
+    Frame5       TEXT,
+    Frame6       TEXT,
+    Label1       TEXT,
+    Label2       TEXT,
+    Label4       TEXT,
+    TabPage1     TEXT,
+    TabPage2     TEXT,
+    cmdFertility TEXT,
+    MyHelp       TEXT
 );
 INSERT INTO frmIamPregnant (
-    RecordID, MyLanguage, Form, FormName, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Label2,
-    Label4, TabPage2, MyHelp
+    RecordID, MyLanguage, Form, FormName, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Label1,
+    Label2, Label4, TabPage1, TabPage2, cmdFertility, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1076,9 +1079,12 @@ INSERT INTO frmIamPregnant (
     'The first signs:', -- Frame4
     'The first person to know:', -- Frame5
     'Told later:', -- Frame6
+    'Child Name:', -- Label1
     'The reaction:', -- Label2
     'Their reactions:', -- Label4
+    'I am Pregnant', -- TabPage1
     'Scan picture', -- TabPage2
+    '&Ovulation Calculation', -- cmdFertility
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b I am Pregnant}\par
 \par Keep the day the pregnancy was confirmed, the test, the doctor, the first signs, who was told and how they reacted, and the scan picture.
