@@ -145,14 +145,6 @@ Friend Class frmTerm
             ' Throws if no caption row was loaded; Label5 is already visible and cmdStore enabled
             ' by then, so the date can still be stored.
             Label5.Text = dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & " " & Date2
-            Dim strMy As String = Date2.ToShortDateString
-            Dim strYear As String = Year(Date2)
-            strMy = VB.Left(strMy, 5)
-            strMy = Replace(strMy, ".", "")
-            ' Under Option Strict Off this throws unless the first five characters of the
-            ' culture's short date are digits once dots are removed; the Catch then ends the click
-            ' before the sign lookup.
-            Dim l_EventData As Long = strMy
             Dim c_DateNowStart As String
             Dim c_DateNowEnd As String
             Dim d_DateNowStart As Date
@@ -167,17 +159,25 @@ Friend Class frmTerm
             ' earlier click.
             For I = 0 To dsHoroscope.Tables("Horoscope").Rows.Count - 1
 
+                ' The stored range is "dd.mm" text with no year, so the day and month are taken
+                ' from the text and the dates are built in the due date's year, in any culture.
                 c_DateNowStart = dsHoroscope.Tables("Horoscope").Rows(I).Item("HoroscopeFromDate").ToString
-                ' The stored range has no year, so the due date's year is appended after a dot and
-                ' CDate parses it with the current culture.
-                c_DateNowStart = c_DateNowStart & "." & strYear
-                d_DateNowStart = CDate(c_DateNowStart)
+                d_DateNowStart = DateSerial(Year(Date2), CInt(Mid(c_DateNowStart, 4, 2)), CInt(VB.Left(c_DateNowStart, 2)))
 
                 c_DateNowEnd = dsHoroscope.Tables("Horoscope").Rows(I).Item("HoroscopeToDate").ToString
-                c_DateNowEnd = c_DateNowEnd & "." & strYear
-                d_DateNowEnd = CDate(c_DateNowEnd)
-                If compareDates(Date2, d_DateNowStart) = 1 Then
-                    If compareDates(Date2, d_DateNowEnd) = 2 Then
+                d_DateNowEnd = DateSerial(Year(Date2), CInt(Mid(c_DateNowEnd, 4, 2)), CInt(VB.Left(c_DateNowEnd, 2)))
+                ' A sign that spans New Year ends in the year after its start: a due date after
+                ' the end belongs to this year's start, one before it to last year's.
+                If compareDates(d_DateNowEnd, d_DateNowStart) = 2 Then
+                    If compareDates(Date2, d_DateNowEnd) = 1 Then
+                        d_DateNowEnd = DateAdd(DateInterval.Year, 1, d_DateNowEnd)
+                    Else
+                        d_DateNowStart = DateAdd(DateInterval.Year, -1, d_DateNowStart)
+                    End If
+                End If
+                ' The sign's first and last days belong to it.
+                If compareDates(Date2, d_DateNowStart) <> 2 Then
+                    If compareDates(Date2, d_DateNowEnd) <> 1 Then
                         Label6.Visible = True
                         Label6.Text = dsHoroscope.Tables("Horoscope").Rows(I).Item("HoroscopeShort").ToString & ""
                         Label7.Visible = True
@@ -197,6 +197,7 @@ Friend Class frmTerm
                             Picture1.Image = bitmap1
                             Picture1.Refresh()
                             StretchSourcePictureFromPicture(bitmap1, Picture1)
+                            Picture1.Visible = True
                         Else
                             Picture1.Visible = False
                             Picture1.Image = Nothing

@@ -245,4 +245,32 @@ Public Class PregnancyTests
                    Assert.Equal(#12/13/2024#.ToShortDateString, c.lblTerm.Text)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Term_ShowsTheSignOnItsFirstDayAndAcrossNewYearAndStoresTheDueDate()
+        Db.Fresh()
+        Dim png As New MemoryStream()
+        Using b As New Drawing.Bitmap(20, 20)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Db.Exec("MyChildren", "UPDATE Horoscope SET ZodiacSignPicture = ? WHERE HoroscopeShort LIKE 'Capricorn%'", png.ToArray())
+        Ui.Run(Sub()
+                   Dim f As frmTerm = Open(Of frmTerm)(Function(m) m.mnuTerm)
+                   f.MonthCalendar1.SetDate(#3/15/2024#)
+                   f.cmdCalc.PerformClick()
+                   Assert.EndsWith(#12/22/2024#.ToShortDateString, f.Label5.Text)
+                   Assert.Equal("Capricorn, the Goat", f.Label6.Text)
+                   Assert.True(f.Picture1.Visible)
+                   f.cmdStore.PerformClick()
+                   Assert.Equal(#12/22/2024#, CDate(Db.Scalar("MyChildren", "SELECT TermDueDate FROM MyRecord")))
+                   f.MonthCalendar1.SetDate(#4/1/2024#)
+                   f.cmdCalc.PerformClick()
+                   Assert.EndsWith(#1/8/2025#.ToShortDateString, f.Label5.Text)
+                   Assert.Equal("Capricorn, the Goat", f.Label6.Text)
+                   f.MonthCalendar1.SetDate(#7/12/2023#)
+                   f.cmdCalc.PerformClick()
+                   Assert.Equal("Aries, the Ram", f.Label6.Text)
+                   Assert.False(f.Picture1.Visible)
+               End Sub)
+    End Sub
 End Class
