@@ -989,8 +989,8 @@ MailNotInstalled:
     End Function
     ''' <summary>
     ''' Shows a notice for every alarm that is due. That means any alarm dated before today, and any
-    ''' dated today whose set time has been reached. Each alarm shown is marked deleted in the
-    ''' DataSet; alarms not yet due are left alone.
+    ''' dated today whose set time has been reached. Each alarm shown is deleted from the Alarm
+    ''' table; alarms not yet due are left alone.
     ''' </summary>
     Public Sub CheckAlarm()
 
@@ -1069,6 +1069,10 @@ MailNotInstalled:
             Next intX
 
         End If 'End if there are no records to process.
+
+        ' The rows marked deleted above are removed from the table, so an alarm shows once.
+        Dim cbAlarm As New OleDb.OleDbCommandBuilder(dataAdapter)
+        dataAdapter.Update(MyDataSet, "Alarm")
 
     End Sub
 

@@ -1237,6 +1237,7 @@ Friend Class frmMyChildren
             Me_Activate()
             LoadForm()
             CheckToRemember()
+            CheckAlarm()
         Catch ex As Exception
             System.Diagnostics.Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
             Beep()

@@ -416,14 +416,14 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' Loads the child's ToRember rows into dsToRember. If there are any, it also loads the
+    ''' Loads the child's ToRemember rows into dsToRember. If there are any, it also loads the
     ''' frmRemember labels for the current language (m_FileExt) into dsLanguage. Returns True only
     ''' when rows were found and both queries succeeded.
     ''' </summary>
     Public Function SelectRemember() As Boolean
         Dim data As OleDb.OleDbDataAdapter
         Try
-            strSql = "SELECT * FROM ToRember WHERE CLng(ChildNo) ="
+            strSql = "SELECT * FROM ToRemember WHERE CLng(ChildNo) ="
             ' CLng turns the child number into an integer before it is put into the SQL text, so
             ' only a whole number reaches the query. An empty or non-numeric box, or a value
             ' outside the Long range, throws here, and the Catch returns False.

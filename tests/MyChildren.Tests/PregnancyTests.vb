@@ -41,10 +41,22 @@ Public Class PregnancyTests
                    f.cmdNewBaptism.PerformClick()
                    Leave(f.dpDate, #3/5/2024#)
                    f.txtNote.Text = "First kick"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.ListBox1.Items)
                    f.Close()
+                   Assert.Equal("First kick", Db.Scalar("MyChildren", "SELECT PregnancyNote FROM PregnancyNotes WHERE ChildNo = 1"))
+                   f = Open(Of frmPregnancyNotes)(Function(m) m.mnuPregnancyNotes)
+                   Assert.Equal("First kick", f.txtNote.Text)
+                   f.txtNote.Text = "First kicks"
+                   f.Close()
+                   Assert.Equal("First kicks", Db.Scalar("MyChildren", "SELECT PregnancyNote FROM PregnancyNotes WHERE ChildNo = 1"))
+                   f = Open(Of frmPregnancyNotes)(Function(m) m.mnuPregnancyNotes)
+                   f.cmdDeleteBaptism.PerformClick()
+                   Assert.Empty(f.ListBox1.Items)
                End Sub)
-        Assert.Equal("First kick", Db.Scalar("MyChildren", "SELECT PregnancyNote FROM PregnancyNotes WHERE ChildNo = 1"))
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyNotes"))
     End Sub
+
     <Fact>
     Public Sub AntenatalClasses_CreateEditKeepAndDeleteForTheChosenChild()
         TwoChildren()
@@ -271,6 +283,46 @@ Public Class PregnancyTests
                    f.cmdCalc.PerformClick()
                    Assert.Equal("Aries, the Ram", f.Label6.Text)
                    Assert.False(f.Picture1.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Start_ShowsEachDueAlarmOnceInTheNotice()
+        Db.Fresh()
+        Dim before As String = Today.AddDays(-1).ToString("yyyy-MM-dd HH:mm:ss")
+        Dim after As String = Today.AddDays(1).ToString("yyyy-MM-dd HH:mm:ss")
+        Db.Exec("MyChildren", "INSERT INTO Alarm (AlarmDate, RealAlarmDate, AlarmTimeSet, RealAlarmTime, AlarmNote) VALUES (?, ?, ?, ?, 'Vitamins'), (?, ?, ?, ?, 'Later')", before, before, before, before, after, after, after, after)
+        Dim seen As New List(Of String)
+        Ui.Run(Sub()
+                   Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+                   AddHandler t.Tick, Sub()
+                                          For Each n As frmNotice In Application.OpenForms.OfType(Of frmNotice).Where(Function(x) x.Visible).ToList()
+                                              seen.Add(n.Text & "|" & n.txtDate.Text & "|" & n.txtNote.Text)
+                                              n.cmdOK.PerformClick()
+                                          Next
+                                      End Sub
+                   t.Start()
+                   Forms.frmMyChildren.Show()
+                   Ui.Pump()
+                   t.Stop()
+               End Sub)
+        Assert.Equal({"Notice|" & Today.AddDays(-1).ToShortDateString & "|Vitamins"}, seen)
+        Assert.Equal("Later", Db.Scalar("MyChildren", "SELECT group_concat(AlarmNote) FROM Alarm"))
+    End Sub
+
+    <Fact>
+    Public Sub Print_ReadsTheChildsReminders()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO ToRemember (ChildNo, WhenToRember, Purpose, ToRemember) VALUES (1, '2024-06-01 00:00:00', 'Scan', 'Papers')")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = Forms.frmMyChildren
+                   main.Show()
+                   Ui.Pump()
+                   Dim p As frmPrint = Forms.frmPrint
+                   p.txtChild.Text = "1"
+                   Assert.True(p.SelectRemember())
+                   p.txtChild.Text = "2"
+                   Assert.False(p.SelectRemember())
                End Sub)
     End Sub
 End Class

@@ -182,7 +182,7 @@ CREATE TABLE Alarm (
     AlarmNote     TEXT
 );
 
--- Reminders (frmRemember, frmAlarm). frmPrint.SelectRemember spells the table ToRember.
+-- Reminders (frmRemember, frmAlarm, frmPrint.SelectRemember).
 CREATE TABLE ToRemember (
     LineCounter  INTEGER PRIMARY KEY AUTOINCREMENT,
     ChildNo      INTEGER,

@@ -1362,14 +1362,20 @@ CREATE TABLE frmNotice (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    Label2     TEXT,
+    cmdOK      TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmNotice (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, cmdOK, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Notice', -- Form
+    'Alarm Date', -- Label1
+    'Alarm Note', -- Label2
+    '&OK', -- cmdOK
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Notice}\par
 \par Shows an alarm that is due.
