@@ -76,18 +76,22 @@ CREATE TABLE frmAntenatal (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
     Label2     TEXT,
     Label3     TEXT,
+    Label4     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmAntenatal (
-    RecordID, MyLanguage, Form, Label2, Label3, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Antenatal Classes', -- Form
+    'Previous Classes', -- Label1
     'Date', -- Label2
     'Notes', -- Label3
+    'Child Name:', -- Label4
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Antenatal Classes}\par
 \par Keep dated notes from the antenatal classes.
@@ -1041,24 +1045,27 @@ INSERT INTO frmHospital (
 );
 
 CREATE TABLE frmIamPregnant (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    FormName   TEXT,
-    Frame1     TEXT,
-    Frame2     TEXT,
-    Frame3     TEXT,
-    Frame4     TEXT,
-    Frame5     TEXT,
-    Frame6     TEXT,
-    Label2     TEXT,
-    Label4     TEXT,
-    TabPage2   TEXT,
-    MyHelp     TEXT
+    RecordID     INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage   TEXT,
+    Form         TEXT,
+    FormName     TEXT,
+    Frame1       TEXT,
+    Frame2       TEXT,
+    Frame3       TEXT,
+    Frame4       TEXT,
+    Frame5       TEXT,
+    Frame6       TEXT,
+    Label1       TEXT,
+    Label2       TEXT,
+    Label4       TEXT,
+    TabPage1     TEXT,
+    TabPage2     TEXT,
+    cmdFertility TEXT,
+    MyHelp       TEXT
 );
 INSERT INTO frmIamPregnant (
-    RecordID, MyLanguage, Form, FormName, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Label2,
-    Label4, TabPage2, MyHelp
+    RecordID, MyLanguage, Form, FormName, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Label1,
+    Label2, Label4, TabPage1, TabPage2, cmdFertility, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1070,9 +1077,12 @@ INSERT INTO frmIamPregnant (
     'The first signs:', -- Frame4
     'The first person to know:', -- Frame5
     'Told later:', -- Frame6
+    'Child Name:', -- Label1
     'The reaction:', -- Label2
     'Their reactions:', -- Label4
+    'I am Pregnant', -- TabPage1
     'Scan picture', -- TabPage2
+    '&Ovulation Calculation', -- cmdFertility
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b I am Pregnant}\par
 \par Keep the day the pregnancy was confirmed, the test, the doctor, the first signs, who was told and how they reacted, and the scan picture.
@@ -1350,14 +1360,20 @@ CREATE TABLE frmNotice (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    Label2     TEXT,
+    cmdOK      TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmNotice (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, cmdOK, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Notice', -- Form
+    'Alarm Date', -- Label1
+    'Alarm Note', -- Label2
+    '&OK', -- cmdOK
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Notice}\par
 \par Shows an alarm that is due.
@@ -1472,11 +1488,13 @@ CREATE TABLE frmPregnancyControl (
     Label6     TEXT,
     Label7     TEXT,
     Label8     TEXT,
+    Label9     TEXT,
+    Label10    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmPregnancyControl (
     RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8,
-    MyHelp
+    Label9, Label10, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1489,6 +1507,8 @@ INSERT INTO frmPregnancyControl (
     'My tummy', -- Label6
     'Questions', -- Label7
     'Own notes', -- Label8
+    'Previous Controls', -- Label9
+    'Child Name:', -- Label10
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Pregnancy Control}\par
 \par Keep each pregnancy control: date, midwife, results, comments, weight, tummy, questions and your own notes.
@@ -1752,22 +1772,26 @@ CREATE TABLE frmRemember (
     MyLanguage TEXT,
     Form       TEXT,
     Label1     TEXT,
+    Label2     TEXT,
     Label3     TEXT,
+    Label4     TEXT,
     Label7     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmRemember (
-    RecordID, MyLanguage, Form, Label1, Label3, Label7, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label7, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'To Remember', -- Form
     'Purpose', -- Label1
+    'Reminders', -- Label2
     'Date', -- Label3
+    'Child Name:', -- Label4
     'To remember', -- Label7
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b To Remember}\par
-\par Keep dated reminders for your child. A reminder is shown on its date.
+\par Keep dated reminders for your child. A reminder is shown the day before its date.
 }' -- MyHelp
 );
 
