@@ -100,7 +100,6 @@ Partial Class frmAllNameExplanation
         Me.List1.Name = "List1"
         Me.List1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.List1.Size = New System.Drawing.Size(100, 353)
-        Me.List1.Sorted = True
         Me.List1.TabIndex = 0
         '
         'Label1
@@ -133,7 +132,6 @@ Partial Class frmAllNameExplanation
         Me.List1_1.Name = "List1_1"
         Me.List1_1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.List1_1.Size = New System.Drawing.Size(25, 353)
-        Me.List1_1.Sorted = True
         Me.List1_1.TabIndex = 52
         Me.List1_1.Visible = False
         '

@@ -118,7 +118,7 @@ Friend Class frmAllNameExplanation
             Me.Text = MyRec("Form").ToString & " - " & m_FileExt 'Name
 
             Label1.Text = MyRec("label1").ToString
-            Label2.Text = MyRec("label1").ToString
+            Label2.Text = MyRec("Label2").ToString
 
             MyRec = Nothing
 
@@ -214,9 +214,11 @@ Friend Class frmAllNameExplanation
     Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
         Try
 
-            ' The save must come before ClearFields, or the text typed in the box is lost.
+            ' The save must come before ClearFields, or the text typed in the box is lost. It also
+            ' comes before List1_1 follows List1, so it still saves under the name shown before.
             UpdateFields() ' update fields
             ClearFields() ' clear fields
+            List1_1.SelectedIndex = List1.SelectedIndex
 
             If SelectRecord() = True Then 'selects record based on name
                 txtExplanation.Visible = True
@@ -256,13 +258,13 @@ Friend Class frmAllNameExplanation
             ' This also makes the call a no-op right after ClearFields.
             If Len(txtExplanation.Text) = 0 Then Exit Sub
 
-            Dim cmd As New OleDb.OleDbCommand("Select * from NameExplanation")
-            cmd.Connection = ConKids
+            Dim cmd As New OleDb.OleDbCommand("Select * from NamesExplanation")
+            cmd.Connection = ConKidLang
             ' The three ? placeholders match the three parameters below, in order.
-            cmd.CommandText = "UPDATE NameExplanation SET NameExplanation = ?, RecordId = ? WHERE NameID = ?"
+            cmd.CommandText = "UPDATE NamesExplanation SET NameExplanation = ?, RecordId = ? WHERE NameID = ?"
             cmd.Parameters.AddWithValue("@NameExplanation", txtExplanation.Text)
-            cmd.Parameters.AddWithValue("@RecordId", lngNamesID)
-            cmd.Parameters.AddWithValue("@NameID", CLng(List1_1.SelectedItem))
+            cmd.Parameters.AddWithValue("@RecordId", CLng(List1_1.SelectedItem))
+            cmd.Parameters.AddWithValue("@NameID", lngNamesID)
             cmd.ExecuteNonQuery()
 
 
@@ -283,9 +285,9 @@ Friend Class frmAllNameExplanation
             ' and Cancel both skip the delete, but the box is still cleared.
             If intAns = vbYes Then
 
-                strSql = "DELETE * from NameExplanation WHERE CLng(NameID) = ?"
-                Dim MyCommand As New OleDb.OleDbCommand(strSql, ConKids)
-                MyCommand.Parameters.AddWithValue("@NameID", CLng(List1_1.SelectedItem))
+                strSql = "DELETE * from NamesExplanation WHERE CLng(NameID) = ?"
+                Dim MyCommand As New OleDb.OleDbCommand(strSql, ConKidLang)
+                MyCommand.Parameters.AddWithValue("@NameID", lngNamesID)
                 MyCommand.ExecuteNonQuery()
             End If
 
@@ -304,7 +306,7 @@ Friend Class frmAllNameExplanation
             ' add record to table
 
             Dim cmd As New OleDb.OleDbCommand("Select * from NamesExplanation")
-            cmd.Connection = ConKids
+            cmd.Connection = ConKidLang
             ' Only language, name and RecordId are inserted, so the new row starts with an empty
             ' explanation.
             cmd.CommandText = _
@@ -324,12 +326,14 @@ Friend Class frmAllNameExplanation
             " CStr(NameLanguage) = ?"
 
 
-            ' The row just inserted is read back so that ShowFields has a row to show.
+            ' The row just inserted is read back so that ShowFields has a row to show and
+            ' UpdateFields its NameID.
             dsNamesExplanation = New DataSet()
-            Dim adp As New OleDb.OleDbDataAdapter(strSql, ConKids)
+            Dim adp As New OleDb.OleDbDataAdapter(strSql, ConKidLang)
             adp.SelectCommand.Parameters.AddWithValue("@FirstName", CStr(List1.SelectedItem))
             adp.SelectCommand.Parameters.AddWithValue("@NameLanguage", m_FileExt)
             adp.Fill(dsNamesExplanation, "NamesExplanation")
+            lngNamesID = CLng(dsNamesExplanation.Tables("NamesExplanation").Rows(0).Item("NameID"))
 
             txtExplanation.Visible = True
 

@@ -57,15 +57,17 @@ CREATE TABLE frmAllNameExplanation (
     MyLanguage TEXT,
     Form       TEXT,
     Label1     TEXT,
+    Label2     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmAllNameExplanation (
-    RecordID, MyLanguage, Form, Label1, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Name Explanations', -- Form
     'Name Explanation:', -- Label1
+    'Names', -- Label2
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Name Explanations}\par
 \par Pick a name in the list to read what it means. You can write or change the explanation in your own language.
@@ -2320,8 +2322,6 @@ CREATE TABLE KidNames (
 );
 
 -- What a name means, per language; RecordId = KidNames.RecordId.
--- frmAllNameExplanation reads it through ConKidLang but writes it through ConKids, and its UPDATE and
--- DELETE name the table NameExplanation.
 CREATE TABLE NamesExplanation (
     NameID          INTEGER PRIMARY KEY AUTOINCREMENT,
     RecordId        INTEGER,
