@@ -13,6 +13,8 @@ Partial Friend Class frmBaptism
     Private dsChildren As DataSet
     Private dsMyRec As DataSet
     Private dsLanguage As DataSet
+    ' The picture tab's own New flag, so a new picture never reaches the Baptism insert.
+    Private boolNewPicture As Boolean
 
     ''' <summary>
     ''' Loads MyRecord, whose first row gives the child that LoadKids preselects.
@@ -448,8 +450,8 @@ Partial Friend Class frmBaptism
                 cmdBaptism = New OleDbCommand("Select * from Baptism")
                 cmdBaptism.Connection = ConKids
 
-                cmdBaptism.CommandText = "UPDATE Baptism SET BabtismPicture = ?, PictureType = ? WHERE ChildNo = ?"
-                cmdBaptism.Parameters.AddWithValue("@BabtismPicture", CStr(""))
+                cmdBaptism.CommandText = "UPDATE Baptism SET ChurchPicture = ?, PictureType = ? WHERE ChildNo = ?"
+                cmdBaptism.Parameters.AddWithValue("@ChurchPicture", CStr(""))
                 cmdBaptism.Parameters.AddWithValue("@PictureType", CStr(""))
                 cmdBaptism.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
                 cmdBaptism.ExecuteNonQuery()
@@ -721,8 +723,6 @@ Partial Friend Class frmBaptism
         ' UpdateFields goes first because it exits once Date1 is empty. Clearing first would drop
         ' the pending edits.
         ClearFields()
-        ' The picture tab uses the same m_NewRecord flag (cmdNewPicture, dpPicDate_LostFocus), so
-        ' whichever date picker loses focus next acts on it.
         m_NewRecord = True
         Date1.Focus() ' Forces the INSERT - RECORD part
 
@@ -970,8 +970,7 @@ Partial Friend Class frmBaptism
 
         UpdatePictureFields()
         ClearPictureFields()
-        ' This is the same flag cmdNewBaptism sets, and dpDate1_LostFocus also reads it.
-        m_NewRecord = True
+        boolNewPicture = True
         txtPicName.Focus() ' Forces the INSERT - RECORD part
 
 
@@ -1116,7 +1115,7 @@ Partial Friend Class frmBaptism
     Private Sub txtPicName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPicName.LostFocus
 
         ' FOR NEW RECORDS - ENTER PICDATE
-        If m_NewRecord = True Then
+        If boolNewPicture = True Then
             ' This only moves the focus. The record is inserted when dpPicDate loses focus.
             txtPicDate.Focus()
         End If
@@ -1142,7 +1141,7 @@ Partial Friend Class frmBaptism
             ' Create New Baptism - FOR NEW RECORD
             ' **************************************************
             ' TRY INSERT rec for DIRECT DATA ENTRY !!!!!!!!
-            If m_NewRecord = True Then
+            If boolNewPicture = True Then
 
                 ' This fills every row of the table, picture bytes included, only so NewRow gets
                 ' the columns.
@@ -1188,7 +1187,7 @@ Partial Friend Class frmBaptism
                     List2.Items.Add(CDate(dsBaptismPictures.Tables("BaptismPictures").Rows(ix)("BabtismPictureDate")).ToShortDateString)
                 Next ix
 
-                m_NewRecord = False
+                boolNewPicture = False
 
             End If
 

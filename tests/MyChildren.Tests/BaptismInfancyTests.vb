@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports MyChildren
 
 ''' <summary>The Baptism and Infancy menus: names, christening, fathers notes, weight and height,
@@ -15,6 +16,29 @@ Public Class BaptismInfancyTests
     Private Shared Function Open(Of T As Form)() As T
         Ui.Pump()
         Return Global.MyChildren.My.MyProject.Forms.frmMyChildren.MdiChildren.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Two children, Anna (1) and Ben (2).</summary>
+    Private Shared Sub Kids()
+        Db.Exec("MyChildren", "INSERT INTO Children (ChildNo, ChildCallingName) VALUES (1, 'Anna'), (2, 'Ben')")
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's mouse or focus change would.</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>A date taken with the picker: the picker leaves focus with the date set.</summary>
+    Private Shared Sub Pick(ByVal dp As DateTimePicker, ByVal d As Date)
+        dp.Value = d
+        Raise(dp, "LostFocus")
+    End Sub
+
+    Private Shared Function Png() As Byte()
+        Using b As New Drawing.Bitmap(2, 2), m As New MemoryStream
+            b.Save(m, Drawing.Imaging.ImageFormat.Png)
+            Return m.ToArray()
+        End Using
     End Function
 
     <Fact>
@@ -42,5 +66,66 @@ Public Class BaptismInfancyTests
         Assert.Equal(0L, Db.Scalar("MyChildrenLang", "SELECT COUNT(*) FROM NamesExplanation WHERE FirstName='Anna'"))
         Assert.Equal("Whole.", Db.Scalar("MyChildrenLang", "SELECT NameExplanation FROM NamesExplanation WHERE FirstName='Emma'"))
         Assert.Equal(8L, Db.Scalar("MyChildrenLang", "SELECT RecordId FROM NamesExplanation WHERE FirstName='Zoe'"))
+    End Sub
+
+    <Fact>
+    Public Sub Baptism_CreateEditReopenDeletePerChild()
+        Db.Fresh()
+        Kids()
+        Ui.Run(Sub()
+                   Main().mnuBapChrist.PerformClick()
+                   Dim f As frmBaptism = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdNewBaptism.PerformClick()
+                   Pick(f.dpDate1, #5/3/2020#)
+                   Pick(f.dpTime, #5/3/2020 11:30:00 AM#)
+                   f.txtWhere.Text = "St. Mary"
+                   f.Tab1.SelectedTab = f.TabPage7
+                   f.cmdNewPicture.PerformClick()
+                   f.txtPicName.Text = "Font"
+                   Pick(f.dpPicDate, #5/3/2020#)
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtWhere.Text)
+                   Assert.Equal(0, f.List2.Items.Count)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("St. Mary", f.txtWhere.Text)
+                   Assert.Equal(#5/3/2020#.ToShortDateString, f.Date1.Text)
+                   Assert.Equal("Font", f.txtPicName.Text)
+                   f.cmdDeleteBaptism.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Baptism"))
+        Assert.Equal(1L, Db.Scalar("MyChildrenPic", "SELECT COUNT(*) FROM BaptismPictures WHERE ChildNo = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Baptism_ANewPictureThenADateEditAddsNoSecondBaptism()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Baptism (ChildNo, ChildName, BaptismDate) VALUES (1, 'Anna', '2020-05-03 00:00:00')")
+        Ui.Run(Sub()
+                   Main().mnuBapChrist.PerformClick()
+                   Dim f As frmBaptism = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   f.Tab1.SelectedTab = f.TabPage7
+                   f.cmdNewPicture.PerformClick()
+                   Pick(f.dpDate1, #5/4/2020#)
+               End Sub)
+        Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Baptism"))
+    End Sub
+
+    <Fact>
+    Public Sub Baptism_DeletingTheChurchPictureEmptiesIt()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Baptism (ChildNo, ChildName, BaptismDate, ChurchPicture) VALUES (1, 'Anna', '2020-05-03 00:00:00', ?)", Png())
+        Ui.Run(Sub()
+                   Main().mnuBapChrist.PerformClick()
+                   Dim f As frmBaptism = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   Assert.NotNull(f.Image1.Image)
+                   f.cmdDeletePic.PerformClick()
+                   Assert.Null(f.Image1.Image)
+               End Sub)
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT ChurchPicture FROM Baptism"))
     End Sub
 End Class

@@ -358,7 +358,7 @@ CREATE TABLE WhenBorn (
     PictureType       TEXT
 );
 
--- One row per child. (frmBaptism deletes the church picture through a column BabtismPicture; the column is ChurchPicture.)
+-- One row per child.
 CREATE TABLE Baptism (
     LineCounter         INTEGER PRIMARY KEY AUTOINCREMENT,
     ChildNo             INTEGER,
