@@ -128,4 +128,35 @@ Public Class BaptismInfancyTests
                End Sub)
         Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT ChurchPicture FROM Baptism"))
     End Sub
+
+    ''' <summary>One father's note written, kept per child, shown again and deleted.</summary>
+    Private Shared Sub FathersNotes(Of T As Form)(ByVal menu As Func(Of frmMyChildren, ToolStripMenuItem), ByVal table As String)
+        Db.Fresh()
+        Kids()
+        Ui.Run(Sub()
+                   menu(Main()).PerformClick()
+                   Dim f As T = Open(Of T)()
+                   Dim c = Function(name As String) As Object
+                               Return f.Controls.Find(name, True)(0)
+                           End Function
+                   c("cboChild").SelectedIndex = 0
+                   c("cmdNewNote").PerformClick()
+                   Pick(c("dpNoteDate"), #6/1/2020#)
+                   c("txtNoteText").Text = "Proud day."
+                   c("cboChild").SelectedIndex = 1
+                   Assert.Equal(0, c("List1").Items.Count)
+                   Assert.Equal("", c("txtNoteText").Text)
+                   c("cboChild").SelectedIndex = 0
+                   Assert.Equal("Proud day.", c("txtNoteText").Text)
+                   Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM " & table & " WHERE ChildNo = 1"))
+                   c("cmdDeleteNote").PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM " & table))
+    End Sub
+
+    <Fact>
+    Public Sub FathersNotes_BaptismAndInfancyKeepTheirNotesPerChild()
+        FathersNotes(Of frmFathersNotesBaptism)(Function(m) m.mnuBapFaNotes, "FathersNotesBaptism")
+        FathersNotes(Of frmFathersNotesInfancy)(Function(m) m.mnuInfFaNotes, "FathersNotesInfancy")
+    End Sub
 End Class
