@@ -159,4 +159,43 @@ Public Class BaptismInfancyTests
         FathersNotes(Of frmFathersNotesBaptism)(Function(m) m.mnuBapFaNotes, "FathersNotesBaptism")
         FathersNotes(Of frmFathersNotesInfancy)(Function(m) m.mnuInfFaNotes, "FathersNotesInfancy")
     End Sub
+
+    <Fact>
+    Public Sub WeightHeight_SeveralMonthsWithUnitsPerChild()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, BirthDate, BabyWeight, BabyWeightDim, BabyLength, BabyLengthDim) VALUES (1, '2020-01-10 00:00:00', 3.5, 'kg', 50, 'cm')")
+        Ui.Run(Sub()
+                   Main().mnuInfWeight.PerformClick()
+                   Dim f As frmWeightLength = Open(Of frmWeightLength)()
+                   Assert.Equal({"g", "kg", "lb"}, f.cboWeight.Items.Cast(Of String))
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdBirthNew.PerformClick()
+                   Assert.Equal(#1/10/2020#.ToShortDateString, f.txt0Date.Text)
+                   Assert.Equal("kg", f.cboWeight.Text)
+                   f.TabControl1.SelectedTab = f.TabPage2
+                   Raise(f.txt1Date, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Assert.True(f.dp1Date.Visible)
+                   Pick(f.dp1Date, #2/10/2020#)
+                   f.txt1Weight.Text = (4.25).ToString
+                   f.txt12Height.Text = "75"
+                   f.cboHeight.Text = "inch"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txt1Date.Text)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal(#2/10/2020#.ToShortDateString, f.txt1Date.Text)
+                   Assert.Equal((4.25).ToString, f.txt1Weight.Text)
+                   Assert.Equal("inch", f.cboHeight.Text)
+               End Sub)
+        Assert.Equal(3.5, Db.Scalar("MyChildren", "SELECT ""0Weight"" FROM WeightLength WHERE ChildNo = 1"))
+        Assert.Equal(75.0, Db.Scalar("MyChildren", "SELECT ""12Length"" FROM WeightLength WHERE ChildNo = 1"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT ""2Date"" FROM WeightLength WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Main().mnuInfWeight.PerformClick()
+                   Dim f As frmWeightLength = Open(Of frmWeightLength)()
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdBirthDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM WeightLength"))
+    End Sub
 End Class
