@@ -198,4 +198,39 @@ Public Class BaptismInfancyTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM WeightLength"))
     End Sub
+
+    <Fact>
+    Public Sub Teeth_DatesNoteAndPicturePerChild()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Teeth (ChildNo, TeethPic) VALUES (2, ?)", Png())
+        Ui.Run(Sub()
+                   Main().mnuTeeth.PerformClick()
+                   Dim f As frmTeeth = Open(Of frmTeeth)()
+                   Assert.Equal("Right canine", f.Label1_12.Text)
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdNewTeeth.PerformClick()
+                   Raise(f.txtTeeth3, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Assert.Equal(f.txtTeeth3.Location, f.dpTeeth.Location)
+                   Pick(f.dpTeeth, #9/1/2020#)
+                   f.txtNote.Text = "Bit the spoon."
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtTeeth3.Text)
+                   Assert.NotNull(f.picTeeth.Image)
+                   f.cmdDeletePic.PerformClick()
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal(#9/1/2020#.ToShortDateString, f.txtTeeth3.Text)
+                   Assert.Equal("Bit the spoon.", f.txtNote.Text)
+                   Assert.Null(f.picTeeth.Image)
+               End Sub)
+        Assert.Equal(#9/1/2020#.ToShortDateString, Db.Scalar("MyChildren", "SELECT ""Teeth(3)"" FROM Teeth WHERE ChildNo = 1"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT TeethPic FROM Teeth WHERE ChildNo = 2"))
+        Ui.Run(Sub()
+                   Main().mnuTeeth.PerformClick()
+                   Dim f As frmTeeth = Open(Of frmTeeth)()
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdDeleteTeeth.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Teeth WHERE ChildNo = 1"))
+    End Sub
 End Class

@@ -1822,13 +1822,14 @@ CREATE TABLE frmTeeth (
     Label6     TEXT,
     LowerTeeth TEXT,
     UpperTeeth TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmTeeth (
     RecordID, MyLanguage, Form, Head1, Head2, Label1_0, Label1_1, Label1_2, Label1_3, Label1_4,
     Label1_5, Label1_6, Label1_7, Label1_8, Label1_9, Label1_10, Label1_11, Label1_12, Label1_13,
     Label1_14, Label1_15, Label1_16, Label1_17, Label1_18, Label1_19, Label6, LowerTeeth,
-    UpperTeeth, MyHelp
+    UpperTeeth, lblChild, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1858,6 +1859,7 @@ INSERT INTO frmTeeth (
     'Note:', -- Label6
     'Lower teeth', -- LowerTeeth
     'Upper teeth', -- UpperTeeth
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Teeth}\par
 \par Write when each milk tooth came, lower and upper jaw, with a picture and a note.
