@@ -164,6 +164,9 @@ Public Class frmTeeth
     ''' </summary>
     Private Sub UpdateFields()
         Try
+            ' Only a row that is shown is written back: before the first child is shown, or for a
+            ' child without a row, there is nothing to save and the boxes are empty.
+            If dsTeeth Is Nothing OrElse dsTeeth.Tables("Teeth").Rows.Count = 0 Then Exit Sub
             Dim cmd As New OleDbCommand("Select * from Teeth")
             cmd.Connection = ConKids
             strSql = "UPDATE Teeth SET "

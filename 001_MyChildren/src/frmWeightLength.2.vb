@@ -306,6 +306,9 @@ Partial Public Class frmWeightLength
     ''' </summary>
     Private Sub UpdateFields()
         Try
+            ' Only a row that is shown is written back: before the first child is shown, or for a
+            ' child without a row, there is nothing to save and the boxes are empty.
+            If dsWeightLength Is Nothing OrElse dsWeightLength.Tables("WeightLength").Rows.Count = 0 Then Exit Sub
             Dim cmd As New OleDbCommand("Select * from WeightLength")
             cmd.Connection = ConKids
             strSql = "UPDATE WeightLength SET "

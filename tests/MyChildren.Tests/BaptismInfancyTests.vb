@@ -233,4 +233,31 @@ Public Class BaptismInfancyTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Teeth WHERE ChildNo = 1"))
     End Sub
+
+    <Fact>
+    Public Sub FirstTimes_DatesAndNotesPerChild()
+        Db.Fresh()
+        Kids()
+        Ui.Run(Sub()
+                   Main().mnuInfFirst.PerformClick()
+                   Dim f As frmFirstTimes = Open(Of frmFirstTimes)()
+                   Assert.Equal("Walked", f.Frame8.Text)
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdNewFirst.PerformClick()
+                   Raise(f.txtDate8, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Assert.Same(f.Frame8, f.dpFirst.Parent)
+                   Pick(f.dpFirst, #3/14/2021#)
+                   f.txtNote8.Text = "Three steps to the cat."
+                   f.txtNote11.Text = "Snow."
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtDate8.Text)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal(#3/14/2021#.ToShortDateString, f.txtDate8.Text)
+                   Assert.Equal("Snow.", f.txtNote11.Text)
+                   Assert.Equal("", f.txtDate1.Text)
+                   f.cmdDeleteFirst.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstTime"))
+    End Sub
+
 End Class

@@ -789,11 +789,12 @@ CREATE TABLE frmFirstTimes (
     Frame11    TEXT,
     Label1     TEXT,
     Label2     TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFirstTimes (
     RecordID, MyLanguage, Form, FirstTimes, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Frame7,
-    Frame8, Frame9, Frame10, Frame11, Label1, Label2, MyHelp
+    Frame8, Frame9, Frame10, Frame11, Label1, Label2, lblChild, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -812,6 +813,7 @@ INSERT INTO frmFirstTimes (
     'First Christmas', -- Frame11
     'Date', -- Label1
     'Note', -- Label2
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b The First Times}\par
 \par Keep the dates and notes of the first times: sleeping the whole night, sitting, crawling, standing, walking, speaking and more.
