@@ -260,4 +260,58 @@ Public Class BaptismInfancyTests
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstTime"))
     End Sub
 
+    <Fact>
+    Public Sub FoodHabits_MonthsAndBestMealPerChild()
+        Db.Fresh()
+        Kids()
+        Ui.Run(Sub()
+                   Main().mnuInfFood.PerformClick()
+                   Dim f As frmFoodHabits = Open(Of frmFoodHabits)()
+                   Assert.Equal("months", f.lblMonths3.Text)
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdNewFood.PerformClick()
+                   f.txtBreastfeed.Text = "9"
+                   f.txtBestMeal.Text = "Pancakes"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtBestMeal.Text)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("9", f.txtBreastfeed.Text)
+                   Assert.Equal("Pancakes", f.txtBestMeal.Text)
+               End Sub)
+        Assert.Equal(9L, Db.Scalar("MyChildren", "SELECT BreastfeedMonths FROM FoodHabits WHERE ChildNo = 1"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT DrankOfCupMonths FROM FoodHabits WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Main().mnuInfFood.PerformClick()
+                   Dim f As frmFoodHabits = Open(Of frmFoodHabits)()
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdDeleteFood.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FoodHabits"))
+    End Sub
+
+    <Fact>
+    Public Sub OneRowForms_OpenOnTheRememberedChildAndKeepItsRow()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "UPDATE MyRecord SET ChildID = 1, ChildName = 'Anna'")
+        Db.Exec("MyChildren", "INSERT INTO WeightLength (ChildNo, ""3Weight"") VALUES (1, 6.5)")
+        Db.Exec("MyChildren", "INSERT INTO Teeth (ChildNo, Note) VALUES (1, 'First one')")
+        Db.Exec("MyChildren", "INSERT INTO FirstTime (ChildNo, SatNote) VALUES (1, 'On the sofa')")
+        Db.Exec("MyChildren", "INSERT INTO FoodHabits (ChildNo, BestMeal) VALUES (1, 'Soup')")
+        Ui.Run(Sub()
+                   Dim m As frmMyChildren = Main()
+                   m.mnuInfWeight.PerformClick()
+                   Assert.Equal((6.5).ToString, Open(Of frmWeightLength)().txt3Weight.Text)
+                   m.mnuTeeth.PerformClick()
+                   Assert.Equal("First one", Open(Of frmTeeth)().txtNote.Text)
+                   m.mnuInfFirst.PerformClick()
+                   Assert.Equal("On the sofa", Open(Of frmFirstTimes)().txtNote2.Text)
+                   m.mnuInfFood.PerformClick()
+                   Assert.Equal("Soup", Open(Of frmFoodHabits)().txtBestMeal.Text)
+               End Sub)
+        Assert.Equal(6.5, Db.Scalar("MyChildren", "SELECT ""3Weight"" FROM WeightLength"))
+        Assert.Equal("First one", Db.Scalar("MyChildren", "SELECT Note FROM Teeth"))
+        Assert.Equal("On the sofa", Db.Scalar("MyChildren", "SELECT SatNote FROM FirstTime"))
+        Assert.Equal("Soup", Db.Scalar("MyChildren", "SELECT BestMeal FROM FoodHabits"))
+    End Sub
 End Class

@@ -831,10 +831,12 @@ CREATE TABLE frmFoodHabits (
     Label4     TEXT,
     Label5     TEXT,
     Label6     TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFoodHabits (
-    RecordID, MyLanguage, Form, FormName, Label1, Label2, Label3, Label4, Label5, Label6, MyHelp
+    RecordID, MyLanguage, Form, FormName, Label1, Label2, Label3, Label4, Label5, Label6, lblChild,
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -846,6 +848,7 @@ INSERT INTO frmFoodHabits (
     'Ate vegetables at:', -- Label4
     'Best meal:', -- Label5
     'months', -- Label6
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Food Habits}\par
 \par Keep how long your child was breastfed, when it drank from a cup, ate porridge and vegetables, and its best meal.
