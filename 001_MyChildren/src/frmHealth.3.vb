@@ -59,7 +59,7 @@ Partial Friend Class frmHealth
 
 
     ''' <summary>
-    ''' Puts the same doctor names, from the Midwife rows in table order, into all four doctor combo
+    ''' Puts the same doctor names, from the Midwife rows ordered by name, into all four doctor combo
     ''' boxes. An item's index in any box is therefore its row index in dsMidwife.
     ''' </summary>
     Private Sub LoadDoctor()
@@ -72,6 +72,12 @@ Partial Friend Class frmHealth
         Dim I As Integer
 
         Try
+
+            ' dsMidwife is filled as frmPrint.SortMidwifes fills it.
+            strSql = "SELECT * FROM Midwife ORDER BY FirstName, LastName"
+            Dim da As New OleDbDataAdapter(strSql, ConKids)
+            dsMidwife = New DataSet
+            da.Fill(dsMidwife, "Midwife")
 
             For I = 0 To dsMidwife.Tables("Midwife").Rows.Count - 1
 
@@ -260,6 +266,24 @@ Partial Friend Class frmHealth
                     chkInfantCalledIll.ForeColor = SelectColors(Col2)
                     chkChildCalledIll.ForeColor = SelectColors(Col2)
 
+                    GroupBox1.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox1.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
+                    GroupBox2.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox2.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
+                    GroupBox3.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox3.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
+                    GroupBox4.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox4.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
+                    GroupBox5.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox5.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
+                    GroupBox6.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox6.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
+
                 End With
 
             End If
@@ -339,26 +363,6 @@ Partial Friend Class frmHealth
 
                 chkInfantCalledIll.Text = .Item("chkInfantCalledIll").ToString
                 chkChildCalledIll.Text = .Item("chkChildCalledIll").ToString
-
-
-                ' The frame colours come from the language row, not from FormSetUp.
-                GroupBox1.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox1.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
-
-                GroupBox2.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox2.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
-
-                GroupBox3.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox3.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
-
-                GroupBox4.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox4.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
-
-                GroupBox5.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox5.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
-
-                GroupBox6.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
-                GroupBox6.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
 
             End With
 
@@ -471,6 +475,22 @@ Partial Friend Class frmHealth
 
         Dim Recs As Boolean
 
+        ' The entries shown are saved under the child they belong to, and the fields emptied,
+        ' before txtChild changes. Each list is then loaded even when it stays empty, so no
+        ' entry of the previous child remains.
+        UpdateHealthInfant()
+        UpdateVacInfant()
+        UpdateIllInfant()
+        UpdateHealthChild()
+        UpdateVacChild()
+        UpdateIllChild()
+        ClearHealthInfant()
+        ClearVacInfant()
+        ClearIllInfant()
+        ClearHealthChild()
+        ClearVacChild()
+        ClearIllChild()
+
         lstChild.SelectedIndex = cboChild.SelectedIndex
         txtChild.Text = CLng(lstChild.SelectedItem)
 
@@ -485,39 +505,39 @@ Partial Friend Class frmHealth
             ' IllnessChild
 
             Recs = SelectHealthInfant()
+            LoadList1()
             If Recs Then
-                LoadList1()
                 ' Setting SelectedIndex raises List1InfantCont_SelectedIndexChanged, which loads
                 ' and shows the first entry. The same happens for each list below.
                 List1InfantCont.SelectedIndex = 0
             End If
             Recs = SelectVaccinationInfant()
+            LoadList2()
             If Recs Then
-                LoadList2()
                 List2InfantVac.SelectedIndex = 0
             End If
             Recs = SelectIllnessInfant()
+            LoadList3()
             If Recs Then
-                LoadList3()
                 List3InfantIll.SelectedIndex = 0
             End If
 
 
             Recs = SelectHealthChild()
+            LoadList4()
             If Recs Then
-                LoadList4()
                 List4ChildCont.SelectedIndex = 0
             End If
 
             Recs = SelectVaccinationChild()
+            LoadList5()
             If Recs Then
-                LoadList5()
                 List5ChildVac.SelectedIndex = 0
             End If
 
             Recs = SelectIllnessChild()
+            LoadList6()
             If Recs Then
-                LoadList6()
                 List6ChildIll.SelectedIndex = 0
             End If
 

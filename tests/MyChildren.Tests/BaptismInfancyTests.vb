@@ -314,4 +314,31 @@ Public Class BaptismInfancyTests
         Assert.Equal("On the sofa", Db.Scalar("MyChildren", "SELECT SatNote FROM FirstTime"))
         Assert.Equal("Soup", Db.Scalar("MyChildren", "SELECT BestMeal FROM FoodHabits"))
     End Sub
+
+    <Fact>
+    Public Sub Health_CheckUpPerChildWithDoctorsAndFrameColours()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Midwife (FirstName, LastName) VALUES ('Eva', 'Berg')")
+        Db.Exec("MyChildren", "UPDATE FormSetUp SET FrameBackgroundColor = 'LightBlue'")
+        Ui.Run(Sub()
+                   Main().mnuInfHealth.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmHealth = Global.MyChildren.My.MyProject.Forms.frmHealth
+                   Raise(f, "Activated")
+                   Assert.Equal({"Eva  Berg"}, f.cboDoctorInfantVac.Items.Cast(Of String))
+                   Assert.Equal(Drawing.Color.LightBlue, f.GroupBox1.BackColor)
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdNewInfantCont.PerformClick()
+                   Pick(f.dpInfantControlDate, #4/2/2020#)
+                   f.txtInfantControlNote.Text = "All fine."
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal(0, f.List1InfantCont.Items.Count)
+                   Assert.Equal("", f.txtInfantControlNote.Text)
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("All fine.", f.txtInfantControlNote.Text)
+                   f.cmdDeleteInfantCont.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM HealthControlInfant"))
+    End Sub
 End Class

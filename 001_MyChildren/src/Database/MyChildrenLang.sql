@@ -864,8 +864,6 @@ CREATE TABLE frmHealth (
     FormName1            TEXT,
     FormName2            TEXT,
     FormName3            TEXT,
-    FrameBackgroundColor TEXT,
-    FrameForegroundColor TEXT,
     Label1               TEXT,
     Label2               TEXT,
     Label3               TEXT,
@@ -901,10 +899,10 @@ CREATE TABLE frmHealth (
 );
 INSERT INTO frmHealth (
     RecordID, MyLanguage, Form, chkChildCalledIll, chkInfantCalledIll, FormName1, FormName2,
-    FormName3, FrameBackgroundColor, FrameForegroundColor, Label1, Label2, Label3, Label4, Label5,
-    Label6, Label7, Label8, Label9, Label10, Label11, Label12, Label13, Label14, Label15, Label16,
-    Label17, Label18, Label19, Label20, Label21, "No", TabPage1, TabPage2, TabPage3, TabPage4,
-    TabPage7, TabPage8, TabPage9, TabPage10, Yes, MyHelp
+    FormName3, Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label9, Label10,
+    Label11, Label12, Label13, Label14, Label15, Label16, Label17, Label18, Label19, Label20, Label21,
+    "No", TabPage1, TabPage2, TabPage3, TabPage4, TabPage7, TabPage8, TabPage9, TabPage10, Yes,
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -914,8 +912,6 @@ INSERT INTO frmHealth (
     'Health Controls', -- FormName1
     'Vaccinations', -- FormName2
     'Illness', -- FormName3
-    'Control', -- FrameBackgroundColor
-    'ControlText', -- FrameForegroundColor
     'Date:', -- Label1
     'Note:', -- Label2
     'Vaccinated by (Doctor/Nurse):', -- Label3
