@@ -423,8 +423,8 @@ Friend Class frmBooks
                     txtInfantDate.Text = CDate(.Item("PurchaseDate")).ToShortDateString
                 End If
                 ' Shows two decimals, so 12.5 becomes "12.50". UpdateFieldsInfant reads it back
-                ' with CDbl.
-                txtInfantPrice.Text = Format(.Item("PurchasePrice"), "0.00")
+                ' with CDbl. A book without a price keeps the "0" of ClearFieldsInfant.
+                If Not IsDBNull(.Item("PurchasePrice")) Then txtInfantPrice.Text = Format(.Item("PurchasePrice"), "0.00")
                 txtInfantWhere.Text = .Item("WherePurchased").ToString & ""
                 If (.Item("BookPicture") Is Nothing) = False Then
                     bytes = .Item("BookPicture")
@@ -471,7 +471,7 @@ Friend Class frmBooks
                 If IsDate(.Item("PurchaseDate")) = True Then
                     txtChildDate.Text = CDate(.Item("PurchaseDate")).ToShortDateString
                 End If
-                txtChildPrice.Text = Format(.Item("PurchasePrice"), "0.00")
+                If Not IsDBNull(.Item("PurchasePrice")) Then txtChildPrice.Text = Format(.Item("PurchasePrice"), "0.00")
                 txtChildWhere.Text = .Item("WherePurchased").ToString & ""
                 If (.Item("BookPicture") Is Nothing) = False Then
                     bytes = .Item("BookPicture")

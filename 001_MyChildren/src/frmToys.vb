@@ -430,12 +430,6 @@ Public Class frmToys
                 Exit Sub
             End If
 
-            Dim myProcess As New Process()
-
-            myProcess.StartInfo.FileName = strFile
-
-            myProcess.Start()
-
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
         End Try
@@ -470,12 +464,16 @@ Public Class frmToys
                 cmd.Parameters.AddWithValue("@ToyName", Trim(txtBabyName.Text))
                 cmd.ExecuteNonQuery()
 
-                strSql = "SELECT * FROM ToysToRememberInfant ORDER BY LineCounter"
+                strSql = "SELECT * FROM ToysToRememberInfant WHERE CLng(ChildNo) = ? ORDER BY LineCounter"
                 Dim myreader As OleDbDataAdapter = New OleDbDataAdapter(strSql, ConKids)
+                myreader.SelectCommand.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
                 dsToysToRememberInfant = New DataSet
                 myreader.Fill(dsToysToRememberInfant, "ToysToRememberInfant")
 
                 LoadList1()
+                ' The new toy is the child's last; selecting it shows it, and its details are
+                ' then saved under its own LineCounter.
+                List1.SelectedIndex = List1.Items.Count - 1
                 m_NewRecord = False
             End If
 
@@ -707,12 +705,16 @@ Public Class frmToys
                 cmd.Parameters.AddWithValue("@ToyName", Trim(txtChildName.Text))
                 cmd.ExecuteNonQuery()
 
-                strSql = "SELECT * FROM ToysToRememberChild ORDER BY LineCounter"
+                strSql = "SELECT * FROM ToysToRememberChild WHERE CLng(ChildNo) = ? ORDER BY LineCounter"
                 Dim myreader As OleDbDataAdapter = New OleDbDataAdapter(strSql, ConKids)
+                myreader.SelectCommand.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
                 dsToysToRememberChild = New DataSet
                 myreader.Fill(dsToysToRememberChild, "ToysToRememberChild")
 
                 LoadList2()
+                ' The new toy is the child's last; selecting it shows it, and its details are
+                ' then saved under its own LineCounter.
+                List2.SelectedIndex = List2.Items.Count - 1
                 m_NewRecord = False
             End If
 
@@ -880,12 +882,6 @@ Public Class frmToys
                 MsgBox("No Picture found !")
                 Exit Sub
             End If
-
-            Dim myProcess As New Process()
-
-            myProcess.StartInfo.FileName = strFile
-
-            myProcess.Start()
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)

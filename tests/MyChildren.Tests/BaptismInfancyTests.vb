@@ -341,4 +341,57 @@ Public Class BaptismInfancyTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM HealthControlInfant"))
     End Sub
+
+    <Fact>
+    Public Sub Books_ABookWithoutAPriceStillShowsAndBooksStayPerChild()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO BooksToRememberInfant (ChildNo, BookName, WherePurchased) VALUES (1, 'Gruffalo', 'Corner shop')")
+        Ui.Run(Sub()
+                   Main().mnuInfBooks.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmBooks = Global.MyChildren.My.MyProject.Forms.frmBooks
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("Corner shop", f.txtInfantWhere.Text)
+                   Assert.Equal("0", f.txtInfantPrice.Text)
+                   f.cmdNewBookInfant.PerformClick()
+                   f.txtInfantBookName.Text = "Moomin"
+                   Pick(f.dpInfantDate, #7/7/2020#)
+                   f.txtInfantAuthor.Text = "Tove Jansson"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal(0, f.List1.Items.Count)
+                   f.cboChild.SelectedIndex = 0
+                   f.List1.SelectedIndex = 1
+                   Assert.Equal("Tove Jansson", f.txtInfantAuthor.Text)
+                   f.cmdDeleteInfantBook.PerformClick()
+               End Sub)
+        Assert.Equal("Gruffalo", Db.Scalar("MyChildren", "SELECT group_concat(BookName) FROM BooksToRememberInfant"))
+    End Sub
+
+    <Fact>
+    Public Sub Toys_ANewToysDetailsAreKept()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO ToysToRememberInfant (ChildNo, ToyName) VALUES (2, 'Ball')")
+        Ui.Run(Sub()
+                   Main().mnuInfToys.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmToys = Global.MyChildren.My.MyProject.Forms.frmToys
+                   Raise(f, "Activated")
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdbabyNew.PerformClick()
+                   f.txtBabyName.Text = "Teddy"
+                   Raise(f.txtBabyName, "LostFocus")
+                   Assert.Equal({"Teddy"}, f.List1.Items.Cast(Of String))
+                   Pick(f.dpBabyDate, #12/24/2020#)
+                   f.txtbabyPurchase.Text = "12"
+                   f.txtBabyNote.Text = "From grandma."
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal({"Ball"}, f.List1.Items.Cast(Of String))
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("From grandma.", f.txtBabyNote.Text)
+                   f.cmdbabyDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM ToysToRememberInfant WHERE ChildNo = 1"))
+    End Sub
 End Class
