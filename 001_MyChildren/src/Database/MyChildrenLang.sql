@@ -57,15 +57,17 @@ CREATE TABLE frmAllNameExplanation (
     MyLanguage TEXT,
     Form       TEXT,
     Label1     TEXT,
+    Label2     TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmAllNameExplanation (
-    RecordID, MyLanguage, Form, Label1, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Name Explanations', -- Form
     'Name Explanation:', -- Label1
+    'Names', -- Label2
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Name Explanations}\par
 \par Pick a name in the list to read what it means. You can write or change the explanation in your own language.
@@ -789,11 +791,12 @@ CREATE TABLE frmFirstTimes (
     Frame11    TEXT,
     Label1     TEXT,
     Label2     TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFirstTimes (
     RecordID, MyLanguage, Form, FirstTimes, Frame1, Frame2, Frame3, Frame4, Frame5, Frame6, Frame7,
-    Frame8, Frame9, Frame10, Frame11, Label1, Label2, MyHelp
+    Frame8, Frame9, Frame10, Frame11, Label1, Label2, lblChild, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -812,6 +815,7 @@ INSERT INTO frmFirstTimes (
     'First Christmas', -- Frame11
     'Date', -- Label1
     'Note', -- Label2
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b The First Times}\par
 \par Keep the dates and notes of the first times: sleeping the whole night, sitting, crawling, standing, walking, speaking and more.
@@ -829,10 +833,12 @@ CREATE TABLE frmFoodHabits (
     Label4     TEXT,
     Label5     TEXT,
     Label6     TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFoodHabits (
-    RecordID, MyLanguage, Form, FormName, Label1, Label2, Label3, Label4, Label5, Label6, MyHelp
+    RecordID, MyLanguage, Form, FormName, Label1, Label2, Label3, Label4, Label5, Label6, lblChild,
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -844,6 +850,7 @@ INSERT INTO frmFoodHabits (
     'Ate vegetables at:', -- Label4
     'Best meal:', -- Label5
     'months', -- Label6
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Food Habits}\par
 \par Keep how long your child was breastfed, when it drank from a cup, ate porridge and vegetables, and its best meal.
@@ -859,8 +866,6 @@ CREATE TABLE frmHealth (
     FormName1            TEXT,
     FormName2            TEXT,
     FormName3            TEXT,
-    FrameBackgroundColor TEXT,
-    FrameForegroundColor TEXT,
     Label1               TEXT,
     Label2               TEXT,
     Label3               TEXT,
@@ -896,10 +901,10 @@ CREATE TABLE frmHealth (
 );
 INSERT INTO frmHealth (
     RecordID, MyLanguage, Form, chkChildCalledIll, chkInfantCalledIll, FormName1, FormName2,
-    FormName3, FrameBackgroundColor, FrameForegroundColor, Label1, Label2, Label3, Label4, Label5,
-    Label6, Label7, Label8, Label9, Label10, Label11, Label12, Label13, Label14, Label15, Label16,
-    Label17, Label18, Label19, Label20, Label21, "No", TabPage1, TabPage2, TabPage3, TabPage4,
-    TabPage7, TabPage8, TabPage9, TabPage10, Yes, MyHelp
+    FormName3, Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label9, Label10,
+    Label11, Label12, Label13, Label14, Label15, Label16, Label17, Label18, Label19, Label20, Label21,
+    "No", TabPage1, TabPage2, TabPage3, TabPage4, TabPage7, TabPage8, TabPage9, TabPage10, Yes,
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -909,8 +914,6 @@ INSERT INTO frmHealth (
     'Health Controls', -- FormName1
     'Vaccinations', -- FormName2
     'Illness', -- FormName3
-    'Control', -- FrameBackgroundColor
-    'ControlText', -- FrameForegroundColor
     'Date:', -- Label1
     'Note:', -- Label2
     'Vaccinated by (Doctor/Nurse):', -- Label3
@@ -1850,13 +1853,14 @@ CREATE TABLE frmTeeth (
     Label6     TEXT,
     LowerTeeth TEXT,
     UpperTeeth TEXT,
+    lblChild   TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmTeeth (
     RecordID, MyLanguage, Form, Head1, Head2, Label1_0, Label1_1, Label1_2, Label1_3, Label1_4,
     Label1_5, Label1_6, Label1_7, Label1_8, Label1_9, Label1_10, Label1_11, Label1_12, Label1_13,
     Label1_14, Label1_15, Label1_16, Label1_17, Label1_18, Label1_19, Label6, LowerTeeth,
-    UpperTeeth, MyHelp
+    UpperTeeth, lblChild, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1886,6 +1890,7 @@ INSERT INTO frmTeeth (
     'Note:', -- Label6
     'Lower teeth', -- LowerTeeth
     'Upper teeth', -- UpperTeeth
+    'Child Name:', -- lblChild
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Teeth}\par
 \par Write when each milk tooth came, lower and upper jaw, with a picture and a note.
@@ -2354,8 +2359,6 @@ CREATE TABLE KidNames (
 );
 
 -- What a name means, per language; RecordId = KidNames.RecordId.
--- frmAllNameExplanation reads it through ConKidLang but writes it through ConKids, and its UPDATE and
--- DELETE name the table NameExplanation.
 CREATE TABLE NamesExplanation (
     NameID          INTEGER PRIMARY KEY AUTOINCREMENT,
     RecordId        INTEGER,
