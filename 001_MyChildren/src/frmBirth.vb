@@ -267,6 +267,9 @@ Partial Class frmBirth
     ''' </summary>
     Private Sub UpdateRecords()
         Try
+            ' Only a shown Birth row is saved, so the empty boxes of the form just opened or of a
+            ' child without a Birth row never overwrite stored values.
+            If dsBirth Is Nothing OrElse dsBirth.Tables("Birth").Rows.Count = 0 Then Exit Sub
             Dim cmd As New OleDb.OleDbCommand("Select * from Children")
 
             cmd.Connection = ConKids
@@ -282,11 +285,12 @@ Partial Class frmBirth
                                               " WHERE [ChildNo] = ?"
             ' CheckState is stored as its number: Unchecked = 0, Checked = 1.
             cmd.Parameters.AddWithValue("@ChildFemale", chkGirl.CheckState)
-            ' Any empty or unreadable date, duration, weight or height makes a conversion throw
-            ' before ExecuteNonQuery. When that happens, nothing in this UPDATE is saved.
-            cmd.Parameters.AddWithValue("@BirthDate", CDate(txtBirthDate.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@BirthTime", CDate(txtBirthTime.Text).ToShortTimeString)
-            cmd.Parameters.AddWithValue("@LaburDuration", CInt(txtLabourDur.Text))
+            ' An empty or unreadable date, time or duration is stored as an empty value. An
+            ' unreadable weight or height makes a conversion throw before ExecuteNonQuery, and
+            ' then nothing in this UPDATE is saved.
+            cmd.Parameters.AddWithValue("@BirthDate", If(IsDate(txtBirthDate.Text), CDate(txtBirthDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@BirthTime", If(IsDate(txtBirthTime.Text), CDate(txtBirthTime.Text).ToShortTimeString, ""))
+            cmd.Parameters.AddWithValue("@LaburDuration", If(IsNumeric(txtLabourDur.Text), CInt(txtLabourDur.Text), ""))
             cmd.Parameters.AddWithValue("@LaburDurationDim", cboLabourDur.Text)
             cmd.Parameters.AddWithValue("@BabyWeight", CDbl(txtWeight.Text))
             cmd.Parameters.AddWithValue("@BabyWeightDim", cboWeightDim.Text)
@@ -330,9 +334,9 @@ Partial Class frmBirth
         dpDateLabour.Visible = False
         txtDateLabour.Visible = True
         Try
-            ' For a new record, the first labour date creates the Birth row. The flag is then
-            ' cleared, so the INSERT runs only once.
-            If m_NewRecord = True Then
+            ' For a child without a Birth row, the first labour date creates the row, so the
+            ' INSERT runs only once.
+            If Not SelectChild() Then
                 Dim cmd As New OleDb.OleDbCommand("Select * from Birth")
 
                 cmd.Connection = ConKids
@@ -352,7 +356,6 @@ Partial Class frmBirth
                 If dsBirth.Tables("Birth").Rows.Count > 0 Then
                     ShowFields()
                 End If
-                m_NewRecord = False
             End If
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
@@ -552,6 +555,7 @@ Partial Class frmBirth
 
     Private Sub UpdateFields()
         Try
+            If dsBirth Is Nothing OrElse dsBirth.Tables("Birth").Rows.Count = 0 Then Exit Sub
             Dim cmd As New OleDb.OleDbCommand("Select * from Birth")
 
             cmd.Connection = ConKids
@@ -565,6 +569,7 @@ Partial Class frmBirth
                                                ",[MidwifeName] = ?" & _
                                                ",[NurseNames] = ?" & _
                                                ",[WasMetBy] = ?" & _
+                                               ",[LaburDuration] = ?" & _
                                                ",[LaburDurationDim] = ?" & _
                                                ",[BirthDate] = ?" & _
                                                ",[BirthTime] = ?" & _
@@ -575,20 +580,22 @@ Partial Class frmBirth
                                                ",[BabyWeightDim] = ?" & _
                                                ",[BabyLength] = ?" & _
                                                ",[BabyLengthDim] = ?" & _
+                                               ",[BirthNotes] = ?" & _
                                          " WHERE [ChildNo] = ?"
-            cmd.Parameters.AddWithValue("@LabourDate", CDate(txtDateLabour.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@LabourStartAt", CDate(txtTimeLabour.Text).ToShortTimeString)
+            cmd.Parameters.AddWithValue("@LabourDate", If(IsDate(txtDateLabour.Text), CDate(txtDateLabour.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@LabourStartAt", If(IsDate(txtTimeLabour.Text), CDate(txtTimeLabour.Text).ToShortTimeString, ""))
             cmd.Parameters.AddWithValue("@LabourWhere", txtLabourStart.Text)
             cmd.Parameters.AddWithValue("@Symptoms", Trim(txtLabourSymp.Text))
-            cmd.Parameters.AddWithValue("@WentToHospitalDate", CDate(txtHospitalDate.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@WentToHospitalTime", CDate(txtHospitalTime.Text).ToShortTimeString)
+            cmd.Parameters.AddWithValue("@WentToHospitalDate", If(IsDate(txtHospitalDate.Text), CDate(txtHospitalDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@WentToHospitalTime", If(IsDate(txtHospitalTime.Text), CDate(txtHospitalTime.Text).ToShortTimeString, ""))
             cmd.Parameters.AddWithValue("@HospitalName", Trim(txtHospitalName.Text))
             cmd.Parameters.AddWithValue("@MidwifeName", Trim(txtDoctor.Text))
             cmd.Parameters.AddWithValue("@NurseNames", Trim(txtNurse.Text))
             cmd.Parameters.AddWithValue("@WasMetBy", Trim(txtMetBy.Text))
+            cmd.Parameters.AddWithValue("@LaburDuration", If(IsNumeric(txtLabourDur.Text), CInt(txtLabourDur.Text), ""))
             cmd.Parameters.AddWithValue("@LaburDurationDim", cboLabourDur.Text)
-            cmd.Parameters.AddWithValue("@BirthDate", CDate(txtBirthDate.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@BirthTime", CDate(txtBirthTime.Text).ToShortTimeString)
+            cmd.Parameters.AddWithValue("@BirthDate", If(IsDate(txtBirthDate.Text), CDate(txtBirthDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@BirthTime", If(IsDate(txtBirthTime.Text), CDate(txtBirthTime.Text).ToShortTimeString, ""))
             cmd.Parameters.AddWithValue("@Girl", chkGirl.CheckState)
             cmd.Parameters.AddWithValue("@EyeColor", txtEyeColor.Text)
             cmd.Parameters.AddWithValue("@HairColor", txtHairColor.Text)
@@ -596,6 +603,7 @@ Partial Class frmBirth
             cmd.Parameters.AddWithValue("@BabyWeightDim", cboWeightDim.Text)
             cmd.Parameters.AddWithValue("@BabyLength", CLng(txtHeight.Text))
             cmd.Parameters.AddWithValue("@BabyLengthDim", cboHeightDim.Text)
+            cmd.Parameters.AddWithValue("@BirthNotes", Trim(txtNotes.Text))
             cmd.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
@@ -604,11 +612,13 @@ Partial Class frmBirth
     End Sub
 
     ''' <summary>
-    ''' The order matters. UpdateFields saves the previous child under the old txtChild value. Only
-    ''' then are the fields cleared and txtChild switched to the newly chosen ChildNo.
+    ''' The order matters. UpdateRecords and UpdateFields save the previous child under the old
+    ''' txtChild value. Only then are the fields cleared and txtChild switched to the newly chosen
+    ''' ChildNo.
     ''' </summary>
     Private Sub cboChild_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboChild.SelectedIndexChanged
         Try
+            UpdateRecords()
             UpdateFields()
             ClearFields()
             ' The selected index is mirrored into lstChild to get the ChildNo, relying on both
@@ -757,10 +767,8 @@ Partial Class frmBirth
                 strSql = "DELETE * from Birth WHERE CLng(ChildNo) = '" & CLng(txtChild.Text) & "'"
                 Dim cmd As New OleDb.OleDbCommand(strSql, ConKids)
                 cmd.ExecuteNonQuery()
+                ClearFields()
             End If
-            ' This is outside the If, so the fields are cleared even after No or Cancel, while the
-            ' stored record is kept.
-            ClearFields()
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
             MsgBox(Err.Description)

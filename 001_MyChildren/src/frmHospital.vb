@@ -396,6 +396,7 @@ Public Class frmHospital
         txtSleptAt.Text = ""
         txtWoke.Text = ""
         txtPersonsVisit.Text = ""
+        Picture1.Image = Nothing
 
     End Sub
 
@@ -405,12 +406,14 @@ Public Class frmHospital
 
     ''' <summary>
     ''' Writes every text field back to the current child's row. When no row exists, nothing is
-    ''' updated. Text that does not parse as a date or time is stored as an empty string. An empty
-    ''' or non-numeric txtWoke makes CInt throw, so the whole update is skipped.
+    ''' updated. Text that does not parse as a date, time or number is stored as an empty string.
     ''' </summary>
     Private Sub UpdateFields()
 
         Try
+            ' Nothing is saved before a row has been shown, so the empty boxes of the form just
+            ' opened never overwrite the stored row.
+            If dsHospital Is Nothing Then Exit Sub
             Dim cmd As New OleDb.OleDbCommand("Select * from Hospital")
             cmd.Connection = ConKids
             ' OleDb binds parameters by position, not by name. The AddWithValue calls below must
@@ -449,7 +452,11 @@ Public Class frmHospital
                 cmd.Parameters.AddWithValue("@FirstNightSleptAt", "")
             End If
 
-            cmd.Parameters.AddWithValue("@WokeNoOfTimes", CInt(txtWoke.Text))
+            If IsNumeric(txtWoke.Text) Then
+                cmd.Parameters.AddWithValue("@WokeNoOfTimes", CInt(txtWoke.Text))
+            Else
+                cmd.Parameters.AddWithValue("@WokeNoOfTimes", "")
+            End If
             cmd.Parameters.AddWithValue("@FirstToVisit", Trim(txtPersonsVisit.Text))
 
             cmd.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
@@ -703,10 +710,8 @@ Public Class frmHospital
                 cmd.Parameters.AddWithValue("@ChildNo", CStr(CLng(txtChild.Text)))
                 cmd.ExecuteNonQuery()
 
+                ClearFields()
             End If
-            ' Runs for every answer, so No and Cancel also empty the fields on screen without
-            ' touching the database.
-            ClearFields()
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
         End Try

@@ -316,20 +316,20 @@ Public Class frmWhenIWasBorn
             ' Only the first WhenBorn row for the child is shown.
             With dsWhenBorn.Tables("WhenBorn").Rows(0)
                 txtNewspapersWrote.Text = .Item("NewsPapers").ToString & ""
-                txtBread.Text = Format(.Item("CostBread").ToString, m_strNumberFormat)
-                txtMilk.Text = Format(.Item("CostMilk").ToString, m_strNumberFormat)
-                txtNewspaper.Text = Format(.Item("CostNewspaper").ToString, m_strNumberFormat)
-                txtPetrol.Text = Format(.Item("CostPetrol").ToString, m_strNumberFormat)
+                txtBread.Text = Format(.Item("CostBread"), m_strNumberFormat)
+                txtMilk.Text = Format(.Item("CostMilk"), m_strNumberFormat)
+                txtNewspaper.Text = Format(.Item("CostNewspaper"), m_strNumberFormat)
+                txtPetrol.Text = Format(.Item("CostPetrol"), m_strNumberFormat)
                 cboDim.Text = .Item("CostPetrolim").ToString & ""
-                txtWage.Text = Format(.Item("NormalWageHour").ToString, m_strNumberFormat)
-                txtYen.Text = Format(.Item("ExRateYen").ToString, m_strNumberFormat)
-                txtDmark.Text = Format(.Item("ExRateMark").ToString, m_strNumberFormat)
-                txtDollar.Text = Format(.Item("ExRateDollar").ToString, m_strNumberFormat)
-                txtEuro.Text = Format(.Item("ExRateEuro").ToString, m_strNumberFormat)
+                txtWage.Text = Format(.Item("NormalWageHour"), m_strNumberFormat)
+                txtYen.Text = Format(.Item("ExRateYen"), m_strNumberFormat)
+                txtDmark.Text = Format(.Item("ExRateMark"), m_strNumberFormat)
+                txtDollar.Text = Format(.Item("ExRateDollar"), m_strNumberFormat)
+                txtEuro.Text = Format(.Item("ExRateEuro"), m_strNumberFormat)
                 cboCurrency1.Text = .Item("ExRateCountry1").ToString & ""
-                txtDiv1.Text = Format(.Item("ExRateCountry1Val").ToString, m_strNumberFormat)
+                txtDiv1.Text = Format(.Item("ExRateCountry1Val"), m_strNumberFormat)
                 cboCurrency2.Text = .Item("ExRateCountry2").ToString & ""
-                txtDiv2.Text = Format(.Item("ExRateCountry2Val").ToString, m_strNumberFormat)
+                txtDiv2.Text = Format(.Item("ExRateCountry2Val"), m_strNumberFormat)
                 txtFashion.Text = .Item("Fashions").ToString & ""
                 If .Item("FashionPic") IsNot Nothing Then
                     myPictureByteArray = CType(.Item("FashionPic"), Byte())
@@ -519,7 +519,7 @@ Public Class frmWhenIWasBorn
             cmdUpdate.Parameters.AddWithValue("@NewsPapers", "No newspaper notes is written")
             cmdUpdate.ExecuteNonQuery()
             strSql = "SELECT * FROM WhenBorn WHERE CLng(ChildNo) ="
-            strSql = strSql & "#" & CStr(CLng(txtChild.Text)) & "#"
+            strSql = strSql & Chr(34) & CStr(CLng(txtChild.Text)) & Chr(34)
             Dim adpt As New OleDbDataAdapter(strSql, ConKids)
             dsWhenBorn = New DataSet()
             adpt.Fill(dsWhenBorn, "WhenBorn")
@@ -535,7 +535,7 @@ Public Class frmWhenIWasBorn
         Try
             If intResponse = vbYes Then
                 strSql = "DELETE * from WhenBorn WHERE CLng(ChildNo) = " & Chr(39) & CLng(txtChild.Text) & Chr(39)
-                Dim cmdDelete As New OleDbCommand(strSql, ConKidPic)
+                Dim cmdDelete As New OleDbCommand(strSql, ConKids)
                 cmdDelete.ExecuteNonQuery()
             End If
             Call ClearFields()

@@ -1,0 +1,152 @@
+Imports MyChildren
+
+''' <summary>The Birth menu: The Birth, the hospital, pictures, video, first pram, When I Was Born, fathers notes.</summary>
+<Collection("Windows")>
+Public Class BirthMenuTests
+
+    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
+        Return Global.MyChildren.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Fresh databases with two children; Anna (1) is the preferred child.</summary>
+    Private Shared Sub TwoChildren()
+        Db.Fresh()
+        Db.Exec("MyChildren", "INSERT INTO Children (ChildNo, ChildCallingName) VALUES (1, 'Anna'), (2, 'Bo')")
+        Db.Exec("MyChildren", "UPDATE MyRecord SET ChildID = 1, ChildName = 'Anna'")
+    End Sub
+
+    ''' <summary>The main window, shown, with its menus ready.</summary>
+    Private Shared Function OpenMain() As frmMyChildren
+        Dim f As frmMyChildren = Forms.frmMyChildren
+        f.Show()
+        Ui.Pump()
+        Return f
+    End Function
+
+    ''' <summary>The MDI child of type T that a menu opened.</summary>
+    Private Shared Function Child(Of T As Form)(ByVal main As frmMyChildren) As T
+        Ui.Pump()
+        Return main.MdiChildren.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Raises a protected event method (OnLostFocus, OnMouseDown) as the control would.</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal method As String)
+        Dim e As EventArgs = If(method = "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0), EventArgs.Empty)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>A small picture file of the given name in the temp folder, as a user would pick it.</summary>
+    Private Shared Function ImageFile(ByVal name As String) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), name)
+        Using b As New Drawing.Bitmap(8, 6)
+            b.SetPixel(1, 1, Drawing.Color.Red)
+            b.Save(file, If(name.EndsWith(".png"), Drawing.Imaging.ImageFormat.Png, Drawing.Imaging.ImageFormat.Jpeg))
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub Birth_KeepsTheRecordPerChildThroughSwitchAndReopen()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthThe.PerformClick()
+                   Dim f As frmBirth = Child(Of frmBirth)(main)
+                   f.cmdNewCategory.PerformClick()
+                   f.txtLabourDur.Text = "7"
+                   f.txtNotes.Text = "A quick one"
+                   f.txtBirthDate.Text = New Date(2020, 5, 4).ToShortDateString
+                   f.chkGirl.Checked = True
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Equal("", f.txtNotes.Text)
+                   f.Close()
+               End Sub)
+        Assert.Equal(7L, Db.Scalar("MyChildren", "SELECT LaburDuration FROM Birth WHERE ChildNo = 1"))
+        Assert.Equal("A quick one", Db.Scalar("MyChildren", "SELECT BirthNotes FROM Birth WHERE ChildNo = 1"))
+        Assert.Equal(7L, Db.Scalar("MyChildren", "SELECT LaburDuration FROM Children WHERE ChildNo = 1"))
+        Assert.True(CBool(Db.Scalar("MyChildren", "SELECT ChildFemale FROM Children WHERE ChildNo = 1")))
+        Assert.Equal("2020-05-04", Db.Scalar("MyChildren", "SELECT substr(BirthDate, 1, 10) FROM Children WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthThe.PerformClick()
+                   Dim f As frmBirth = Child(Of frmBirth)(main)
+                   Assert.Equal("A quick one", f.txtNotes.Text)
+                   Assert.Equal("7", f.txtLabourDur.Text)
+                   f.cmdDeleteBirth.PerformClick()
+                   Assert.Equal("", f.txtNotes.Text)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Birth"))
+    End Sub
+
+    <Fact>
+    Public Sub Birth_LabourDateAddsTheRowOnlyForAChildWithoutOne()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, Girl, BabyWeight, BabyLength, BirthNotes) VALUES (1, 0, 3.5, 50, 'kept')")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthThe.PerformClick()
+                   Dim f As frmBirth = Child(Of frmBirth)(main)
+                   m_NewRecord = True
+                   Raise(f.txtDateLabour, "OnMouseDown")
+                   Raise(f.dpDateLabour, "OnLostFocus")
+                   f.cboChild.SelectedIndex = 1
+                   Raise(f.txtDateLabour, "OnMouseDown")
+                   f.dpDateLabour.Value = New Date(2021, 3, 2)
+                   Raise(f.dpDateLabour, "OnLostFocus")
+                   m_NewRecord = False
+               End Sub)
+        Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Birth WHERE ChildNo = 1"))
+        Assert.Equal("kept", Db.Scalar("MyChildren", "SELECT BirthNotes FROM Birth WHERE ChildNo = 1"))
+        Assert.Equal("2021-03-02", Db.Scalar("MyChildren", "SELECT substr(LabourDate, 1, 10) FROM Birth WHERE ChildNo = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub Hospital_KeepsTheRowWithAnEmptyWokeCountAndClearsTheCarPerChild()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO Hospital (ChildNo, DiaryNotes, WokeNoOfTimes, OurCarPic) VALUES (1, 'Slept well', 3, ?)", File.ReadAllBytes(ImageFile("car.png")))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthDairy.PerformClick()
+                   Dim f As frmHospital = Child(Of frmHospital)(main)
+                   Assert.Equal("Slept well", f.txtHospitalNotes.Text)
+                   Assert.NotNull(f.Picture1.Image)
+                   f.txtHospitalNotes.Text = "Slept badly"
+                   f.txtWoke.Text = ""
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Null(f.Picture1.Image)
+                   f.Close()
+               End Sub)
+        Assert.Equal("Slept badly", Db.Scalar("MyChildren", "SELECT DiaryNotes FROM Hospital WHERE ChildNo = 1"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT WokeNoOfTimes FROM Hospital WHERE ChildNo = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub WhenIWasBorn_KeepsThePricesThroughSaveAndReopenAndDeletes()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthWhenBorne.PerformClick()
+                   Dim f As frmWhenIWasBorn = Child(Of frmWhenIWasBorn)(main)
+                   f.cmdbabyNew.PerformClick()
+                   f.txtBread.Text = "12.5"
+                   f.txtEuro.Text = "7.25"
+                   f.Close()
+               End Sub)
+        Assert.Equal(12.5, Db.Scalar("MyChildren", "SELECT CostBread FROM WhenBorn WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthWhenBorne.PerformClick()
+                   Dim f As frmWhenIWasBorn = Child(Of frmWhenIWasBorn)(main)
+                   Assert.Equal(Format(12.5, m_strNumberFormat), f.txtBread.Text)
+                   Assert.Equal(Format(7.25, m_strNumberFormat), f.txtEuro.Text)
+                   f.Close()
+               End Sub)
+        Assert.Equal(7.25, Db.Scalar("MyChildren", "SELECT ExRateEuro FROM WhenBorn WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthWhenBorne.PerformClick()
+                   Child(Of frmWhenIWasBorn)(main).cmdWhenBornDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM WhenBorn"))
+    End Sub
+End Class
