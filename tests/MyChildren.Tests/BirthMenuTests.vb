@@ -149,4 +149,32 @@ Public Class BirthMenuTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM WhenBorn"))
     End Sub
+
+    <Fact>
+    Public Sub FathersNotesBirth_CreateEditReopenDeletePerChild()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthFaNotes.PerformClick()
+                   Dim f As frmFathersNotesBirth = Child(Of frmFathersNotesBirth)(main)
+                   Assert.Equal("Fathers Birth Notes", f.Text)
+                   f.cmdNewNote.PerformClick()
+                   Raise(f.txtNoteDate, "OnMouseDown")
+                   f.dpNoteDate.Value = New Date(2022, 1, 9)
+                   Raise(f.dpNoteDate, "OnLostFocus")
+                   f.txtNoteText.Text = "She cried at once"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.List1.Items)
+                   f.Close()
+               End Sub)
+        Assert.Equal("She cried at once", Db.Scalar("MyChildren", "SELECT FathersNote FROM FathersNotesBirth WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthFaNotes.PerformClick()
+                   Dim f As frmFathersNotesBirth = Child(Of frmFathersNotesBirth)(main)
+                   Assert.Equal("She cried at once", f.txtNoteText.Text)
+                   f.cmdDeleteNote.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FathersNotesBirth"))
+    End Sub
 End Class
