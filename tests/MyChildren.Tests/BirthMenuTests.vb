@@ -45,6 +45,20 @@ Public Class BirthMenuTests
         Return file
     End Function
 
+    ''' <summary>Answers the next showing of the file dialog with the names typed into it and Open.</summary>
+    Private Shared Sub Pick(ByVal dialog As FileDialog, ByVal names As String)
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim open As Button = CType(field("openSaveButton"), Button)
+                               If open Is Nothing OrElse open.FindForm() Is Nothing OrElse Not open.FindForm().Visible Then Return
+                               t.Stop()
+                               CType(field("fileNameComboBox"), ComboBox).Text = names
+                               open.PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
     Public Sub Birth_KeepsTheRecordPerChildThroughSwitchAndReopen()
         TwoChildren()
@@ -176,5 +190,44 @@ Public Class BirthMenuTests
                    f.cmdDeleteNote.PerformClick()
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FathersNotesBirth"))
+    End Sub
+
+    <Fact>
+    Public Sub FirstPram_CreateEditReopenDeletePerChild()
+        TwoChildren()
+        Dim pram As String = ImageFile("pram.jpeg")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthPram.PerformClick()
+                   Dim f As frmFirstPram = Child(Of frmFirstPram)(main)
+                   Assert.Equal("My First Pram", f.Text)
+                   f.cmdPramNew.PerformClick()
+                   Raise(f.txtPurchaseDate, "OnMouseDown")
+                   f.dpPurchaseDate.Value = New Date(2019, 12, 1)
+                   Raise(f.dpPurchaseDate, "OnLostFocus")
+                   f.txtPrice.Text = "1234.5"
+                   f.txtWhere.Text = "Babyland"
+                   Pick(f.Cmd1, pram)
+                   f.cmdPramPicLoad.PerformClick()
+                   Assert.NotNull(f.Picture1.Image)
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Null(f.Picture1.Image)
+                   Assert.Equal("", f.txtWhere.Text)
+                   f.Close()
+               End Sub)
+        Assert.Equal(1234.5, Db.Scalar("MyChildren", "SELECT PurchasePrice FROM FirstPram WHERE ChildNo = 1"))
+        Assert.Equal(File.ReadAllBytes(pram), Db.Scalar("MyChildren", "SELECT PramPicture FROM FirstPram WHERE ChildNo = 1"))
+        Assert.Equal("jpeg", Db.Scalar("MyChildren", "SELECT PictureType FROM FirstPram WHERE ChildNo = 1"))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthPram.PerformClick()
+                   Dim f As frmFirstPram = Child(Of frmFirstPram)(main)
+                   Assert.Equal(Format(1234.5, m_strNumberFormat), f.txtPrice.Text)
+                   Assert.Equal("Babyland", f.txtWhere.Text)
+                   Assert.Equal(New Date(2019, 12, 1).ToShortDateString, f.txtPurchaseDate.Text)
+                   Assert.NotNull(f.Picture1.Image)
+                   f.cmdPramDelete.PerformClick()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstPram"))
     End Sub
 End Class

@@ -729,10 +729,11 @@ CREATE TABLE frmFirstPram (
     Label2     TEXT,
     Label3     TEXT,
     Label4     TEXT,
+    lblName    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFirstPram (
-    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, lblName, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -741,6 +742,7 @@ INSERT INTO frmFirstPram (
     'Purchase price:', -- Label2
     'Purchased where:', -- Label3
     'Description:', -- Label4
+    'Child Name:', -- lblName
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b My First Pram}\par
 \par Keep the first pram: when and where it was bought, the price, a description and a picture.
