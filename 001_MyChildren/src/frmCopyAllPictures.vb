@@ -157,17 +157,19 @@ Friend Class frmCopyAllPictures
                 ' Picture2. An unreadable file throws from that handler into this method's Catch.
                 List1.SelectedIndex = iPic
                 ' One temporary file per list position, e.g. Pictures_2.jpg in m_Path for the
-                ' third entry. A later batch overwrites the same names.
-                strTempFull = m_Path & "\" & "Pictures" & "_" & iPic & ".jpg"
+                ' third entry. A later batch overwrites the same names. Path.Combine, because
+                ' Image.Save below writes through the native picture library, which would take a
+                ' backslash on Linux as part of the file name.
+                strTempFull = IO.Path.Combine(m_Path, "Pictures" & "_" & iPic & ".jpg")
                 Dim blnPos As Boolean = False
-                ' Walks back from the end until the character before the cut is a backslash. For
-                ' "C:\a\b.jpg" it stops at k = 5 with strName "b.jpg". strTempPath keeps the whole
-                ' path, not the folder.
+                ' Walks back from the end until the character before the cut is a backslash (or
+                ' the slash of a Linux path). For "C:\a\b.jpg" it stops at k = 5 with strName
+                ' "b.jpg". strTempPath keeps the whole path, not the folder.
                 For k As Integer = 1 To Len(List1.SelectedItem) - 1
                     strTemp = Strings.Left(List1.SelectedItem.ToString, Len(List1.SelectedItem) - k)
                     Debug.Print("strTemp = " & strTemp)
                     strFirst = Strings.Right(strTemp, 1)
-                    If strFirst = "\" Then
+                    If strFirst = "\" Or strFirst = "/" Then
                         strName = Strings.Right(List1.SelectedItem.ToString, k)
                         Debug.Print("StrName: " & strName)
                         strTempPath = List1.SelectedItem.ToString
@@ -183,16 +185,16 @@ Friend Class frmCopyAllPictures
                 Dim strTemp2 As String = ""
                 strTemp = Strings.Right(List1.SelectedItem.ToString, 6)
                 Debug.Print("strTemp_0 = " & strTemp)
-                ' Each pass cuts k more characters from the already shortened text. For "\b.jpg"
-                ' the passes give "\b.jp" and then "\b.", and Right of the full path by that
-                ' length, 3, yields "jpg" without the dot.
+                ' Each pass cuts one more character from the end. For "\b.jpg" the passes give
+                ' "\b.jp", "\b.j" and "\b.", and Right of the full path by the characters cut, 3,
+                ' yields "jpg" without the dot; "a.jpeg" gives "jpeg" after 4 passes.
                 For k As Integer = 1 To 6
-                    strTemp = Strings.Left(strTemp, Len(strTemp) - k)
+                    strTemp = Strings.Left(strTemp, Len(strTemp) - 1)
                     Debug.Print("strTemp = " & strTemp)
                     strTemp2 = Strings.Right(strTemp, 1)
                     Debug.Print("strTemp2 = " & strTemp2)
                     If strTemp2 = "." Then
-                        Dim lenTemp As Integer = Len(strTemp)
+                        Dim lenTemp As Integer = k
                         strType = Strings.Right(List1.SelectedItem.ToString, lenTemp)
                         Debug.Print("strType = " & strType)
                         blnPosType = True
@@ -358,7 +360,7 @@ Friend Class frmCopyAllPictures
                         Dim PictureDB As OleDbCommand
                         PictureDB = New OleDbCommand("Select * from BaptismPictures")
                         PictureDB.Connection = ConKidPic
-                        PictureDB.CommandText = "INSERT INTO BaptismPictures ([ChildNo],[ChildName],[PictureName],[PictureDate],[BabtismPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
+                        PictureDB.CommandText = "INSERT INTO BaptismPictures ([ChildNo],[ChildName],[PictureName],[BabtismPictureDate],[BabtismPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
                         PictureDB.Parameters.AddWithValue("@ChildNo", CLng(txtChildID.Text))
                         PictureDB.Parameters.AddWithValue("@ChildName", Trim(txtChildName.Text))
                         PictureDB.Parameters.AddWithValue("@PictureName", strName)
@@ -372,7 +374,7 @@ Friend Class frmCopyAllPictures
                         Dim PictureDB As OleDbCommand
                         PictureDB = New OleDbCommand("Select * from BaptismPictures")
                         PictureDB.Connection = ConKidPic
-                        PictureDB.CommandText = "INSERT INTO BaptismPictures ([ChildNo],[ChildName],[PictureName],[PictureDate],[BabtismPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
+                        PictureDB.CommandText = "INSERT INTO BaptismPictures ([ChildNo],[ChildName],[PictureName],[BabtismPictureDate],[BabtismPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
                         PictureDB.Parameters.AddWithValue("@ChildNo", CLng(txtChildID.Text))
                         PictureDB.Parameters.AddWithValue("@ChildName", Trim(txtChildName.Text))
                         PictureDB.Parameters.AddWithValue("@PictureName", strName)

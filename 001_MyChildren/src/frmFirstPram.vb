@@ -280,12 +280,10 @@ Public Class frmFirstPram
         Try
             If My.Computer.Clipboard.ContainsImage() Then
                 Picture1.Image = My.Computer.Clipboard.GetImage
-                ' Saved to a temporary JPEG first, so the stored bytes are a picture file.
-                Picture1.Image.Save(m_Path & "\TempPicture.jpeg", Imaging.ImageFormat.Jpeg)
-                Dim myPictureFileStream As New System.IO.FileStream(m_Path & "\TempPicture.jpeg", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
-                ReDim myPicture(myPictureFileStream.Length - 1)
-                myPictureFileStream.Read(myPicture, 0, myPictureFileStream.Length)
-                myPictureFileStream.Close()
+                ' Stored as JPEG bytes.
+                Dim myPictureStream As New System.IO.MemoryStream
+                Picture1.Image.Save(myPictureStream, Imaging.ImageFormat.Jpeg)
+                myPicture = myPictureStream.ToArray
                 Dim cmdUpdate As New OleDbCommand("Select * from FirstPram")
                 cmdUpdate.Connection = ConKids
                 cmdUpdate.CommandText = "UPDATE FirstPram SET [PramPicture] = ?,[PictureType] = ? WHERE [ChildNo] = ?"
@@ -309,10 +307,12 @@ Public Class frmFirstPram
                 MsgBox("No Picture found !")
                 Exit Sub
             End If
-            ' Opened with whatever program the system links to .jpg files.
-            Picture1.Image.Save(m_Path & "\TempPicture.jpg")
+            ' Opened with whatever program the system links to .jpg files. Path.Combine, because
+            ' Image.Save writes through the native picture library, which would take a backslash
+            ' on Linux as part of the file name.
+            Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpg"))
             Dim myProcess As New Process
-            myProcess.StartInfo.FileName = m_Path & "\TempPicture.jpg"
+            myProcess.StartInfo.FileName = IO.Path.Combine(m_Path, "TempPicture.jpg")
             myProcess.Start()
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)

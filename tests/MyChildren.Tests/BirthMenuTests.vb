@@ -230,4 +230,121 @@ Public Class BirthMenuTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstPram"))
     End Sub
+
+    ''' <summary>The picture window as the Birth menu opens it, showing Anna's albums.</summary>
+    Private Shared Function OpenPictures(ByVal main As frmMyChildren) As frmPictures
+        main.mnuBirthPic.PerformClick()
+        Ui.Pump()
+        Return Forms.frmPictures
+    End Function
+
+    <Fact>
+    Public Sub Pictures_CreateEditReopenDeletePerChild()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   Dim f As frmPictures = OpenPictures(main)
+                   Assert.Same(f.TabPage1, f.Tab1.SelectedTab)
+                   f.cmdNewBirth.PerformClick()
+                   f.txtBirthName.Text = "First bath"
+                   Raise(f.txtBirthDate, "OnMouseDown")
+                   f.dpBirthDate.Value = New Date(2020, 5, 6)
+                   Raise(f.dpBirthDate, "OnLostFocus")
+                   Assert.Equal({"First bath"}, f.List1.Items.Cast(Of String))
+                   f.txtBirthNote.Text = "Warm water"
+                   f.cboChild.SelectedIndex = 1
+                   Assert.Empty(f.List1.Items)
+                   Assert.Equal("", f.txtBirthNote.Text)
+                   f.Close()
+                   main.mnuChildPic.PerformClick()
+                   Ui.Pump()
+                   Assert.Same(Forms.frmPictures.TabPage3, Forms.frmPictures.Tab1.SelectedTab)
+               End Sub)
+        Assert.Equal("Warm water", Db.Scalar("MyChildrenPic", "SELECT PictureCaption FROM BirthPictures WHERE ChildNo = 1 AND ChildName = 'Anna'"))
+        Ui.Run(Sub()
+                   Dim f As frmPictures = OpenPictures(OpenMain())
+                   Assert.Equal("First bath", f.txtBirthName.Text)
+                   Assert.Equal(New Date(2020, 5, 6).ToShortDateString, f.txtBirthDate.Text)
+                   Assert.Equal("Warm water", f.txtBirthNote.Text)
+                   f.cmdDeleteBirth.PerformClick()
+                   Assert.Empty(f.List1.Items)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildrenPic", "SELECT COUNT(*) FROM BirthPictures"))
+    End Sub
+
+    <Fact>
+    Public Sub Pictures_FromFileCopyPasteShowAndDelete()
+        TwoChildren()
+        Db.Exec("MyChildrenPic", "INSERT INTO InfancyPictures (ChildNo, PictureName, PictureDate) VALUES (1, 'Crawling', '2021-01-02 00:00:00'), (1, 'Walking', '2021-06-02 00:00:00')")
+        Dim crawl As String = ImageFile("crawl.png")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuInfPic.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmPictures = Forms.frmPictures
+                   Assert.Same(f.TabPage2, f.Tab1.SelectedTab)
+                   Assert.Equal("Crawling", f.txtInfantName.Text)
+                   Pick(f.Cmd1, crawl)
+                   f.cmdInfantPicLoad.PerformClick()
+                   Assert.True(f.chkInfant.Checked)
+                   f.cmdInfantPicCopy.PerformClick()
+                   f.List2.SelectedIndex = 1
+                   Assert.Null(f.Picture2.Image)
+                   f.cmdInfantPicPaste.PerformClick()
+                   Assert.Equal(8, f.Picture2.Image.Width)
+                   File.Delete(Path.Combine(Db.AppDir, "TempPicture.jpeg"))
+                   f.cmdInfantPicShow.PerformClick()
+                   Assert.True(File.Exists(Path.Combine(Db.AppDir, "TempPicture.jpeg")))
+                   f.List2.SelectedIndex = 0
+                   f.cmdInfantPicDelete.PerformClick()
+                   f.Close()
+               End Sub)
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildrenPic", "SELECT InfancyPicture FROM InfancyPictures WHERE PictureName = 'Crawling'"))
+        Assert.Equal("jpeg", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM InfancyPictures WHERE PictureName = 'Walking'"))
+        Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM InfancyPictures WHERE PictureName = 'Walking'")))
+        Using b As New Drawing.Bitmap(New MemoryStream(CType(Db.Scalar("MyChildrenPic", "SELECT InfancyPicture FROM InfancyPictures WHERE PictureName = 'Walking'"), Byte())))
+            Assert.Equal(8, b.Width)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportPictures_SeveralFilesIntoTheAlbumOneOfThemJpeg()
+        TwoChildren()
+        Dim a As String = ImageFile("party.png"), b As String = ImageFile("cake.jpeg")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuChildPic.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmPictures = Forms.frmPictures
+                   f.cmdCopyChild.PerformClick()
+                   Ui.Pump()
+                   Dim import As frmCopyAllPictures = Forms.frmCopyAllPictures
+                   Pick(import.Cmd1, """" & a & """ """ & b & """")
+                   import.cmdSelectFile.PerformClick()
+                   import.cmdCopy.PerformClick()
+                   Assert.Equal({"cake.jpeg", "party.png"}, f.List3.Items.Cast(Of String).OrderBy(Function(n) n))
+               End Sub)
+        Assert.Equal("jpeg", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM ChildPictures WHERE PictureName = 'cake.jpeg' AND ChildNo = 1"))
+        Assert.Equal("png", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM ChildPictures WHERE PictureName = 'party.png' AND ChildName = 'Anna'"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportPictures_BaptismRowsCarryTheDateFrmBaptismReads()
+        TwoChildren()
+        Dim a As String = ImageFile("church.png")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBapPic.PerformClick()
+                   Ui.Pump()
+                   Forms.frmBaptism.cmdLoadAll.PerformClick()
+                   Ui.Pump()
+                   Dim import As frmCopyAllPictures = Forms.frmCopyAllPictures
+                   import.List1.Items.Add(a)
+                   import.Check1.Checked = False
+                   import.txtDate.Text = New Date(2020, 8, 9).ToShortDateString
+                   import.cmdCopy.PerformClick()
+               End Sub)
+        Assert.Equal(a, Db.Scalar("MyChildrenPic", "SELECT PicturePath FROM BaptismPictures WHERE PictureName = 'church.png'"))
+        Assert.Equal("2020-08-09", Db.Scalar("MyChildrenPic", "SELECT substr(BabtismPictureDate, 1, 10) FROM BaptismPictures"))
+    End Sub
 End Class

@@ -46,7 +46,7 @@ CREATE TABLE ChildPictures (
 );
 
 -- frmBaptism's picture album (its spellings: BabtismPictureDate, BabtismPictureNote,
--- BabtismPicture). frmCopyAllPictures inserts the date as PictureDate.
+-- BabtismPicture).
 CREATE TABLE BaptismPictures (
     RecordID           INTEGER PRIMARY KEY AUTOINCREMENT,
     ChildNo            INTEGER,
