@@ -704,10 +704,11 @@ Partial Class frmBirth
                 picHospital.Image = My.Computer.Clipboard.GetImage()
                 ' A clipboard image has no file behind it. It is written as JPEG to
                 ' TempPicture.jpeg in m_Path so its bytes can be read back, which overwrites any
-                ' earlier temp picture.
-                picHospital.Image.Save(m_Path & "\TempPicture.jpeg", Imaging.ImageFormat.Jpeg)
+                ' earlier temp picture. Path.Combine, because Image.Save writes through the native
+                ' picture library, which would take a backslash on Linux as part of the file name.
+                picHospital.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), Imaging.ImageFormat.Jpeg)
 
-                Dim fsInRead As New System.IO.FileStream(m_Path & "\TempPicture.jpeg", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+                Dim fsInRead As New System.IO.FileStream(IO.Path.Combine(m_Path, "TempPicture.jpeg"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim srRead As New System.IO.StreamReader(fsInRead)
 
                 Dim bytes As Byte()

@@ -571,6 +571,8 @@ Public Class frmHospital
     ''' <summary>
     ''' The clipboard image is saved as TempPicture.jpeg in m_Path and read back for its bytes, so
     ''' the stored picture is always JPEG. The clipboard is cleared afterwards in both branches.
+    ''' Path.Combine, because Image.Save writes through the native picture library, which would
+    ''' take a backslash on Linux as part of the file name.
     ''' </summary>
     Private Sub cmdPastePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPastePic.Click
 
@@ -581,10 +583,10 @@ Public Class frmHospital
                 Dim fs As FileStream
 
                 Picture1.Image = My.Computer.Clipboard.GetImage()
-                Picture1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
 
                 'File to byte
-                fs = New System.IO.FileStream(m_Path & "\TempPicture.jpeg", System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
+                fs = New System.IO.FileStream(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
                 Dim pic As New System.IO.StreamReader(fs)
                 ' Same sizing as in cmdNewPic: Length - 1 as the upper bound gives Length bytes.
                 ReDim bytePicture(CInt(fs.Length - 1))

@@ -460,8 +460,10 @@ Public Class frmWhenIWasBorn
             If My.Computer.Clipboard.ContainsImage() Then
                 Picture1.Image = My.Computer.Clipboard.GetImage
                 'To make sure only images of the same type are kept we save the image to an temporary file
-                Picture1.Image.Save(m_Path & "\TempPicture.jpeg", Imaging.ImageFormat.Jpeg)
-                Dim myPictureFileStream As New System.IO.FileStream(m_Path & "\TempPicture.jpeg", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
+                ' (Path.Combine: Image.Save writes through the native picture library, which would
+                ' take a backslash on Linux as part of the file name)
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), Imaging.ImageFormat.Jpeg)
+                Dim myPictureFileStream As New System.IO.FileStream(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
                 Dim myPictureStreamreader As New System.IO.StreamReader(myPictureFileStream)
                 ReDim myPicture(myPictureFileStream.Length - 1)
                 myPictureFileStream.Read(myPicture, 0, myPictureFileStream.Length)

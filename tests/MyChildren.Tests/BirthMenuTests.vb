@@ -347,4 +347,22 @@ Public Class BirthMenuTests
         Assert.Equal(a, Db.Scalar("MyChildrenPic", "SELECT PicturePath FROM BaptismPictures WHERE PictureName = 'church.png'"))
         Assert.Equal("2020-08-09", Db.Scalar("MyChildrenPic", "SELECT substr(BabtismPictureDate, 1, 10) FROM BaptismPictures"))
     End Sub
+
+    <Fact>
+    Public Sub Birth_PastesTheCopiedHospitalPictureIntoTheOtherChild()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, Girl, BabyWeight, BabyLength, HospitalPicture) VALUES (1, 0, 3.5, 50, ?), (2, 1, 3.1, 48, NULL)", File.ReadAllBytes(ImageFile("ward.png")))
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthThe.PerformClick()
+                   Dim f As frmBirth = Child(Of frmBirth)(main)
+                   f.Tab1.SelectedTab = f.TabPage2
+                   f.cmdCopyPic.PerformClick()
+                   f.cboChild.SelectedIndex = 1
+                   f.cmdPastePic.PerformClick()
+               End Sub)
+        Using b As New Drawing.Bitmap(New MemoryStream(CType(Db.Scalar("MyChildren", "SELECT HospitalPicture FROM Birth WHERE ChildNo = 2"), Byte())))
+            Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg, b.RawFormat)
+        End Using
+    End Sub
 End Class
