@@ -37,6 +37,8 @@ Partial Class frmCopyAllVideo
     Me.Frame2 = New System.Windows.Forms.GroupBox
     Me.txtDate = New System.Windows.Forms.TextBox
     Me.dpDate = New System.Windows.Forms.DateTimePicker
+    Me.txtChildName = New System.Windows.Forms.TextBox
+    Me.Cmd1 = New System.Windows.Forms.OpenFileDialog
     Me.Frame2.SuspendLayout()
     Me.SuspendLayout()
     '
@@ -166,6 +168,18 @@ Partial Class frmCopyAllVideo
     Me.dpDate.TabIndex = 0
     Me.dpDate.Visible = False
     '
+    'txtChildName
+    '
+    Me.txtChildName.Location = New System.Drawing.Point(72, 440)
+    Me.txtChildName.Name = "txtChildName"
+    Me.txtChildName.Size = New System.Drawing.Size(100, 20)
+    Me.txtChildName.TabIndex = 27
+    Me.txtChildName.Visible = False
+    '
+    'Cmd1
+    '
+    Me.Cmd1.FileName = "OpenFileDialog1"
+    '
     'frmCopyAllVideo
     '
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -177,6 +191,7 @@ Partial Class frmCopyAllVideo
     Me.Controls.Add(Me.cmdSelectFile)
     Me.Controls.Add(Me.Frame2)
     Me.Controls.Add(Me.txtChildID)
+    Me.Controls.Add(Me.txtChildName)
     Me.Controls.Add(Me.ChkBaptismVideo)
     Me.Controls.Add(Me.chkChildVideo)
     Me.Controls.Add(Me.chkInfancyVideo)
@@ -210,5 +225,7 @@ Partial Class frmCopyAllVideo
   Friend WithEvents Frame2 As System.Windows.Forms.GroupBox
   Friend WithEvents txtDate As System.Windows.Forms.TextBox
   Friend WithEvents dpDate As System.Windows.Forms.DateTimePicker
+  Friend WithEvents txtChildName As System.Windows.Forms.TextBox
+  Friend WithEvents Cmd1 As System.Windows.Forms.OpenFileDialog
 #End Region
 End Class

@@ -1,8 +1,9 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' Dialog that reads the chosen child video tables, with captions from the language table and
-''' colours from FormSetUp.
+''' Batch import of video files into one section of one child (VideoBirth, VideoBaptism, VideoBaby
+''' or VideoChild), with captions from the language table and colours from FormSetUp. frmVideo sets
+''' the hidden child boxes and the section check box before it shows this form.
 ''' </summary>
 Friend Class frmCopyAllVideo
 	Inherits System.Windows.Forms.Form
@@ -78,6 +79,9 @@ Friend Class frmCopyAllVideo
 			Call ReadText()
       Call ShowColors()
 
+      ' Today's date is the default, and cmdCopyAll parses it back with CDate.
+      txtDate.Text = Now.ToShortDateString
+
 
     Catch
       MsgBox(Err.Description)
@@ -89,41 +93,72 @@ Friend Class frmCopyAllVideo
 
   Private Sub cmdCopyAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyAll.Click
 
+    Dim strTable As String = ""
+
     Try
 
       ' Only the first checked box counts, in the order birth, baptism, infancy, child. The form
       ' closes afterwards even when none is checked.
       If chkBirthVideo.Checked Then
-        strSql = "SELECT * FROM VideoBirth"
-        Dim daVideoBirth As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(strSql, ConKids)
-        Dim dsBirth As DataSet = New DataSet
-
-        daVideoBirth.Fill(dsBirth, "VideoBirth")
+        strTable = "VideoBirth"
       ElseIf ChkBaptismVideo.Checked Then
-        strSql = "SELECT * FROM VideoBaptism"
-        Dim daVideoBaptism As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(strSql, ConKids)
-        Dim dsBaptism As DataSet = New DataSet
-
-        daVideoBaptism.Fill(dsBaptism, "VideoBaptism")
+        strTable = "VideoBaptism"
       ElseIf chkInfancyVideo.Checked Then
-        strSql = "SELECT * FROM VideoBaby"
-        Dim daVideoBaby As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(strSql, ConKids)
-        Dim dsBaby As DataSet = New DataSet
-
-        daVideoBaby.Fill(dsBaby, "VideoBaby")
+        strTable = "VideoBaby"
       ElseIf chkChildVideo.Checked Then
-        strSql = "SELECT * FROM VideoChild"
-        Dim daVideoChild As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(strSql, ConKids)
-        Dim dsChild As DataSet = New DataSet
+        strTable = "VideoChild"
+      End If
 
-        daVideoChild.Fill(dsChild, "VideoChild")
+      ' One row per listed file. The video stays on disk; the row keeps its file name, the date
+      ' chosen and its path.
+      If strTable <> "" Then
+        For iVideo As Integer = 0 To List1.Items.Count - 1
+          Dim VideoDB As New OleDb.OleDbCommand("Select * from " & strTable)
+          VideoDB.Connection = ConKids
+          VideoDB.CommandText = "INSERT INTO " & strTable & " ([ChildNo],[ChildName],[VideoName],[VideoDate],[VideoPath]) VALUES (?,?,?,?,?)"
+          VideoDB.Parameters.AddWithValue("@ChildNo", CLng(txtChildID.Text))
+          VideoDB.Parameters.AddWithValue("@ChildName", Trim(txtChildName.Text))
+          VideoDB.Parameters.AddWithValue("@VideoName", IO.Path.GetFileName(List1.Items(iVideo).ToString))
+          VideoDB.Parameters.AddWithValue("@VideoDate", CDate(txtDate.Text).ToShortDateString)
+          VideoDB.Parameters.AddWithValue("@VideoPath", List1.Items(iVideo).ToString)
+          VideoDB.ExecuteNonQuery()
+        Next
+        frmVideo.ShowVideos()
       End If
 
       Me.Close()
     Catch ex As Exception
+      MsgBox(ex.Message)
       Debug.Print(ex.Message & System.Environment.NewLine & ex.StackTrace)
     End Try
 
+  End Sub
+
+  Private Sub cmdSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectFile.Click
+
+    Try
+      With Cmd1
+        .Multiselect = True
+        If .ShowDialog() = DialogResult.OK Then
+          ' Files are appended to the list rather than replacing it.
+          For Each sFileName As String In .FileNames
+            List1.Items.Add(sFileName)
+          Next
+        End If
+      End With
+    Catch ex As Exception
+      Debug.Print(ex.Message & System.Environment.NewLine & ex.StackTrace)
+    End Try
+
+  End Sub
+
+  Private Sub cmdDeletePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeletePic.Click
+    With List1
+      ' SelectedIndex is -1 when nothing is selected, and the button then does nothing.
+      If .SelectedIndex >= 0 Then
+        .Items.RemoveAt(.SelectedIndex)
+      End If
+    End With
   End Sub
 
   ''' <summary>

@@ -365,4 +365,36 @@ Public Class BirthMenuTests
             Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg, b.RawFormat)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Video_ImportedFilesAreListedInTheirSectionAndDeleted()
+        TwoChildren()
+        Dim a As String = Path.Combine(Path.GetTempPath(), "christening.mp4"), b As String = Path.Combine(Path.GetTempPath(), "cake.mp4")
+        File.WriteAllText(a, "")
+        File.WriteAllText(b, "")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBapVideo.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmVideo = Forms.frmVideo
+                   Assert.Same(f.TabPage2, f.Tab1.SelectedTab)
+                   f.cmdImport.PerformClick()
+                   Ui.Pump()
+                   Dim import As frmCopyAllVideo = Forms.frmCopyAllVideo
+                   Pick(import.Cmd1, """" & a & """ """ & b & """")
+                   import.cmdSelectFile.PerformClick()
+                   import.List1.SelectedItem = b
+                   import.cmdDeletePic.PerformClick()
+                   import.txtDate.Text = New Date(2020, 9, 1).ToShortDateString
+                   import.cmdCopyAll.PerformClick()
+                   Assert.Equal({New Date(2020, 9, 1).ToShortDateString & "  christening.mp4"}, f.List2.Items.Cast(Of String))
+                   Assert.Empty(f.List1.Items)
+                   f.cmdPlay.PerformClick()
+                   Assert.Contains("No Video found !", Ui.Answered)
+                   f.List2.SelectedIndex = 0
+                   f.cmdDelete.PerformClick()
+                   Assert.Empty(f.List2.Items)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM VideoBaptism"))
+    End Sub
 End Class

@@ -2071,10 +2071,15 @@ CREATE TABLE frmVideo (
     TabPage2   TEXT,
     TabPage3   TEXT,
     TabPage4   TEXT,
+    Label1     TEXT,
+    cmdPlay    TEXT,
+    cmdDelete  TEXT,
+    cmdImport  TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmVideo (
-    RecordID, MyLanguage, Form, TabPage1, TabPage2, TabPage3, TabPage4, MyHelp
+    RecordID, MyLanguage, Form, TabPage1, TabPage2, TabPage3, TabPage4, Label1, cmdPlay,
+    cmdDelete, cmdImport, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -2083,6 +2088,10 @@ INSERT INTO frmVideo (
     'Baptism', -- TabPage2
     'Infant (0-1 year)', -- TabPage3
     'Childhood', -- TabPage4
+    'Child Name:', -- Label1
+    'Play', -- cmdPlay
+    'Delete', -- cmdDelete
+    'Import Video From Disk', -- cmdImport
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Video}\par
 \par Keep the video clips of the birth, the baptism, the first year and the childhood years.
