@@ -128,10 +128,14 @@ Public Class BirthMenuTests
                    f.txtWoke.Text = ""
                    f.cboChild.SelectedIndex = 1
                    Assert.Null(f.Picture1.Image)
+                   f.cmdNewHospital.PerformClick()
+                   Assert.Equal("No notes written", f.txtHospitalNotes.Text)
+                   f.cmdDeleteHospital.PerformClick()
                    f.Close()
                End Sub)
         Assert.Equal("Slept badly", Db.Scalar("MyChildren", "SELECT DiaryNotes FROM Hospital WHERE ChildNo = 1"))
         Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT WokeNoOfTimes FROM Hospital WHERE ChildNo = 1"))
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Hospital WHERE ChildNo = 2"))
     End Sub
 
     <Fact>
