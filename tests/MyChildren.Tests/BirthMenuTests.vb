@@ -300,6 +300,7 @@ Public Class BirthMenuTests
                    f.cmdInfantPicShow.PerformClick()
                    Assert.True(File.Exists(Path.Combine(Db.AppDir, "TempPicture.jpeg")))
                    f.List2.SelectedIndex = 0
+                   Assert.NotNull(f.Picture2.Image)
                    f.cmdInfantPicDelete.PerformClick()
                    f.Close()
                End Sub)
