@@ -733,10 +733,11 @@ CREATE TABLE frmFirstPram (
     Label2     TEXT,
     Label3     TEXT,
     Label4     TEXT,
+    lblName    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmFirstPram (
-    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, lblName, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -745,6 +746,7 @@ INSERT INTO frmFirstPram (
     'Purchase price:', -- Label2
     'Purchased where:', -- Label3
     'Description:', -- Label4
+    'Child Name:', -- lblName
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b My First Pram}\par
 \par Keep the first pram: when and where it was bought, the price, a description and a picture.
@@ -2108,10 +2110,15 @@ CREATE TABLE frmVideo (
     TabPage2   TEXT,
     TabPage3   TEXT,
     TabPage4   TEXT,
+    Label1     TEXT,
+    cmdPlay    TEXT,
+    cmdDelete  TEXT,
+    cmdImport  TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmVideo (
-    RecordID, MyLanguage, Form, TabPage1, TabPage2, TabPage3, TabPage4, MyHelp
+    RecordID, MyLanguage, Form, TabPage1, TabPage2, TabPage3, TabPage4, Label1, cmdPlay,
+    cmdDelete, cmdImport, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -2120,6 +2127,10 @@ INSERT INTO frmVideo (
     'Baptism', -- TabPage2
     'Infant (0-1 year)', -- TabPage3
     'Childhood', -- TabPage4
+    'Child Name:', -- Label1
+    'Play', -- cmdPlay
+    'Delete', -- cmdDelete
+    'Import Video From Disk', -- cmdImport
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Video}\par
 \par Keep the video clips of the birth, the baptism, the first year and the childhood years.
