@@ -135,8 +135,8 @@ CREATE TABLE Country (
     SpellName           TEXT
 );
 
--- Star signs per language. HoroscopeFromDate/HoroscopeToDate are text "dd.mm" (frmTerm appends
--- "." & year). frmZodiac's Language/FromDate/ToDate are these columns.
+-- Star signs per language (frmHoroscope). HoroscopeFromDate/HoroscopeToDate are text "dd.mm"
+-- (frmTerm appends "." & year; frmZodiac reads day and month from them).
 CREATE TABLE Horoscope (
     LineCounter       INTEGER PRIMARY KEY AUTOINCREMENT,
     HoroscopeLanguage TEXT,
@@ -170,6 +170,14 @@ CREATE TABLE DimVolume (
     LineCounter    INTEGER PRIMARY KEY AUTOINCREMENT,
     VolumeDim      TEXT,
     VolumeLanguage TEXT
+);
+
+-- Named web addresses with a note (frmInternet).
+CREATE TABLE Internet (
+    LineCounter     INTEGER PRIMARY KEY AUTOINCREMENT,
+    InternetName    TEXT,
+    InternetAddress TEXT,
+    InternetNote    TEXT
 );
 
 -- Alarms shown by MasterKid.CheckAlarm (frmNotice).

@@ -12,14 +12,20 @@ CREATE TABLE frmAbout (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    Label2     TEXT,
+    cmdOK      TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmAbout (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, cmdOK, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'About MyChildren', -- Form
+    'Version:', -- Label1
+    'Made by:', -- Label2
+    '&OK', -- cmdOK
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b About MyChildren}\par
 \par Shows the version of the program and how to reach its maker.
@@ -240,23 +246,63 @@ INSERT INTO frmBirth (
 );
 
 CREATE TABLE frmBirthDates (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    Label4     TEXT,
-    Label10    TEXT,
-    Label11    TEXT,
-    MyHelp     TEXT
+    RecordID         INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage       TEXT,
+    Form             TEXT,
+    Label1           TEXT,
+    Label2           TEXT,
+    Label3           TEXT,
+    Label4           TEXT,
+    Label5           TEXT,
+    Label6           TEXT,
+    Label10          TEXT,
+    Label11          TEXT,
+    TabPage1         TEXT,
+    TabPage2         TEXT,
+    chkInDatabase    TEXT,
+    cmdNew           TEXT,
+    cmdDelete        TEXT,
+    cmdHelp          TEXT,
+    cmdNewPicture    TEXT,
+    cmdDeletePicture TEXT,
+    cmdLoadPic       TEXT,
+    cmdDeletePic     TEXT,
+    cmdCopyPic       TEXT,
+    cmdPastePic      TEXT,
+    cmdShowPic       TEXT,
+    cmdLoadAll       TEXT,
+    MyHelp           TEXT
 );
 INSERT INTO frmBirthDates (
-    RecordID, MyLanguage, Form, Label4, Label10, Label11, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label5, Label6, Label10, Label11,
+    TabPage1, TabPage2, chkInDatabase, cmdNew, cmdDelete, cmdHelp, cmdNewPicture, cmdDeletePicture,
+    cmdLoadPic, cmdDeletePic, cmdCopyPic, cmdPastePic, cmdShowPic, cmdLoadAll, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Birthdays', -- Form
+    'Birthdays:', -- Label1
+    'Child Name:', -- Label2
+    'Picture name:', -- Label3
     'Date', -- Label4
+    'Caption:', -- Label5
+    'Picture path:', -- Label6
     'Notes', -- Label10
     'Guests', -- Label11
+    'Birthdays', -- TabPage1
+    'Pictures', -- TabPage2
+    'Picture kept in the database', -- chkInDatabase
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
+    'New picture', -- cmdNewPicture
+    'Delete picture', -- cmdDeletePicture
+    'From file', -- cmdLoadPic
+    'Remove', -- cmdDeletePic
+    'Copy', -- cmdCopyPic
+    'Paste', -- cmdPastePic
+    'Show', -- cmdShowPic
+    'Import pictures', -- cmdLoadAll
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Birthdays}\par
 \par Keep the birthday parties with guests, notes and pictures.
@@ -514,14 +560,35 @@ CREATE TABLE frmDimensions (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    Label2     TEXT,
+    GroupBox1  TEXT,
+    optTime    TEXT,
+    optLength  TEXT,
+    optWeight  TEXT,
+    optVolume  TEXT,
+    cmdNew     TEXT,
+    cmdDelete  TEXT,
+    cmdHelp    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmDimensions (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, GroupBox1, optTime, optLength, optWeight, optVolume,
+    cmdNew, cmdDelete, cmdHelp, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Dimensions', -- Form
+    'Language:', -- Label1
+    'Unit:', -- Label2
+    'Units for', -- GroupBox1
+    'Time', -- optTime
+    'Length', -- optLength
+    'Weight', -- optWeight
+    'Volume', -- optVolume
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Dimensions}\par
 \par Keep the units for time, length, weight and volume offered in the lists, per language.
@@ -965,20 +1032,51 @@ INSERT INTO frmHelp (
 );
 
 CREATE TABLE frmHoroscope (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    MyHelp     TEXT
+    RecordID     INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage   TEXT,
+    Form         TEXT,
+    Label1       TEXT,
+    Label2       TEXT,
+    Label3       TEXT,
+    Label4       TEXT,
+    Label5       TEXT,
+    GroupBox2    TEXT,
+    GroupBox3    TEXT,
+    cmdNewPic    TEXT,
+    cmdDeletePic TEXT,
+    cmdCopyPic   TEXT,
+    cmdPastePic  TEXT,
+    cmdZodiac    TEXT,
+    cmdNew       TEXT,
+    cmdDelete    TEXT,
+    cmdHelp      TEXT,
+    MyHelp       TEXT
 );
 INSERT INTO frmHoroscope (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label5, GroupBox2, GroupBox3,
+    cmdNewPic, cmdDeletePic, cmdCopyPic, cmdPastePic, cmdZodiac, cmdNew, cmdDelete, cmdHelp, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Horoscope', -- Form
+    'Language:', -- Label1
+    'Star sign:', -- Label2
+    'From (dd.mm):', -- Label3
+    'To (dd.mm):', -- Label4
+    'Description:', -- Label5
+    'Picture:', -- GroupBox2
+    'Star sign for a day', -- GroupBox3
+    'From file', -- cmdNewPic
+    'Delete', -- cmdDeletePic
+    'Copy', -- cmdCopyPic
+    'Paste', -- cmdPastePic
+    'Show sign', -- cmdZodiac
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Horoscope}\par
-\par Keep the star signs with their dates, short text, description and picture, per language.
+\par Keep the star signs with their dates, short text, description and picture, per language. Show sign gives the sign of the chosen day.
 }' -- MyHelp
 );
 
@@ -1085,35 +1183,64 @@ CREATE TABLE frmInternet (
     RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
     MyLanguage TEXT,
     Form       TEXT,
+    Label1     TEXT,
+    Label2     TEXT,
+    Label3     TEXT,
+    Label4     TEXT,
+    cmdOpen    TEXT,
+    cmdNew     TEXT,
+    cmdDelete  TEXT,
+    cmdHelp    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmInternet (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, cmdOpen, cmdNew, cmdDelete, cmdHelp,
+    MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Internet Addresses', -- Form
+    'Internet addresses:', -- Label1
+    'Name:', -- Label2
+    'Address:', -- Label3
+    'Note:', -- Label4
+    '&Open', -- cmdOpen
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Internet Addresses}\par
-\par Keep useful internet addresses.
+\par Keep useful internet addresses with a note. Open shows the address in your browser.
 }' -- MyHelp
 );
 
 CREATE TABLE frmKids (
-    RecordID   INTEGER PRIMARY KEY AUTOINCREMENT,
-    MyLanguage TEXT,
-    Form       TEXT,
-    MyHelp     TEXT
+    RecordID     INTEGER PRIMARY KEY AUTOINCREMENT,
+    MyLanguage   TEXT,
+    Form         TEXT,
+    Label1       TEXT,
+    Label2       TEXT,
+    chkPreferred TEXT,
+    cmdNew       TEXT,
+    cmdDelete    TEXT,
+    cmdHelp      TEXT,
+    MyHelp       TEXT
 );
 INSERT INTO frmKids (
-    RecordID, MyLanguage, Form, MyHelp
+    RecordID, MyLanguage, Form, Label1, Label2, chkPreferred, cmdNew, cmdDelete, cmdHelp, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
     'Children', -- Form
+    'Children:', -- Label1
+    'Calling name:', -- Label2
+    'Preferred child, chosen first in every window', -- chkPreferred
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Children}\par
-\par Add, change or delete your children. Every other window works on the child chosen at its top.
+\par Add, change or delete your children. Every other window works on the child chosen at its top, starting with the preferred child.
 }' -- MyHelp
 );
 
@@ -1133,11 +1260,15 @@ CREATE TABLE frmMidWife (
     Label10    TEXT,
     Label11    TEXT,
     Label12    TEXT,
+    Label13    TEXT,
+    cmdNew     TEXT,
+    cmdDelete  TEXT,
+    cmdHelp    TEXT,
     MyHelp     TEXT
 );
 INSERT INTO frmMidWife (
     RecordID, MyLanguage, Form, Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8,
-    Label9, Label10, Label11, Label12, MyHelp
+    Label9, Label10, Label11, Label12, Label13, cmdNew, cmdDelete, cmdHelp, MyHelp
 ) VALUES (
     1, -- RecordID
     'English', -- MyLanguage
@@ -1154,6 +1285,10 @@ INSERT INTO frmMidWife (
     'Fax:', -- Label10
     'E-mail:', -- Label11
     'Notes:', -- Label12
+    'Midwives and doctors:', -- Label13
+    '&New', -- cmdNew
+    '&Delete', -- cmdDelete
+    '&Help', -- cmdHelp
     '{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Microsoft Sans Serif;}}
 \f0\fs20 {\b Midwife}\par
 \par Keep the midwives and doctors with address, phone, e-mail and notes.
