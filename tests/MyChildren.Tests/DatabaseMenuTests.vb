@@ -47,4 +47,114 @@ Public Class DatabaseMenuTests
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Children"))
     End Sub
+
+    <Fact>
+    Public Sub Midwife_CreateEditReopenAndDelete()
+        Db.Fresh()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuMidwife.PerformClick()
+                   Dim mw As frmMidWife = Child(Of frmMidWife)(main)
+                   mw.cmdNew.PerformClick()
+                   mw.txtFirstName.Text = "Anna"
+                   Raise(mw.txtFirstName, "LostFocus")
+                   mw.txtLastName.Text = "Berg"
+                   mw.txtTown.Text = "Bergen"
+                   mw.txtMidwifeEmail.Text = "anna@example.org"
+                   mw.Close()
+                   main.mnuMidwife.PerformClick()
+                   mw = Child(Of frmMidWife)(main)
+                   Assert.Equal("Anna Berg", mw.List1.SelectedItem)
+                   Assert.Equal("Bergen", mw.txtTown.Text)
+                   Assert.Equal("anna@example.org", mw.txtMidwifeEmail.Text)
+                   mw.cmdDelete.PerformClick()
+                   Assert.Empty(mw.List1.Items)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Midwife"))
+    End Sub
+
+    <Fact>
+    Public Sub Midwife_NewEntryDoesNotOverwriteTheShownOne()
+        Db.Fresh()
+        Db.Exec("MyChildren", "INSERT INTO Midwife (FirstName, LastName, Town) VALUES ('Berit', 'Dahl', 'Oslo')")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuMidwife.PerformClick()
+                   Dim mw As frmMidWife = Child(Of frmMidWife)(main)
+                   Assert.Equal("Oslo", mw.txtTown.Text)
+                   mw.cmdNew.PerformClick()
+                   mw.txtFirstName.Text = "Cecilie"
+                   mw.txtTown.Text = "Tromso"
+                   Raise(mw.txtFirstName, "LostFocus")
+                   mw.Close()
+               End Sub)
+        Assert.Equal("Oslo", Db.Scalar("MyChildren", "SELECT Town FROM Midwife WHERE FirstName = 'Berit'"))
+        Assert.Equal(2L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Midwife"))
+    End Sub
+
+    <Fact>
+    Public Sub Internet_CreateEditReopenAndDelete()
+        Db.Fresh()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.ToolStripMenuItem7.PerformClick()
+                   Dim net As frmInternet = Child(Of frmInternet)(main)
+                   net.cmdNew.PerformClick()
+                   net.Text1.Text = "Health office"
+                   Raise(net.Text1, "LostFocus")
+                   net.Text2.Text = "http://127.0.0.1:21099/health"
+                   net.txtNote.Text = "Vaccination plan"
+                   net.Close()
+                   main.ToolStripMenuItem7.PerformClick()
+                   net = Child(Of frmInternet)(main)
+                   Assert.Equal("Health office", net.List1.SelectedItem)
+                   Assert.Equal("http://127.0.0.1:21099/health", net.Text2.Text)
+                   Assert.Equal("Vaccination plan", net.txtNote.Text)
+                   net.cmdDelete.PerformClick()
+                   Assert.Empty(net.List1.Items)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Internet"))
+    End Sub
+
+    <Fact>
+    Public Sub Dimensions_AUnitAddedIsOfferedByTheBirthForm()
+        Db.Fresh()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.ToolStripMenuItem8.PerformClick()
+                   Ui.Pump()
+                   Dim dims As frmDimensions = Global.MyChildren.My.MyProject.Forms.frmDimensions
+                   Assert.Equal({"Hours", "Minutes"}, dims.List1.Items.Cast(Of String).ToArray)
+                   dims.optLength.Checked = True
+                   dims.cmdNew.PerformClick()
+                   dims.Text1.Text = "mm"
+                   Raise(dims.Text1, "LostFocus")
+                   Assert.Equal({"cm", "inch", "mm"}, dims.List1.Items.Cast(Of String).ToArray)
+                   dims.Close()
+                   main.mnuBirthThe.PerformClick()
+                   Dim birth As frmBirth = Child(Of frmBirth)(main)
+                   Assert.Contains("mm", birth.cboHeightDim.Items.Cast(Of String))
+               End Sub)
+        Assert.Equal("English", Db.Scalar("MyChildren", "SELECT LengthLanguage FROM DimLength WHERE LengthDim = 'mm'"))
+    End Sub
+
+    <Fact>
+    Public Sub Dimensions_ChangeAndDeleteStayInTheirOwnTable()
+        Db.Fresh()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.ToolStripMenuItem8.PerformClick()
+                   Ui.Pump()
+                   Dim dims As frmDimensions = Global.MyChildren.My.MyProject.Forms.frmDimensions
+                   dims.optWeight.Checked = True
+                   dims.List1.SelectedIndex = dims.List1.Items.IndexOf("lb")
+                   dims.Text1.Text = "pound"
+                   dims.optVolume.Checked = True
+                   dims.List1.SelectedIndex = dims.List1.Items.IndexOf("gallon")
+                   dims.cmdDelete.PerformClick()
+                   Assert.Equal({"litre"}, dims.List1.Items.Cast(Of String).ToArray)
+               End Sub)
+        Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM DimWeight WHERE WeightDim = 'pound'"))
+        Assert.Equal(3L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM DimWeight"))
+    End Sub
 End Class
