@@ -10,10 +10,10 @@ Friend Class frmZodiac
 	
 	''' <summary>
 	''' Shows the sign for the given day and month, or closes the form when no row matches.
-	''' dsHoroscope must already hold a Horoscope table; otherwise the error is only printed.
 	''' </summary>
 	Public Sub CalculateDate(ByRef iDay As Short, ByRef iMonth As Short)
 		Try
+			SelectHoroscope()
 			Dim strData As String
 			Dim fMonth As Short
 			Dim fDay As Short
@@ -25,18 +25,18 @@ Friend Class frmZodiac
 				Dim dr As DataRow = dsHoroscope.Tables("Horoscope").Rows(i)
 				
 				' Only rows in the current language take part.
-				If dr("Language").ToString = m_FileExt Then
+				If dr("HoroscopeLanguage").ToString = m_FileExt Then
 					
-					' Dates are stored day first and month last, so "2103" gives day 21, month 3.
+					' Dates are stored day first and month last, so "21.03" gives day 21, month 3.
 					' Non-numeric text makes CShort throw and ends the search.
-					strData = VB.Right(dr("FromDate").ToString, 2)
+					strData = VB.Right(dr("HoroscopeFromDate").ToString, 2)
 					fMonth = CShort(strData)
-					strData = VB.Right(dr("ToDate").ToString, 2)
+					strData = VB.Right(dr("HoroscopeToDate").ToString, 2)
 					tMonth = CShort(strData)
 					
-					strData = VB.Left(dr("FromDate").ToString, 2)
+					strData = VB.Left(dr("HoroscopeFromDate").ToString, 2)
 					fDay = CShort(strData)
-					strData = VB.Left(dr("ToDate").ToString, 2)
+					strData = VB.Left(dr("HoroscopeToDate").ToString, 2)
 					tDay = CShort(strData)
 					
 					' A sign covers the tail of its from-month and the head of its to-month. With
@@ -65,6 +65,17 @@ Friend Class frmZodiac
 			Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
 			
 		End Try
+	End Sub
+	
+	''' <summary>
+	''' Reads the Horoscope table as frmTerm does: the rows of the current language.
+	''' </summary>
+	Private Sub SelectHoroscope()
+		strSql = "SELECT * FROM Horoscope WHERE CStr(HoroscopeLanguage) = ? ORDER BY HoroscopeFromDate"
+		Dim da As New OleDb.OleDbDataAdapter(strSql, ConKids)
+		da.SelectCommand.Parameters.AddWithValue("@HoroscopeLanguage", m_FileExt & "")
+		dsHoroscope = New DataSet
+		da.Fill(dsHoroscope, "Horoscope")
 	End Sub
 	
 	Private Sub ShowText()

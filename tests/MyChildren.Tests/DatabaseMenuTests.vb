@@ -157,4 +157,60 @@ Public Class DatabaseMenuTests
         Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM DimWeight WHERE WeightDim = 'pound'"))
         Assert.Equal(3L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM DimWeight"))
     End Sub
+
+    ''' <summary>A small picture as the bytes of a PNG file.</summary>
+    Friend Shared Function PngBytes() As Byte()
+        Using bmp As New System.Drawing.Bitmap(8, 8), ms As New MemoryStream
+            bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+            Return ms.ToArray
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Horoscope_CreateEditReopenAndDelete()
+        Db.Fresh()
+        Db.Exec("MyChildren", "UPDATE Horoscope SET ZodiacSignPicture = ? WHERE HoroscopeFromDate = '21.03'", PngBytes)
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuHoroscope.PerformClick()
+                   Dim horo As frmHoroscope = Child(Of frmHoroscope)(main)
+                   Assert.Equal(12, horo.List1.Items.Count)
+                   Assert.Equal("21.03", horo.txtFromDate.Text)
+                   Assert.NotNull(horo.Picture1.Image)
+                   horo.cmdDeletePic.PerformClick()
+                   Assert.Null(horo.Picture1.Image)
+                   horo.cmdNew.PerformClick()
+                   horo.txtShort.Text = "Ophiuchus"
+                   Raise(horo.txtShort, "LostFocus")
+                   horo.txtFromDate.Text = "29.11"
+                   horo.txtToDate.Text = "17.12"
+                   horo.txtText.Text = "The thirteenth sign."
+                   horo.Close()
+                   main.mnuHoroscope.PerformClick()
+                   horo = Child(Of frmHoroscope)(main)
+                   horo.List1.SelectedIndex = 12
+                   Assert.Equal("Ophiuchus", horo.txtShort.Text)
+                   Assert.Equal("17.12", horo.txtToDate.Text)
+                   Assert.Equal("The thirteenth sign.", horo.txtText.Text)
+                   horo.cmdDelete.PerformClick()
+                   Assert.Equal(12, horo.List1.Items.Count)
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Horoscope WHERE HoroscopeShort = 'Ophiuchus'"))
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(ZodiacSignPicture) FROM Horoscope"))
+    End Sub
+
+    <Fact>
+    Public Sub Zodiac_ShowsTheSignOfTheDayChosenInHoroscope()
+        Db.Fresh()
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuHoroscope.PerformClick()
+                   Dim horo As frmHoroscope = Child(Of frmHoroscope)(main)
+                   horo.dpZodiac.Value = New Date(2021, 1, 10)
+                   horo.cmdZodiac.PerformClick()
+                   Dim zodiac As frmZodiac = Global.MyChildren.My.MyProject.Forms.frmZodiac
+                   Assert.True(zodiac.Visible)
+                   Assert.Equal("Capricorn, the Goat", zodiac.Label2.Text)
+               End Sub)
+    End Sub
 End Class
