@@ -401,9 +401,10 @@ Friend Class frmCopyAllPictures
                         Dim PictureDB As OleDbCommand
                         PictureDB = New OleDbCommand("Select * from BirthDayPictures")
                         PictureDB.Connection = ConKidPic
-                        PictureDB.CommandText = "INSERT INTO BirthDayPictures ([ChildNo],[ChildName],[PictureName],[PictureDate],[BirthdayPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
+                        PictureDB.CommandText = "INSERT INTO BirthDayPictures ([ChildNo],[ChildName],[BirthdayField],[PictureName],[PictureDate],[BirthdayPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?,?)"
                         PictureDB.Parameters.AddWithValue("@ChildNo", CLng(txtChildID.Text))
                         PictureDB.Parameters.AddWithValue("@ChildName", Trim(txtChildName.Text))
+                        PictureDB.Parameters.AddWithValue("@BirthdayField", CLng(txtBirthdayField.Text))
                         PictureDB.Parameters.AddWithValue("@PictureName", strName)
                         PictureDB.Parameters.AddWithValue("@PictureDate", CDate(txtDate.Text).ToShortDateString)
                         PictureDB.Parameters.AddWithValue("@BirthdayPicture", aryPicture)
@@ -415,9 +416,10 @@ Friend Class frmCopyAllPictures
                         Dim PictureDB As OleDbCommand
                         PictureDB = New OleDbCommand("Select * from BirthDayPictures")
                         PictureDB.Connection = ConKidPic
-                        PictureDB.CommandText = "INSERT INTO BirthDayPictures ([ChildNo],[ChildName],[PictureName],[PictureDate],[BirthdayPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?)"
+                        PictureDB.CommandText = "INSERT INTO BirthDayPictures ([ChildNo],[ChildName],[BirthdayField],[PictureName],[PictureDate],[BirthdayPicture],[PicturePath],[PictureType],[PictureInDatabase]) VALUES (?,?,?,?,?,?,?,?,?)"
                         PictureDB.Parameters.AddWithValue("@ChildNo", CLng(txtChildID.Text))
                         PictureDB.Parameters.AddWithValue("@ChildName", Trim(txtChildName.Text))
+                        PictureDB.Parameters.AddWithValue("@BirthdayField", CLng(txtBirthdayField.Text))
                         PictureDB.Parameters.AddWithValue("@PictureName", strName)
                         PictureDB.Parameters.AddWithValue("@PictureDate", CDate(txtDate.Text).ToShortDateString)
                         PictureDB.Parameters.AddWithValue("@BirthdayPicture", "")
@@ -425,6 +427,9 @@ Friend Class frmCopyAllPictures
                         PictureDB.Parameters.AddWithValue("@PictureType", "")
                         PictureDB.Parameters.AddWithValue("@PictureInDatabase", False)
                         PictureDB.ExecuteNonQuery()
+                    End If
+                    If frmBirthDates.SelectPictures() = True Then
+                        frmBirthDates.LoadList2()
                     End If
                 End If
             Next iPic

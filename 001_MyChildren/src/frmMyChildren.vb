@@ -1192,6 +1192,29 @@ Friend Class frmMyChildren
     End Sub
 
     ''' <summary>
+    ''' Compacts the three databases on their open connections and copies them into the folder
+    ''' the user picks. Cancelling the folder choice copies nothing.
+    ''' </summary>
+    Private Sub mnuDatabaseCompact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDatabaseCompact.Click
+        Dim dlgFolder As New FolderBrowserDialog
+        Try
+            For Each con As OleDbConnection In {ConKids, ConKidLang, ConKidPic}
+                Dim MyCommand As New OleDbCommand("VACUUM", con)
+                MyCommand.ExecuteNonQuery()
+            Next
+            If dlgFolder.ShowDialog() <> DialogResult.OK Then Exit Sub
+            For Each strFile As String In {"MyChildren.accdb", "MyChildrenLang.accdb", "MyChildrenPic.accdb"}
+                File.Copy(m_Path & "\" & strFile, dlgFolder.SelectedPath & "\" & strFile, True)
+            Next
+            MsgBox(dlgFolder.SelectedPath, MsgBoxStyle.Information, mnuDatabaseCompact.Text)
+        Catch ex As Exception
+            System.Diagnostics.Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            Beep()
+            MsgBox(ex.Message, MsgBoxStyle.Information, mnuDatabaseCompact.Text)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Norwegian, Danish and Swedish share one help file, and every other language uses the English
     ''' file. The PDF opens with whatever program Windows associates with it. A missing file shows
     ''' the error text and returns.

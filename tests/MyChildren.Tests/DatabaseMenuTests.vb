@@ -213,4 +213,48 @@ Public Class DatabaseMenuTests
                    Assert.Equal("Capricorn, the Goat", zodiac.Label2.Text)
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Answers the next folder dialog with the given folder, as a user choosing it and pressing OK.
+    ''' </summary>
+    Private Shared Sub AnswerFolderDialog(ByVal folder As String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   Dim owner As FieldInfo = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                   If owner IsNot Nothing AndAlso TypeOf owner.GetValue(f) Is FolderBrowserDialog Then
+                                       t.Stop()
+                                       CType(owner.GetValue(f), FolderBrowserDialog).SelectedPath = folder
+                                       f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub CompactBackUp_TheCopiesHoldTheData()
+        Db.Fresh()
+        Db.Exec("MyChildren", "INSERT INTO Children (ChildCallingName) VALUES ('Noah')")
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "MyChildrenBackUp" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            Ui.Run(Sub()
+                       Dim main As frmMyChildren = OpenMain()
+                       AnswerFolderDialog(folder)
+                       main.mnuDatabaseCompact.PerformClick()
+                       Assert.Contains(folder, Ui.Answered)
+                   End Sub)
+            Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(folder, "MyChildren.accdb"))
+                con.Open()
+                Using cmd As New Mono.Data.Sqlite.SqliteCommand("SELECT ChildCallingName FROM Children", con)
+                    Assert.Equal("Noah", cmd.ExecuteScalar())
+                End Using
+            End Using
+            Assert.True(File.Exists(Path.Combine(folder, "MyChildrenLang.accdb")))
+            Assert.True(File.Exists(Path.Combine(folder, "MyChildrenPic.accdb")))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
 End Class
