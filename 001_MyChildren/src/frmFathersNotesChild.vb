@@ -260,6 +260,8 @@ Friend Class frmFathersNotesChild
 			' The name index is reused to find the ChildNo in lstChild.
 			lstChild.SelectedIndex = cboChild.SelectedIndex
 			txtChild.Text = CStr(CLng(lstChild.SelectedItem))
+			List1.Items.Clear()
+			List1_1.Items.Clear()
 			If SelectRecords = True Then
 				LoadList1()
 				' Setting the index raises List1_SelectedIndexChanged, which loads the first note

@@ -5,7 +5,7 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class DatabaseMenuTests
 
-    Private Shared Function OpenMain() As frmMyChildren
+    Friend Shared Function OpenMain() As frmMyChildren
         Db.Exec("MyChildren", "UPDATE MyRecord SET DateInstalled = ?", Today.ToString("yyyy-MM-dd HH:mm:ss"))
         Dim f As frmMyChildren = Global.MyChildren.My.MyProject.Forms.frmMyChildren
         f.Show()
@@ -15,14 +15,17 @@ Public Class DatabaseMenuTests
     End Function
 
     ''' <summary>The child window of type T that a menu opened.</summary>
-    Private Shared Function Child(Of T As Form)(ByVal main As frmMyChildren) As T
+    Friend Shared Function Child(Of T As Form)(ByVal main As frmMyChildren) As T
         Ui.Pump()
         Return main.MdiChildren.OfType(Of T).Single()
     End Function
 
-    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
+    ''' <summary>
+    ''' Raises a control's event as Windows Forms does, through its On... method. A window shown
+    ''' under Xvfb without a window manager is never activated, so tests raise Activated this way.
+    ''' </summary>
     Friend Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        GetType(Control).GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
     <Fact>
@@ -46,6 +49,30 @@ Public Class DatabaseMenuTests
                    Assert.Empty(kids.List1.Items)
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Children"))
+    End Sub
+
+    <Fact>
+    Public Sub Children_ANewPreferredChildIsChosenInTheOtherForms()
+        Db.Fresh()
+        Db.Exec("MyChildren", "INSERT INTO Children (ChildCallingName) VALUES ('Anna')")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuChildren.PerformClick()
+                   Dim kids As frmKids = Child(Of frmKids)(main)
+                   kids.cmdNew.PerformClick()
+                   kids.Text1.Text = "Lucas"
+                   Raise(kids.Text1, "LostFocus")
+                   kids.chkPreferred.Checked = True
+                   kids.Close()
+                   main.mnuChildBirthDays.PerformClick()
+                   Ui.Pump()
+                   Dim bd As frmBirthDates = Global.MyChildren.My.MyProject.Forms.frmBirthDates
+                   Raise(bd, "Activated")
+                   Assert.Equal({"Anna", "Lucas"}, bd.cboChild.Items.Cast(Of String).ToArray)
+                   Assert.Equal("Lucas", bd.cboChild.Text)
+                   Assert.Equal(bd.lstChild.Items(1).ToString, bd.txtChild.Text)
+               End Sub)
+        Assert.Equal("Lucas", Db.Scalar("MyChildren", "SELECT ChildName FROM MyRecord"))
     End Sub
 
     <Fact>
