@@ -88,9 +88,8 @@ Public Class MemoryBookTests
         Dim dir As String = Path.Combine(Path.GetTempPath(), "MemoryBookFtp")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
-        Dim server As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -p " & FtpPort & " -w -d " & dir & " -u book -P secret") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim server As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & FtpPort & " -w -d " & dir & " -u book -P secret", AppWinStyle.Hide)
         Try
-            server.BeginErrorReadLine()
             Dim until As Date = Now.AddSeconds(10)
             Do
                 Try
@@ -110,8 +109,7 @@ Public Class MemoryBookTests
                        f.cmdStartPrint.PerformClick()
                    End Sub)
         Finally
-            server.Kill()
-            server.WaitForExit()
+            Shell("kill " & server, AppWinStyle.Hide, True)
         End Try
 
         Dim index As String = File.ReadAllText(Path.Combine(dir, "Emma_index.html"))

@@ -75,7 +75,7 @@ Public Class UpdateTests
             If cmd.Contains(Path.Combine(Db.AppDir, exe)) Then
                 n += 1
                 Try
-                    Process.GetProcessById(CInt(Path.GetFileName(dir))).Kill()
+                    Shell("kill " & Path.GetFileName(dir))
                 Catch
                 End Try
             End If
