@@ -12,7 +12,7 @@ Partial Public Class frmPrint
         Try
             ' Rows(0) of MyRecord and Language are read without a check, so an empty table throws
             ' and no page is written.
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>Toys - Infant</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString & " " & _
@@ -129,7 +129,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Sub WriteHTMLToysChild()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>Toys - Child</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString & " " & _
@@ -223,7 +223,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Public Sub WriteHTMLPregnancyControl()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>Pregnancy Control</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString & " " & _
@@ -291,7 +291,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Sub WriteHTMLMidwife()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>Midwifes</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""center"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString & " " & _

@@ -279,7 +279,7 @@ Partial Public Class frmPrint
             ' but an empty field throws. The catch then leaves CheckBox2 as designed and the
             ' folder path unset. Or evaluates both sides, and CheckBox2 is enabled only when both
             ' are true.
-            If CBool(dsMyRec.Tables("MyRecord").Rows(0)!PrintUsingWord.ToString) = False Or CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWordView.ToString) = False Then
+            If CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWord.ToString) = False Or CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWordView.ToString) = False Then
                 CheckBox2.Enabled = False
             Else
                 CheckBox2.Enabled = True

@@ -304,7 +304,7 @@ Partial Public Class frmPrint
                 .pPrint(CType(dsBaptism.Tables("Baptism").Rows(0)("BaptismDate"), Date).ToShortDateString(), 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label2").ToString(), 30, True)
 
-                .pPrint(Format(dsBaptism.Tables("Baptism").Rows(0)("BaptismTime").ToString(), "hh:mm"), 300, False)
+                .pPrint(CDate(dsBaptism.Tables("Baptism").Rows(0)("BaptismTime").ToString()).ToShortTimeString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label3").ToString(), 30, True)
 
                 .pPrintM(dsBaptism.Tables("Baptism").Rows(0)("BaptismWhere").ToString() & "", 300, .PageWidth - 30, False, False)
@@ -383,10 +383,10 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' Prints the remembered books as a table. The columns start at 30, 200, 300, 700, 800, 900 and
+    ''' Prints the books of tabBooks as a table. The columns start at 30, 200, 300, 700, 800, 900 and
     ''' 1000, matching the heading row.
     ''' </summary>
-    Public Sub PrintBooksInfant()
+    Public Sub PrintBooksInfant(ByVal tabBooks As DataTable)
         Dim i As Integer
 
         Try
@@ -411,26 +411,26 @@ Partial Public Class frmPrint
             cPrint.pPrint("", -1, False)
 
 
-            For i = 0 To dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows.Count - 1
+            For i = 0 To tabBooks.Rows.Count - 1
 
-                cPrint.pPrint(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("BookName").ToString(), 30, True)
-                cPrint.pPrintM(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("BookAuthor").ToString() & "", 200, 300, False, True)
-                cPrint.pPrintM(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("BookSynopsis").ToString() & "", 300, 700, False, True)
-                cPrint.pPrint(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("BookIsbn").ToString() & "", 700, True)
+                cPrint.pPrint(tabBooks.Rows(i)("BookName").ToString(), 30, True)
+                cPrint.pPrintM(tabBooks.Rows(i)("BookAuthor").ToString() & "", 200, 300, False, True)
+                cPrint.pPrintM(tabBooks.Rows(i)("BookSynopsis").ToString() & "", 300, 700, False, True)
+                cPrint.pPrint(tabBooks.Rows(i)("BookIsbn").ToString() & "", 700, True)
 
                 ' A purchase date that is not a date leaves the column at 830 empty rather than
                 ' failing.
-                If IsDate(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("PurchaseDate")) = True Then
+                If IsDate(tabBooks.Rows(i)("PurchaseDate")) = True Then
 
 
-                    cPrint.pPrint(CType(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("PurchaseDate"), Date).ToShortDateString(), 830, False)
+                    cPrint.pPrint(CType(tabBooks.Rows(i)("PurchaseDate"), Date).ToShortDateString(), 830, False)
                 End If
 
                 ' The price uses m_strNumberFormat and is right-justified at 950, so its right
                 ' edge lines up across rows.
-                cPrint.pRightJust(Format(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("PurchasePrice"), m_strNumberFormat), 950, False)
+                cPrint.pRightJust(Format(tabBooks.Rows(i)("PurchasePrice"), m_strNumberFormat), 950, False)
 
-                cPrint.pPrintM(dsBooksToRememberInfant.Tables("BooksToRememberInfant").Rows(i)("WherePurchased").ToString() & "", 1000, cPrint.PageWidth - 30, False, False)
+                cPrint.pPrintM(tabBooks.Rows(i)("WherePurchased").ToString() & "", 1000, cPrint.PageWidth - 30, False, False)
 
 
                 ' CHECK FOR END OF PAGE - AND PRINT FOOTER IF NEEDED
@@ -499,9 +499,9 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' Same layout as PrintFatherNotesBirth, for the infancy notes.
+    ''' Same layout as PrintFatherNotesBirth, for the infancy or the childhood notes (tabNotes).
     ''' </summary>
-    Public Sub PrintFatherNotesInfant()
+    Public Sub PrintFatherNotesInfant(ByVal tabNotes As DataTable)
 
 
         Try
@@ -520,10 +520,10 @@ Partial Public Class frmPrint
             cPrint.pPrint("", -1, False)
 
             'tabFathersNotesInfancy
-            For i = 0 To dsFathersNotesInfancy.Tables("FathersNotesInfancy").Rows.Count - 1
+            For i = 0 To tabNotes.Rows.Count - 1
 
-                cPrint.pPrint(CType(dsFathersNotesInfancy.Tables("FathersNotesInfancy").Rows(i)("NoteDate"), Date).ToShortDateString(), 30, True)
-                cPrint.pPrintM(dsFathersNotesInfancy.Tables("FathersNotesInfancy").Rows(i)("FathersNote").ToString() & "", 100, cPrint.PageWidth - 30, False, False)
+                cPrint.pPrint(CType(tabNotes.Rows(i)("NoteDate"), Date).ToShortDateString(), 30, True)
+                cPrint.pPrintM(tabNotes.Rows(i)("FathersNote").ToString() & "", 100, cPrint.PageWidth - 30, False, False)
 
                 ' CHECK FOR END OF PAGE - AND PRINT FOOTER IF NEEDED
                 If cPrint.pEndOfPage(0) = True Then

@@ -28,10 +28,10 @@ Partial Public Class frmPrint
                 ' printed in the current culture's short date format.
                 .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("LabourDate")).ToShortDateString, 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString, 30, True)
-                .pPrint(Format(dsBirth.Tables("Birth").Rows(0).Item("LabourStartAt").ToString, "hh:mm"), 250, False)
+                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("LabourStartAt").ToString).ToShortTimeString, 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label4").ToString, 30, True)
                 ' The right bound PageWidth - 30 mirrors the 30 left margin used for labels.
-                .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("Where").ToString & "", 250, .PageWidth - 30, False, False)
+                .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("LabourWhere").ToString & "", 250, .PageWidth - 30, False, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString, 30, True)
                 .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("Symptoms").ToString & "", 250, .PageWidth - 30, False, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label6").ToString, 30, True)
@@ -245,7 +245,7 @@ Partial Public Class frmPrint
                 .CurrentY = .CurrentY + 210
                 .pPrint("", -1, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("label6").ToString, 30, True)
-                .pPrintM(dsTeeth.Tables("Teeth").Rows(0).Item("Note)").ToString & "", 200, .PageWidth - 30, False, False)
+                .pPrintM(dsTeeth.Tables("Teeth").Rows(0).Item("Note").ToString & "", 200, .PageWidth - 30, False, False)
 
                 .pPrint("", -1, False)
                 ' When pEndOfPage(0) is true the footer is printed and the method returns before
@@ -269,10 +269,10 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' Prints one row per toy, with the name at x 30, the date at x 300, the price right-aligned to
-    ''' x 450 and the note from x 500.
+    ''' Prints one row per toy of tabToys, with the name at x 30, the date at x 300, the price
+    ''' right-aligned to x 450 and the note from x 500.
     ''' </summary>
-    Public Sub PrintToysInfant()
+    Public Sub PrintToysInfant(ByVal tabToys As DataTable)
         Try
             PrintHeading()
             Dim intIndex As Integer
@@ -293,13 +293,13 @@ Partial Public Class frmPrint
                 .pPrint("", -1, False)
                 ' With no toy rows the loop runs zero times, and the page shows only the headings
                 ' before ending.
-                For intIndex = 0 To dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows.Count - 1
-                    .pPrint(dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows(intIndex).Item("ToyName").ToString, 30, True)
+                For intIndex = 0 To tabToys.Rows.Count - 1
+                    .pPrint(tabToys.Rows(intIndex).Item("ToyName").ToString, 30, True)
                     ' A DBNull purchase date makes CDate throw and drops all remaining rows.
-                    .pPrint(CDate(dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows(intIndex).Item("PurchaseDate")).ToShortDateString, 300, True)
+                    .pPrint(CDate(tabToys.Rows(intIndex).Item("PurchaseDate")).ToShortDateString, 300, True)
                     ' The price layout follows m_strNumberFormat.
-                    .pRightJust(Format(dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows(intIndex).Item("PurchasePrice"), m_strNumberFormat), 450, False)
-                    .pPrintM(dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows(intIndex).Item("ToyNote").ToString & "", 500, .PageWidth - 30, False, False)
+                    .pRightJust(Format(tabToys.Rows(intIndex).Item("PurchasePrice"), m_strNumberFormat), 450, False)
+                    .pPrintM(tabToys.Rows(intIndex).Item("ToyNote").ToString & "", 500, .PageWidth - 30, False, False)
                     ' The page-end check runs after every toy. Because intIndex is local and
                     ' starts at 0, a later call begins again at the first row.
                     If .pEndOfPage(0) Then

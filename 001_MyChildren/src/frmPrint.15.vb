@@ -277,7 +277,7 @@ Partial Public Class frmPrint
         ' lngPrint comes from the radio button handlers. A number with no Case, such as 10 to 13,
         ' 18, 19, 33 or 35, runs no routine, so the page is sent with nothing drawn. Several
         ' numbers share one routine (5 and 7, 26 and 31, 27 and 32, 28 and 34), so those choices
-        ' print the same layout.
+        ' print the same layout, each with the rows of its own section.
         Select Case lngPrint
 
             Case 1 : PrintIamPregnant()
@@ -300,15 +300,15 @@ Partial Public Class frmPrint
             Case 23 : PrintFirstTimes()
             Case 24 : PrintFoodHabits()
             Case 25 : PrintHealthInfant()
-            Case 26 : PrintBooksInfant()
-            Case 27 : PrintToysInfant()
-            Case 28 : PrintFatherNotesInfant()
+            Case 26 : PrintBooksInfant(dsBooksToRememberInfant.Tables("BooksToRememberInfant"))
+            Case 27 : PrintToysInfant(dsToysToRememberInfant.Tables("ToysToRememberInfant"))
+            Case 28 : PrintFatherNotesInfant(dsFathersNotesInfancy.Tables("FathersNotesInfancy"))
 
             Case 29 : PrintBirthdays()
             Case 30 : PrintHealthChild()
-            Case 31 : PrintBooksInfant()
-            Case 32 : PrintToysInfant()
-            Case 34 : PrintFatherNotesInfant()
+            Case 31 : PrintBooksInfant(dsBooksToRememberChild.Tables("BooksToRememberChild"))
+            Case 32 : PrintToysInfant(dsToysToRememberChild.Tables("ToysToRememberChild"))
+            Case 34 : PrintFatherNotesInfant(dsFathersNotesChild.Tables("FathersNotesChild"))
 
             Case 36 : PrintMidwife()
 
@@ -559,6 +559,21 @@ Partial Public Class frmPrint
             RadioButton34.Checked = False
             RadioButton35.Checked = False
             RadioButton36.Checked = False
+            CheckBox1.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The other section buttons, as RadioButton1-6: the number in the button's name is the
+    ''' section (lngPrint); every other section button is cleared.
+    ''' </summary>
+    Private Sub RadioButtonSection_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged, RadioButton8.CheckedChanged, RadioButton9.CheckedChanged, RadioButton14.CheckedChanged, RadioButton15.CheckedChanged, RadioButton16.CheckedChanged, RadioButton17.CheckedChanged, RadioButton20.CheckedChanged, RadioButton21.CheckedChanged, RadioButton22.CheckedChanged, RadioButton23.CheckedChanged, RadioButton24.CheckedChanged, RadioButton25.CheckedChanged, RadioButton26.CheckedChanged, RadioButton27.CheckedChanged, RadioButton28.CheckedChanged, RadioButton29.CheckedChanged, RadioButton30.CheckedChanged, RadioButton31.CheckedChanged, RadioButton32.CheckedChanged, RadioButton33.CheckedChanged, RadioButton34.CheckedChanged, RadioButton35.CheckedChanged
+        Dim rbSection As RadioButton = CType(sender, RadioButton)
+        If rbSection.Checked = True Then
+            lngPrint = CInt(Mid(rbSection.Name, Len("RadioButton") + 1))
+            For Each rbOther As RadioButton In {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7, RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton14, RadioButton15, RadioButton16, RadioButton17, RadioButton20, RadioButton21, RadioButton22, RadioButton23, RadioButton24, RadioButton25, RadioButton26, RadioButton27, RadioButton28, RadioButton29, RadioButton30, RadioButton31, RadioButton32, RadioButton33, RadioButton34, RadioButton35, RadioButton36}
+                If rbOther IsNot rbSection Then rbOther.Checked = False
+            Next
             CheckBox1.Enabled = True
         End If
     End Sub

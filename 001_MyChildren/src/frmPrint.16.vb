@@ -388,7 +388,7 @@ Partial Public Class frmPrint
                         ElseIf CheckBox2.Checked = True Then
                             WriteFatherNotesChild()
                         ElseIf CheckBox3.Checked = True Then
-                            WriteHTMLFathersNotesInfant()
+                            WriteHTMLFathersNotesChild()
                         End If
                     End If
                 Case Is = 35 'Complete Memory Books

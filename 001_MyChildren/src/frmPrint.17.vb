@@ -129,7 +129,7 @@ Partial Public Class frmPrint
         Try
             strSql = "SELECT * FROM FathersNotesBaptism WHERE CLng(ChildNo) ="
             strSql = strSql & Chr(34) & CLng(Me.txtChild.Text) & Chr(34)
-            strSql = strSql & "ORDER BY NoteDate"
+            strSql = strSql & " ORDER BY NoteDate"
             Dim myDBDataAdapter = New OleDb.OleDbDataAdapter(strSql, MasterKid.ConKids)
             dsFathersNotesBaptism = New System.Data.DataSet
             myDBDataAdapter.Fill(dsFathersNotesBaptism, "FathersNotesBaptism")

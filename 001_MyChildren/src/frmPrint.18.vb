@@ -198,6 +198,10 @@ Partial Public Class frmPrint
             strChildName = Replace(strChildName, "Ø", "Oe")
             strChildName = Replace(strChildName, "Æ", "Ae")
             strChildName = Replace(strChildName, "Å", "Aa")
+
+            ' The web folder is the chosen child's, from its book (BookSetUp row).
+            Dim drBook As DataRow = ChildBookSetUp()
+            If drBook Is Nothing Then strHtmlFolderPath = "" Else strHtmlFolderPath = drBook.Item("HtmlFolderPath").ToString
         Catch ex As Exception
             ' A failure here only reaches the debug output. It can leave txtChild, lngChildID and
             ' strChildName out of step with each other.

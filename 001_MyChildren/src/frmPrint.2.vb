@@ -138,10 +138,11 @@ Partial Public Class frmPrint
         ' Orientation is set only after the printer is chosen with OK. Cancel shows no preview.
         If mPrintDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            ' Both radio buttons give landscape. Any other choice resets to portrait.
+            ' The wide tables (pregnancy checkups, books) give landscape. Any other choice resets
+            ' to portrait.
             If RadioButton2.Checked Then
                 mPD.DefaultPageSettings.Landscape = True
-            ElseIf RadioButton26.Checked Then
+            ElseIf RadioButton26.Checked Or RadioButton31.Checked Then
                 mPD.DefaultPageSettings.Landscape = True
             Else
                 mPD.DefaultPageSettings.Landscape = False
@@ -212,8 +213,8 @@ Partial Public Class frmPrint
     Private Sub PrintMidwife()
         Try
             PrintHeading()
-            For intCurRow As Integer = 0 To dsBirthDays.Tables("BirthDays").Rows.Count - 1
-                With dsBirthDays.Tables("BirthDays").Rows(intCurRow)
+            For intCurRow As Integer = 0 To dsMidwife.Tables("Midwife").Rows.Count - 1
+                With dsMidwife.Tables("Midwife").Rows(intCurRow)
                     cPrint.pPrint("", -1)
                     cPrint.FontBold = True
                     cPrint.FontItalic = True

@@ -9,7 +9,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Private Function HtmlStart(ByVal strTitle As String) As String
         With dsMyRec.Tables("MyRecord").Rows(0)
-            Return "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>" & strTitle & "</title></head><body bgcolor=#C0C0C0></head><body>" &
+            Return "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>" & strTitle & "</title></head><body bgcolor=#C0C0C0></head><body>" &
                 "<font size=""3""><p align=""left"">" & .Item("MotherFirstName").ToString & " " & .Item("MotherLastName").ToString & "<br>" &
                 .Item("Address1").ToString & "<br>" & .Item("Zip").ToString & " " & .Item("Town").ToString & "<br>" &
                 .Item("Country").ToString & "<br>" & .Item("EMail").ToString & "<br></font></p><hr><br>"

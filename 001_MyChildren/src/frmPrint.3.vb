@@ -12,7 +12,7 @@ Partial Public Class frmPrint
 
         Try
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                      "<title>I am pregnant</title></head><body bgcolor=#C0C0C0></head><body>"
 
             ' The mother's details always come from the first MyRecord row. ToString turns a
@@ -156,7 +156,7 @@ Partial Public Class frmPrint
             Dim strDestination As String
             ' FtpFolderPath is joined directly to the file name. It must end with "/" or the name
             ' runs into the last folder segment.
-            strDestination = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("FtpFolderPath").ToString & _
+            strDestination = ChildBookSetUp().Item("FtpFolderPath").ToString & _
                               strFileName
 
             objFtp = FtpWebRequest.Create(strDestination)
@@ -178,6 +178,16 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
+    ''' The BookSetUp row of the chosen child (txtChild), or Nothing when the child has no book.
+    ''' </summary>
+    Private Function ChildBookSetUp() As DataRow
+        For Each drBook As DataRow In dsBookSetUp.Tables("BookSetUp").Rows
+            If CLng(drBook.Item("ChildNo").ToString) = CLng(txtChild.Text) Then Return drBook
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' Reads the file from m_Path &amp; "\" &amp; strFileName, so the file must already be written
     ''' there before this call. Every failure is caught here and nothing is returned, so callers go
     ''' on as if the upload worked.
@@ -193,8 +203,10 @@ Partial Public Class frmPrint
 
             Dim strSource As String = m_Path & "\" & strFileName
 
+            ' The chosen child's book holds the FTP folder and its login.
+            Dim drBook As DataRow = ChildBookSetUp()
             Dim strDestination As String
-            strDestination = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("FtpFolderPath").ToString & _
+            strDestination = drBook.Item("FtpFolderPath").ToString & _
                             strFileName
 
             Dim objFtp As FtpWebRequest
@@ -202,8 +214,8 @@ Partial Public Class frmPrint
             objFtp = FtpWebRequest.Create(strDestination)
 
             objFtp.Credentials = New NetworkCredential( _
-                    dsBookSetUp.Tables("BookSetUp").Rows(0).Item("UserName").ToString, _
-                    dsBookSetUp.Tables("BookSetUp").Rows(0).Item("PassWord").ToString)
+                    drBook.Item("UserName").ToString, _
+                    drBook.Item("PassWord").ToString)
 
             ' The control connection is closed after this request, so each upload logs in again.
             objFtp.KeepAlive = False
@@ -240,7 +252,7 @@ Partial Public Class frmPrint
 
         Try
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                      "<title>To Rember</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument &= "<font size=""3""><p align=""center"">" & _
@@ -285,7 +297,7 @@ Partial Public Class frmPrint
 
             strHTMLDocument &= "</table></body></html>"
 
-            strDocumentName = strHtmlFolderPath & strChildName & "_To_Remember.html"
+            strDocumentName = m_Path & "\" & strChildName & "_To_Remember.html"
 
             FileOpen(1, strDocumentName, OpenMode.Output)
             PrintLine(1, strHTMLDocument)
@@ -298,8 +310,7 @@ Partial Public Class frmPrint
             Call DeleteHtmlFiles("_To_Remember.html")
 
             Dim prcHTML As New System.Diagnostics.Process
-            ' This page is opened from the same path it was written to.
-            prcHTML.StartInfo.FileName = strDocumentName
+            prcHTML.StartInfo.FileName = strHtmlFolderPath & strChildName & "_To_Remember.html"
             prcHTML.Start()
 
             ' Released only after a full run. A later call needs dsToRember loaded again.
@@ -316,7 +327,7 @@ Partial Public Class frmPrint
 
         Try
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                      "<title>When I Was Born</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument &= "<font size=""3""><p align=""left"">" & _

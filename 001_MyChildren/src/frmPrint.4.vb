@@ -15,7 +15,7 @@ Partial Public Class frmPrint
 
         Dim proStart As Process
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
             "<title>My Teeth</title></head><body bgcolor=#C0C0C0></head><body>"
 
 
@@ -186,7 +186,7 @@ Partial Public Class frmPrint
         Dim proStart As Process
         Try
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
              "<title>From The Hospital</title></head><body bgcolor=#C0C0C0></head><body>"
 
 

@@ -33,7 +33,7 @@ Partial Public Class frmPrint
             Dim PicImageStream As MemoryStream
             Dim PicImageName As String
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>The Babtism</title></head><body bgcolor=#C0C0C0></head><body>"
 
             ' Only the first MyRecord row is used for the contact block. The same block is
@@ -221,7 +221,7 @@ Partial Public Class frmPrint
         Try
             Dim FirstTimeRow As DataRow
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                             "<title>The First Times</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _

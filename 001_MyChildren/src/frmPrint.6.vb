@@ -18,7 +18,7 @@ Partial Public Class frmPrint
             ' Each page method assigns rather than appends here, so leftover text from a previous
             ' page is discarded.
             strHTMLDocument = "<html><head>" _
-                    & "<meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" _
+                    & "<meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" _
                     & "<title>The First Pram</title></head>" _
                     & "<body bgcolor=#C0C0C0></head><body>"
             ' Row 0 of MyRecord must exist. An empty table throws and skips the whole page.
@@ -128,7 +128,7 @@ Partial Public Class frmPrint
     Public Sub WriteHTMLFoodhabits()
         Try
             strHTMLDocument = "<html><head>" _
-                    & "<meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" _
+                    & "<meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" _
                     & "<title>Food Habits</title></head>" _
                     & "<body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument _
@@ -205,7 +205,7 @@ Partial Public Class frmPrint
             Dim b() As Byte
             Dim strPictureName As String
             strHTMLDocument = "<html><head>" _
-                & "<meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" _
+                & "<meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" _
                 & "<title>The Birth</title></head>" _
                 & "<body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument _

@@ -13,9 +13,9 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            ' The meta tag declares windows-1252, so accented letters in names and notes show
-            ' correctly only if the saved bytes are in that code page.
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Antenatal Classes</title></head><body bgcolor=#C0C0C0></head><body>"
+            ' The meta tag declares the encoding FileOpen writes with (Encoding.Default), so
+            ' accented letters in names and notes show correctly.
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Antenatal Classes</title></head><body bgcolor=#C0C0C0></head><body>"
             ' Only row 0 of MyRecord is read; if that table has no rows, Rows(0) throws and no
             ' page is written. Empty (DBNull) fields print as nothing, because DBNull.ToString
             ' gives an empty string.
@@ -107,7 +107,7 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Fathers Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Fathers Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & _
@@ -168,7 +168,7 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Fathers Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Fathers Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & _
@@ -228,7 +228,7 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Fathers Notes Child</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Fathers Notes Child</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & _
@@ -287,7 +287,7 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Fathers Notes Infant</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Fathers Notes Infant</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & _
@@ -348,7 +348,7 @@ Partial Public Class frmPrint
         Dim proc As Process
         Dim i As Integer
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252""><title>Fathers Babtism Notes</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """><title>Fathers Babtism Notes</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & _
                 dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & _

@@ -27,7 +27,7 @@ Partial Public Class frmPrint
     Public Sub WriteHTMLPregnancyNotes()
 
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Pregnancy Notes</title></head><body bgcolor=#C0C0C0></head><body>"
 
             ' Row 0 of MyRecord must exist, or Rows(0) throws and no page is written. Database
             ' nulls in these fields print as empty text through ToString.
@@ -92,7 +92,7 @@ Partial Public Class frmPrint
     Public Sub WriteHTMLBooksInfant()
 
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Books - Infant</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Books - Infant</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument = strHTMLDocument & "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Address1").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Zip").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("Town").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Country").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("EMail").ToString & "<br></font></p><hr><br>"
 
@@ -136,7 +136,7 @@ Partial Public Class frmPrint
     Public Sub WriteHTMLBooksChild()
 
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Books - Child</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Books - Child</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument = strHTMLDocument & "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Address1").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Zip").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("Town").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Country").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("EMail").ToString & "<br></font></p><hr><br>"
 
@@ -178,7 +178,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Public Sub WriteHTMLBirthdays()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Birthdays</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Birthdays</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument = strHTMLDocument & "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherFirstName").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("MotherLastName").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Address1").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Zip").ToString & " " & dsMyRec.Tables("MyRecord").Rows(0).Item("Town").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("Country").ToString & "<br>" & dsMyRec.Tables("MyRecord").Rows(0).Item("EMail").ToString & "<br></font></p><hr><br>"
 
@@ -219,14 +219,15 @@ Partial Public Class frmPrint
                                 strPictureName = Replace(strPictureName, "Æ", "Ae")
                                 strPictureName = Replace(strPictureName, "Å", "Aa")
 
-                                ' Both branches run the same render, upload and link steps. Only
-                                ' the database branch first checks the stored value for Nothing.
+                                ' The picture comes from the database or from the file at
+                                ' PicturePath; both branches then run the same render, upload
+                                ' and link steps.
                                 If CBool(dsBirthDayPictures.Tables("BirthDayPictures").Rows(Counter).Item("PictureInDatabase")) Then
 
                                     If Not dsBirthDayPictures.Tables("BirthDayPictures").Rows(Counter).Item("BirthdayPicture") Is Nothing Then
 
 
-                                        Dim pictureData As Byte() = DirectCast(.Item("BirthdayPicture"), Byte())
+                                        Dim pictureData As Byte() = DirectCast(dsBirthDayPictures.Tables("BirthDayPictures").Rows(Counter).Item("BirthdayPicture"), Byte())
 
 
                                         Dim memoryStream As New MemoryStream(pictureData)
@@ -263,7 +264,7 @@ Partial Public Class frmPrint
 
                                 Else
 
-                                    Dim pictureData As Byte() = DirectCast(.Item("BirthdayPicture"), Byte())
+                                    Dim pictureData As Byte() = File.ReadAllBytes(dsBirthDayPictures.Tables("BirthDayPictures").Rows(Counter).Item("PicturePath").ToString)
 
                                     Dim memoryStream As New MemoryStream(pictureData)
                                     Dim myImage As System.Drawing.Image = System.Drawing.Image.FromStream(memoryStream)
