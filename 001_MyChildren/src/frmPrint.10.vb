@@ -77,7 +77,7 @@ Partial Public Class frmPrint
 
                     ' The local copy only has to live until the upload. The page points at the web
                     ' folder, not at m_Path, so the file can be deleted straight after.
-                    Me.Picture1.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                    Me.Picture1.Image.Save(IO.Path.Combine(m_Path, strPictureName & ".jpg"))
                     UploadFTPFile(strPictureName & ".jpg")
                     File.Delete(m_Path & "\" & strPictureName & ".jpg")
 
@@ -183,7 +183,7 @@ Partial Public Class frmPrint
 
                     ' Saved locally only long enough to upload, then deleted. The page refers to
                     ' the copy in the web folder.
-                    Me.Picture1.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                    Me.Picture1.Image.Save(IO.Path.Combine(m_Path, strPictureName & ".jpg"))
                     UploadFTPFile(strPictureName & ".jpg")
                     File.Delete(m_Path & "\" & strPictureName & ".jpg")
 

@@ -92,7 +92,7 @@ Partial Public Class frmPrint
                         ' The picture is saved and uploaded under a fixed name, so each child's
                         ' scan replaces the same remote file. The page shows whichever was
                         ' uploaded last.
-                        Call Picture2.Image.Save(m_Path & "\Scan_Picture.jpg")
+                        Call Picture2.Image.Save(IO.Path.Combine(m_Path, "Scan_Picture.jpg"))
                         Call UploadFTPFile("Scan_Picture.jpg")
                         ' The local picture is only a staging copy for the upload. The page links
                         ' to the uploaded one through strHtmlFolderPath.
@@ -433,7 +433,7 @@ Partial Public Class frmPrint
 
                     ' Fixed file name, so every child's fashion picture replaces the same remote
                     ' file.
-                    Call Me.Picture1.Image.Save(m_Path & "\FashionPic.jpg")
+                    Call Me.Picture1.Image.Save(IO.Path.Combine(m_Path, "FashionPic.jpg"))
                     Call UploadFTPFile("FashionPic.jpg")
                     IO.File.Delete(m_Path & "\FashionPic.jpg")
 

@@ -106,7 +106,7 @@ Partial Public Class frmPrint
                         ' src below. All three must change together, or the page will point at a
                         ' file that was never uploaded. The fixed name also means each run
                         ' overwrites the previous remote picture.
-                        Picture2.Image.Save(m_Path & "\" & "baby_teeth.bmp")
+                        Picture2.Image.Save(IO.Path.Combine(m_Path, "baby_teeth.bmp"))
                         UploadFTPFile("baby_teeth.bmp")
                         System.IO.File.Delete(m_Path & "\" & "baby_teeth.bmp")
 
@@ -227,7 +227,7 @@ Partial Public Class frmPrint
                     Picture1.Refresh()
 
                     StretchSourcePictureFromPicture(bit, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & "OurCarPic.jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, "OurCarPic.jpg"))
                     UploadFTPFile("OurCarPic.jpg")
                     System.IO.File.Delete(m_Path & "\" & "OurCarPic.jpg")
                     Picture1.Image = Nothing
@@ -253,7 +253,7 @@ Partial Public Class frmPrint
                     Picture1.Refresh()
 
                     StretchSourcePictureFromPicture(bit, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & "HospitalPic.jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, "HospitalPic.jpg"))
                     UploadFTPFile("HospitalPic.jpg")
                     System.IO.File.Delete(m_Path & "\" & "HospitalPic.jpg")
                     Picture1.Image = Nothing

@@ -107,7 +107,7 @@ Partial Public Class frmPrint
                     ' The saved image is Picture2.Image after the stretch call, not the stored
                     ' bytes. Image.Save(String) picks the encoding from the image itself, not from
                     ' the file extension.
-                    Picture2.Image.Save(m_Path & "\ChurchPicture.bmp")
+                    Picture2.Image.Save(IO.Path.Combine(m_Path, "ChurchPicture.bmp"))
 
                     ' Order matters here: save locally, upload, then delete. The page links only
                     ' to the uploaded copy, so the local file is not needed after the upload.
@@ -161,7 +161,7 @@ Partial Public Class frmPrint
                             ' The same Picture2 box serves as the scratch surface for every
                             ' picture, so each save must come before the next picture is loaded
                             ' into it.
-                            Picture2.Image.Save(m_Path & "\" & PicImageName)
+                            Picture2.Image.Save(IO.Path.Combine(m_Path, PicImageName))
 
                             UploadFTPFile(PicImageName)
                             File.Delete(m_Path & "\" & PicImageName)

@@ -78,7 +78,7 @@ Partial Public Class frmPrint
                     Call StretchSourcePictureFromPicture(bm, Picture2)
                     ' This name is fixed rather than per child, so every pram page links to the
                     ' same remote "Pram_Picture.jpg".
-                    Picture2.Image.Save(m_Path & "\Pram_Picture.jpg")
+                    Picture2.Image.Save(IO.Path.Combine(m_Path, "Pram_Picture.jpg"))
                     UploadFTPFile("Pram_Picture.jpg")
                     ' The local copy is deleted only after the upload, so the file must still
                     ' exist when UploadFTPFile runs.
@@ -362,7 +362,7 @@ Partial Public Class frmPrint
                             ' Two pictures whose names clean to the same text, such as "a b" and
                             ' "a_b", are both saved and uploaded as "a_b.jpg", so the later one
                             ' replaces the earlier one.
-                            Picture2.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                            Picture2.Image.Save(IO.Path.Combine(m_Path, strPictureName & ".jpg"))
                             UploadFTPFile(strPictureName & ".jpg")
                             System.IO.File.Delete(m_Path & "\" & strPictureName & ".jpg")
                             ' The caption shows the raw PictureName, while the link uses the

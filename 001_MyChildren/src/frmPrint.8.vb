@@ -241,7 +241,7 @@ Partial Public Class frmPrint
                                         ' after StretchSourcePictureFromPicture, not the raw bytes
                                         ' read from the record.
                                         StretchSourcePictureFromPicture(pictureBMP, Picture1)
-                                        Picture1.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                                        Picture1.Image.Save(IO.Path.Combine(m_Path, strPictureName & ".jpg"))
 
                                         Dim strLink As String = m_Path & "/" & strPictureName & ".jpg"
                                         ' The local JPG is deleted right after the upload, so the
@@ -274,7 +274,7 @@ Partial Public Class frmPrint
                                     Picture1.Image = pictureBMP
                                     Picture1.Refresh()
                                     StretchSourcePictureFromPicture(pictureBMP, Picture1)
-                                    Picture1.Image.Save(m_Path & "\" & strPictureName & ".jpg")
+                                    Picture1.Image.Save(IO.Path.Combine(m_Path, strPictureName & ".jpg"))
 
 
                                     Dim strLink As String = m_Path & "/" & strPictureName & ".jpg"

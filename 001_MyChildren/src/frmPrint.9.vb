@@ -65,7 +65,7 @@ Partial Public Class frmPrint
                     ' The local file is written from whatever Picture1.Image holds after the
                     ' stretch step. It must exist before the upload and is deleted right after, so
                     ' only the uploaded copy remains.
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -87,7 +87,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     ' Upload and delete follow the same order as the stored-bytes branch: save,
                     ' upload, then remove the local copy.
@@ -177,7 +177,7 @@ Partial Public Class frmPrint
                     Picture1.Image = bm
                     Picture1.Refresh()
                     StretchSourcePictureFromPicture(bm, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -191,7 +191,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
@@ -269,7 +269,7 @@ Partial Public Class frmPrint
                     Picture1.Image = bm
                     Picture1.Refresh()
                     StretchSourcePictureFromPicture(bm, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -283,7 +283,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")

@@ -7,8 +7,7 @@
 -- The single user/settings row. Updates use WHERE LineCounter = 1 (MasterKid, frmTerm, frmUser)
 -- and WHERE RecID = 1 (frmRegistration), so both are 1 on that row.
 -- FirstName .. MailAdresse are the registration fields frmRegistration writes (its spellings).
--- frmRegistration reads SMTPserver and frmPrint reads PrintUsingWord: the columns are
--- SMPTServerName and UseWord.
+-- frmRegistration reads SMTPserver: the column is SMPTServerName.
 CREATE TABLE MyRecord (
     LineCounter     INTEGER PRIMARY KEY AUTOINCREMENT,
     RecID           INTEGER,
@@ -272,7 +271,7 @@ CREATE TABLE FathersNotesChild (
     FathersNote TEXT
 );
 
--- One row per child. (frmPrint.PrintBirth reads LabourWhere as "Where".)
+-- One row per child.
 CREATE TABLE Birth (
     LineCounter        INTEGER PRIMARY KEY AUTOINCREMENT,
     ChildNo            INTEGER,
@@ -426,7 +425,7 @@ CREATE TABLE WeightLength (
 );
 
 -- One row per child. Teeth(1)..Teeth(10) lower jaw, Teeth(11)..Teeth(20) upper jaw
--- (captions frmTeeth.Label1_0..Label1_19). frmPrint.PrintTeeth reads Note as "Note)".
+-- (captions frmTeeth.Label1_0..Label1_19).
 CREATE TABLE Teeth (
     LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
     ChildNo     INTEGER,
