@@ -208,8 +208,7 @@ Partial Public Class frmPrint
             dataAdapter.Fill(dsLanguage, "Language")
             ' If there is no row for the user's language, the English captions are used instead.
             ' If English is also missing, Rows(0) below throws and the form keeps its designer
-            ' texts. The later Rows(0) lookups in WriteMidwife and PrintHealthInfant then fail as
-            ' well.
+            ' texts.
             If dsLanguage.Tables("Language").Rows.Count > 0 Then
             Else
                 strSql = "SELECT * FROM frmPrint WHERE CStr(MyLanguage) ="
@@ -218,8 +217,7 @@ Partial Public Class frmPrint
                 dsLanguage = New DataSet()
                 dataAdapter.Fill(dsLanguage, "Language")
             End If
-            ' This one row holds the form captions and also the captions used in the printed
-            ' sections and the midwife cards. It must stay loaded after the form is shown.
+            ' This one row holds the form captions; each section loads its own.
             With dsLanguage.Tables("Language").Rows(0)
                 Me.Text = .Item("Form").ToString
                 Label1.Text = .Item("Label1").ToString

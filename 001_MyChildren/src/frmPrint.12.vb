@@ -204,11 +204,11 @@ Partial Public Class frmPrint
                 ' The value and its unit are joined with two spaces, for example "62" and "kg"
                 ' give "62  kg". The text is right-justified at 650, between the headings at 600
                 ' and 700.
-                cPrint.pRightJust(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyWeight").ToString() & "  " & dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyWeightDim").ToString() & "", 650, False)
-                cPrint.pRightJust(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyTommy").ToString() & "  " & dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyTommyDim").ToString() & "", 750, False)
+                cPrint.pRightJust(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyWeight").ToString() & "  " & dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyWeightDim").ToString() & "", 650, True)
+                cPrint.pRightJust(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyTommy").ToString() & "  " & dsPregnancyControl.Tables("PregnancyControl").Rows(i)("MyTommyDim").ToString() & "", 750, True)
 
                 cPrint.pPrintM(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("Questions").ToString() & "", 800, 990, False, True)
-                cPrint.pPrintM(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("Questions").ToString() & "", 1000, cPrint.PageWidth - 30, False, False)
+                cPrint.pPrintM(dsPregnancyControl.Tables("PregnancyControl").Rows(i)("OwnNotes").ToString() & "", 1000, cPrint.PageWidth - 30, False, False)
 
 
                 ' CHECK FOR END OF PAGE - AND PRINT FOOTER IF NEEDED

@@ -565,7 +565,8 @@ Partial Public Class frmPrint
 
     ''' <summary>
     ''' The other section buttons, as RadioButton1-6: the number in the button's name is the
-    ''' section (lngPrint); every other section button is cleared.
+    ''' section (lngPrint); every other section button is cleared. The childhood pictures (33)
+    ''' go to Word or HTML only, as the pictures of RadioButton10 and 11.
     ''' </summary>
     Private Sub RadioButtonSection_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged, RadioButton8.CheckedChanged, RadioButton9.CheckedChanged, RadioButton14.CheckedChanged, RadioButton15.CheckedChanged, RadioButton16.CheckedChanged, RadioButton17.CheckedChanged, RadioButton20.CheckedChanged, RadioButton21.CheckedChanged, RadioButton22.CheckedChanged, RadioButton23.CheckedChanged, RadioButton24.CheckedChanged, RadioButton25.CheckedChanged, RadioButton26.CheckedChanged, RadioButton27.CheckedChanged, RadioButton28.CheckedChanged, RadioButton29.CheckedChanged, RadioButton30.CheckedChanged, RadioButton31.CheckedChanged, RadioButton32.CheckedChanged, RadioButton33.CheckedChanged, RadioButton34.CheckedChanged, RadioButton35.CheckedChanged
         Dim rbSection As RadioButton = CType(sender, RadioButton)
@@ -574,7 +575,13 @@ Partial Public Class frmPrint
             For Each rbOther As RadioButton In {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7, RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton14, RadioButton15, RadioButton16, RadioButton17, RadioButton20, RadioButton21, RadioButton22, RadioButton23, RadioButton24, RadioButton25, RadioButton26, RadioButton27, RadioButton28, RadioButton29, RadioButton30, RadioButton31, RadioButton32, RadioButton33, RadioButton34, RadioButton35, RadioButton36}
                 If rbOther IsNot rbSection Then rbOther.Checked = False
             Next
-            CheckBox1.Enabled = True
+            If lngPrint = 33 Then
+                CheckBox1.Enabled = False
+                CheckBox1.Checked = False
+                CheckBox2.Checked = True
+            Else
+                CheckBox1.Enabled = True
+            End If
         End If
     End Sub
 

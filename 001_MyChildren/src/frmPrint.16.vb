@@ -42,6 +42,7 @@ Partial Public Class frmPrint
             RadioButton33.Checked = False
             RadioButton34.Checked = False
             RadioButton35.Checked = False
+            CheckBox1.Enabled = True
         End If
     End Sub
 

@@ -285,9 +285,10 @@ Partial Public Class frmPrint
             RadioButton35.Checked = False
             RadioButton36.Checked = False
 
-            ' Options 10 and 11 disable CheckBox1 and force CheckBox2 on. Nothing in these
-            ' handlers enables CheckBox1 again.
+            ' Pictures have no printer page: options 10 and 11 switch CheckBox1 off and force
+            ' CheckBox2 on. The other section buttons enable CheckBox1 again.
             CheckBox1.Enabled = False
+            CheckBox1.Checked = False
             CheckBox2.Checked = True
 
 
@@ -333,6 +334,7 @@ Partial Public Class frmPrint
             RadioButton35.Checked = False
             RadioButton36.Checked = False
             CheckBox1.Enabled = False
+            CheckBox1.Checked = False
             CheckBox2.Checked = True
         End If
 

@@ -171,6 +171,12 @@ Partial Public Class frmPrint
             objadp.Fill(dsMidwife, "Midwife")
 
             If dsMidwife.Tables("Midwife").Rows.Count > 0 Then
+                ' The captions are the midwife window's, as the other sections load their own.
+                strSql = "SELECT * FROM frmMidWife WHERE CStr(MyLanguage) = ?"
+                objadp = New OleDbDataAdapter(strSql, ConKidLang)
+                objadp.SelectCommand.Parameters.AddWithValue("@MyLanguage", m_FileExt & "")
+                dsLanguage = New DataSet
+                objadp.Fill(dsLanguage, "Language")
                 Return True
             Else
                 Return False

@@ -165,8 +165,11 @@ Public Class PrintTests
                    Assert.Equal(32, buttons.Count)
                    For Each rb As RadioButton In buttons.OrderByDescending(Function(b) b.Name)
                        rb.Checked = True
-                       Assert.Equal(CInt(rb.Name.Substring("RadioButton".Length)), CInt(Field(f, "lngPrint")))
+                       Dim n As Integer = CInt(rb.Name.Substring("RadioButton".Length))
+                       Assert.Equal(n, CInt(Field(f, "lngPrint")))
                        Assert.Equal({rb}, buttons.Where(Function(b) b.Checked).ToArray())
+                       ' Pictures have no printer page.
+                       Assert.Equal(Not {10, 11, 33}.Contains(n), f.CheckBox1.Enabled)
                    Next
                End Sub)
     End Sub

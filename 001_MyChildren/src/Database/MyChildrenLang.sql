@@ -1540,17 +1540,6 @@ CREATE TABLE frmPrint (
     Frame6        TEXT,
     Frame8        TEXT,
     Label1        TEXT,
-    Label2        TEXT,
-    Label3        TEXT,
-    Label4        TEXT,
-    Label5        TEXT,
-    Label6        TEXT,
-    Label7        TEXT,
-    Label8        TEXT,
-    Label9        TEXT,
-    Label10       TEXT,
-    Label11       TEXT,
-    Label12       TEXT,
     RadioButton1  TEXT,
     RadioButton2  TEXT,
     RadioButton3  TEXT,
@@ -1587,8 +1576,7 @@ CREATE TABLE frmPrint (
 );
 INSERT INTO frmPrint (
     RecordID, MyLanguage, Form, CheckBox1, CheckBox2, CheckBox3, chkPDF, cmdPrint, Frame1, Frame2,
-    Frame3, Frame4, Frame5, Frame6, Frame8, Label1, Label2, Label3, Label4, Label5, Label6, Label7,
-    Label8, Label9, Label10, Label11, Label12, RadioButton1, RadioButton2, RadioButton3,
+    Frame3, Frame4, Frame5, Frame6, Frame8, Label1, RadioButton1, RadioButton2, RadioButton3,
     RadioButton4, RadioButton5, RadioButton6, RadioButton7, RadioButton8, RadioButton9,
     RadioButton10, RadioButton11, RadioButton14, RadioButton15, RadioButton16, RadioButton17,
     RadioButton20, RadioButton21, RadioButton22, RadioButton23, RadioButton24, RadioButton25,
@@ -1611,17 +1599,6 @@ INSERT INTO frmPrint (
     'Print Options:', -- Frame6
     'Select child:', -- Frame8
     'Child Name:', -- Label1
-    'First name:', -- Label2
-    'Profession:', -- Label3
-    'Address:', -- Label4
-    'Postal code:', -- Label5
-    'Town:', -- Label6
-    'Country:', -- Label7
-    'Country:', -- Label8
-    'Telephone:', -- Label9
-    'Fax:', -- Label10
-    'E-mail:', -- Label11
-    'Notes:', -- Label12
     'Print I Am Pregnant', -- RadioButton1
     'Print Pregnancy Controls', -- RadioButton2
     'Print Pregnancy Notes', -- RadioButton3
