@@ -94,7 +94,7 @@ Partial Public Class frmPrint
             ' The pictures are only taken when HtmlFolderPath in MyRecord is filled in, because
             ' every img src below points at strHtmlFolderPath and not at m_Path.
             If dsMyRec.Tables("MyRecord").Rows(0).Item("HtmlFolderPath").ToString <> "" Then
-                If Not BaptismRow.Item("ChurchPicture") Is Nothing Then
+                If Not IsDBNull(BaptismRow.Item("ChurchPicture")) Then
                     ImageArray = DirectCast(BaptismRow.Item("ChurchPicture"), Byte())
                     ImageStream = New MemoryStream(ImageArray)
                     BabtismImage = Image.FromStream(ImageStream)
@@ -132,7 +132,7 @@ Partial Public Class frmPrint
                 ' An empty picture table runs the loop zero times and leaves only the heading row.
                 For i = 0 To dsBaptismPictures.Tables("BaptismPictures").Rows.Count - 1
                     If dsMyRec.Tables("MyRecord").Rows(0).Item("HtmlFolderPath").ToString <> "" Then
-                        If Not dsBaptismPictures.Tables("BaptismPictures").Rows(i).Item("BabtismPicture") Is Nothing Then
+                        If Not IsDBNull(dsBaptismPictures.Tables("BaptismPictures").Rows(i).Item("BabtismPicture")) Then
                             ' PictureName becomes the file name. Spaces turn into underscores so
                             ' that the unquoted src stays one token, and ø, æ, å and their
                             ' capitals become two ASCII letters. For example, "Første bad" becomes
