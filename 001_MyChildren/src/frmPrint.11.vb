@@ -336,7 +336,7 @@ Partial Public Class frmPrint
                     cPrint.pPrintM(dsHealthControlInfant.Tables("HealthControlInfant").Rows(i)!ControlNote.ToString & "", 30, cPrint.PageWidth - 30, False, False)
                     cPrint.pPrint("", -1, False)
                     ' When this check is true, the footer is printed and the method returns at
-                    ' once. The rest of the run is skipped, including the disposal at the end.
+                    ' once. The rest of the run is skipped.
                     If cPrint.pEndOfPage(0) Then
                         cPrint.pFooter("")
                         Exit Sub
@@ -406,14 +406,6 @@ Partial Public Class frmPrint
                 cPrint.pFooter("")
                 cPrint.pEndDoc()
             End If
-            ' All three datasets are disposed whether or not their section was printed, so each
-            ' must be loaded before the run gets here. They must be reloaded before another print.
-            dsHealthControlInfant.Dispose()
-            dsHealthControlInfant = Nothing
-            dsVaccinationInfant.Dispose()
-            dsVaccinationInfant = Nothing
-            dsIllnessInfant.Dispose()
-            dsIllnessInfant = Nothing
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
         End Try

@@ -144,16 +144,6 @@ Partial Public Class frmPrint
                 cPrint.pEndDoc()
             End If
 
-            ' This is reached only when all selected sections finish without a page break. After
-            ' it the three fields are Nothing, so a later call to this method fails on them and
-            ' ends in the Catch without printing rows.
-            dsHealthControlChild.Dispose()
-            dsHealthControlChild = Nothing
-            dsVaccinationChild.Dispose()
-            dsVaccinationChild = Nothing
-            dsIllnessChild.Dispose()
-            dsIllnessChild = Nothing
-
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
         End Try
