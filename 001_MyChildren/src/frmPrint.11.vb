@@ -208,8 +208,7 @@ Partial Public Class frmPrint
             dataAdapter.Fill(dsLanguage, "Language")
             ' If there is no row for the user's language, the English captions are used instead.
             ' If English is also missing, Rows(0) below throws and the form keeps its designer
-            ' texts. The later Rows(0) lookups in WriteMidwife and PrintHealthInfant then fail as
-            ' well.
+            ' texts.
             If dsLanguage.Tables("Language").Rows.Count > 0 Then
             Else
                 strSql = "SELECT * FROM frmPrint WHERE CStr(MyLanguage) ="
@@ -218,8 +217,7 @@ Partial Public Class frmPrint
                 dsLanguage = New DataSet()
                 dataAdapter.Fill(dsLanguage, "Language")
             End If
-            ' This one row holds the form captions and also the captions used in the printed
-            ' sections and the midwife cards. It must stay loaded after the form is shown.
+            ' This one row holds the form captions; each section loads its own.
             With dsLanguage.Tables("Language").Rows(0)
                 Me.Text = .Item("Form").ToString
                 Label1.Text = .Item("Label1").ToString
@@ -279,7 +277,7 @@ Partial Public Class frmPrint
             ' but an empty field throws. The catch then leaves CheckBox2 as designed and the
             ' folder path unset. Or evaluates both sides, and CheckBox2 is enabled only when both
             ' are true.
-            If CBool(dsMyRec.Tables("MyRecord").Rows(0)!PrintUsingWord.ToString) = False Or CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWordView.ToString) = False Then
+            If CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWord.ToString) = False Or CBool(dsMyRec.Tables("MyRecord").Rows(0)!UseWordView.ToString) = False Then
                 CheckBox2.Enabled = False
             Else
                 CheckBox2.Enabled = True
@@ -338,7 +336,7 @@ Partial Public Class frmPrint
                     cPrint.pPrintM(dsHealthControlInfant.Tables("HealthControlInfant").Rows(i)!ControlNote.ToString & "", 30, cPrint.PageWidth - 30, False, False)
                     cPrint.pPrint("", -1, False)
                     ' When this check is true, the footer is printed and the method returns at
-                    ' once. The rest of the run is skipped, including the disposal at the end.
+                    ' once. The rest of the run is skipped.
                     If cPrint.pEndOfPage(0) Then
                         cPrint.pFooter("")
                         Exit Sub
@@ -408,14 +406,6 @@ Partial Public Class frmPrint
                 cPrint.pFooter("")
                 cPrint.pEndDoc()
             End If
-            ' All three datasets are disposed whether or not their section was printed, so each
-            ' must be loaded before the run gets here. They must be reloaded before another print.
-            dsHealthControlInfant.Dispose()
-            dsHealthControlInfant = Nothing
-            dsVaccinationInfant.Dispose()
-            dsVaccinationInfant = Nothing
-            dsIllnessInfant.Dispose()
-            dsIllnessInfant = Nothing
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
         End Try

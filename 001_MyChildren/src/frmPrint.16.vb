@@ -42,6 +42,7 @@ Partial Public Class frmPrint
             RadioButton33.Checked = False
             RadioButton34.Checked = False
             RadioButton35.Checked = False
+            CheckBox1.Enabled = True
         End If
     End Sub
 
@@ -388,7 +389,7 @@ Partial Public Class frmPrint
                         ElseIf CheckBox2.Checked = True Then
                             WriteFatherNotesChild()
                         ElseIf CheckBox3.Checked = True Then
-                            WriteHTMLFathersNotesInfant()
+                            WriteHTMLFathersNotesChild()
                         End If
                     End If
                 Case Is = 35 'Complete Memory Books

@@ -198,6 +198,10 @@ Partial Public Class frmPrint
             strChildName = Replace(strChildName, "Ø", "Oe")
             strChildName = Replace(strChildName, "Æ", "Ae")
             strChildName = Replace(strChildName, "Å", "Aa")
+
+            ' The web folder is the chosen child's, from its book (BookSetUp row).
+            Dim drBook As DataRow = ChildBookSetUp()
+            If drBook Is Nothing Then strHtmlFolderPath = "" Else strHtmlFolderPath = drBook.Item("HtmlFolderPath").ToString
         Catch ex As Exception
             ' A failure here only reaches the debug output. It can leave txtChild, lngChildID and
             ' strChildName out of step with each other.
@@ -281,9 +285,10 @@ Partial Public Class frmPrint
             RadioButton35.Checked = False
             RadioButton36.Checked = False
 
-            ' Options 10 and 11 disable CheckBox1 and force CheckBox2 on. Nothing in these
-            ' handlers enables CheckBox1 again.
+            ' Pictures have no printer page: options 10 and 11 switch CheckBox1 off and force
+            ' CheckBox2 on. The other section buttons enable CheckBox1 again.
             CheckBox1.Enabled = False
+            CheckBox1.Checked = False
             CheckBox2.Checked = True
 
 
@@ -329,6 +334,7 @@ Partial Public Class frmPrint
             RadioButton35.Checked = False
             RadioButton36.Checked = False
             CheckBox1.Enabled = False
+            CheckBox1.Checked = False
             CheckBox2.Checked = True
         End If
 

@@ -33,7 +33,7 @@ Partial Public Class frmPrint
             Dim PicImageStream As MemoryStream
             Dim PicImageName As String
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                               "<title>The Babtism</title></head><body bgcolor=#C0C0C0></head><body>"
 
             ' Only the first MyRecord row is used for the contact block. The same block is
@@ -94,7 +94,7 @@ Partial Public Class frmPrint
             ' The pictures are only taken when HtmlFolderPath in MyRecord is filled in, because
             ' every img src below points at strHtmlFolderPath and not at m_Path.
             If dsMyRec.Tables("MyRecord").Rows(0).Item("HtmlFolderPath").ToString <> "" Then
-                If Not BaptismRow.Item("ChurchPicture") Is Nothing Then
+                If Not IsDBNull(BaptismRow.Item("ChurchPicture")) Then
                     ImageArray = DirectCast(BaptismRow.Item("ChurchPicture"), Byte())
                     ImageStream = New MemoryStream(ImageArray)
                     BabtismImage = Image.FromStream(ImageStream)
@@ -107,7 +107,7 @@ Partial Public Class frmPrint
                     ' The saved image is Picture2.Image after the stretch call, not the stored
                     ' bytes. Image.Save(String) picks the encoding from the image itself, not from
                     ' the file extension.
-                    Picture2.Image.Save(m_Path & "\ChurchPicture.bmp")
+                    Picture2.Image.Save(IO.Path.Combine(m_Path, "ChurchPicture.bmp"))
 
                     ' Order matters here: save locally, upload, then delete. The page links only
                     ' to the uploaded copy, so the local file is not needed after the upload.
@@ -132,7 +132,7 @@ Partial Public Class frmPrint
                 ' An empty picture table runs the loop zero times and leaves only the heading row.
                 For i = 0 To dsBaptismPictures.Tables("BaptismPictures").Rows.Count - 1
                     If dsMyRec.Tables("MyRecord").Rows(0).Item("HtmlFolderPath").ToString <> "" Then
-                        If Not dsBaptismPictures.Tables("BaptismPictures").Rows(i).Item("BabtismPicture") Is Nothing Then
+                        If Not IsDBNull(dsBaptismPictures.Tables("BaptismPictures").Rows(i).Item("BabtismPicture")) Then
                             ' PictureName becomes the file name. Spaces turn into underscores so
                             ' that the unquoted src stays one token, and ø, æ, å and their
                             ' capitals become two ASCII letters. For example, "Første bad" becomes
@@ -161,7 +161,7 @@ Partial Public Class frmPrint
                             ' The same Picture2 box serves as the scratch surface for every
                             ' picture, so each save must come before the next picture is loaded
                             ' into it.
-                            Picture2.Image.Save(m_Path & "\" & PicImageName)
+                            Picture2.Image.Save(IO.Path.Combine(m_Path, PicImageName))
 
                             UploadFTPFile(PicImageName)
                             File.Delete(m_Path & "\" & PicImageName)
@@ -221,7 +221,7 @@ Partial Public Class frmPrint
         Try
             Dim FirstTimeRow As DataRow
 
-            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">" & _
+            strHTMLDocument = "<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>" & _
                             "<title>The First Times</title></head><body bgcolor=#C0C0C0></head><body>"
 
             strHTMLDocument = strHTMLDocument & "<font size=""3""><p align=""left"">" & _

@@ -16,9 +16,9 @@ Partial Public Class frmPrint
         ' Every failure is caught below and only printed. A bad row stops the loop, so later rows
         ' are skipped and no page is written or opened.
         Try
-            ' The page declares windows-1252. FileOpen writes with the system ANSI code page, so
-            ' non-ASCII letters only show correctly where that code page is 1252.
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
+            ' The page declares the encoding FileOpen writes with (Encoding.Default), so
+            ' non-ASCII letters show correctly.
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
             ' Contact fields are HTML-encoded, so an ampersand or angle bracket in a name or
             ' address shows as text instead of markup.
             strHTMLDocument &= "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherLastName").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Address1").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Zip").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Town").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Country").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("EMail").ToString) & "<br></font></p>" & "<hr>" & "<br>"
@@ -65,7 +65,7 @@ Partial Public Class frmPrint
                     ' The local file is written from whatever Picture1.Image holds after the
                     ' stretch step. It must exist before the upload and is deleted right after, so
                     ' only the uploaded copy remains.
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -87,7 +87,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     ' Upload and delete follow the same order as the stored-bytes branch: save,
                     ' upload, then remove the local copy.
@@ -142,7 +142,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Public Sub WriteHTMLPicturesChild()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument &= "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherLastName").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Address1").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Zip").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Town").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Country").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("EMail").ToString) & "<br></font></p>" & "<hr>" & "<br>"
             strHTMLDocument &= "<p align=" & Chr(34) & "left" & Chr(34) & "><b><font size=" & Chr(34) & "3" & Chr(34) & ">" & WebUtility.HtmlEncode(strChildName) & " - " & dsLanguage.Tables("Language").Rows(0)("Form").ToString & "</font></b></p>" & "<table border=" & Chr(34) & "1" & Chr(34) & " cellpadding=" & Chr(34) & "3" & Chr(34) & " cellspacing=" & Chr(34) & "3" & Chr(34) & " style=" & Chr(34) & "border-collapse: collapse" & Chr(34) & " bordercolor=" & Chr(34) & "#111111" & Chr(34) & " width=" & Chr(34) & "100%" & Chr(34) & " id=" & Chr(34) & "AutoNumber2" & Chr(34) & ">" & "<tr>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label12").ToString & "</font></b></td>"
             strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label4").ToString & "</font></b></td>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label3").ToString & "</font></b></td>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("ThePicture").ToString & "</font></b></td>" & "</tr>"
@@ -177,7 +177,7 @@ Partial Public Class frmPrint
                     Picture1.Image = bm
                     Picture1.Refresh()
                     StretchSourcePictureFromPicture(bm, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -191,7 +191,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
@@ -234,7 +234,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Public Sub WriteHTMLPicturesInfant()
         Try
-            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=windows-1252" & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
+            strHTMLDocument = "<html><head><meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & System.Text.Encoding.Default.WebName & Chr(34) & "><title>Pictures</title></head><body bgcolor=#C0C0C0></head><body>"
             strHTMLDocument &= "<font size=" & Chr(34) & "3" & Chr(34) & "><p align=" & Chr(34) & "left" & Chr(34) & ">" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherFirstName").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("MotherLastName").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Address1").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Zip").ToString) & " " & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Town").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("Country").ToString) & "<br>" & WebUtility.HtmlEncode(dsMyRec.Tables("MyRecord").Rows(0)("EMail").ToString) & "<br></font></p>" & "<hr>" & "<br>"
             strHTMLDocument &= "<p align=" & Chr(34) & "left" & Chr(34) & "><b><font size=" & Chr(34) & "3" & Chr(34) & ">" & WebUtility.HtmlEncode(strChildName) & " - " & dsLanguage.Tables("Language").Rows(0)("Form").ToString & "</font></b></p>" & "<table border=" & Chr(34) & "1" & Chr(34) & " cellpadding=" & Chr(34) & "3" & Chr(34) & " cellspacing=" & Chr(34) & "3" & Chr(34) & " style=" & Chr(34) & "border-collapse: collapse" & Chr(34) & " bordercolor=" & Chr(34) & "#111111" & Chr(34) & " width=" & Chr(34) & "100%" & Chr(34) & " id=" & Chr(34) & "AutoNumber2" & Chr(34) & ">" & "<tr>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label12").ToString & "</font></b></td>"
             strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label4").ToString & "</font></b></td>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("Label3").ToString & "</font></b></td>" & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage.Tables("Language").Rows(0)("ThePicture").ToString & "</font></b></td>" & "</tr>"
@@ -269,7 +269,7 @@ Partial Public Class frmPrint
                     Picture1.Image = bm
                     Picture1.Refresh()
                     StretchSourcePictureFromPicture(bm, Picture1)
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
                     Picture1.Image = Nothing
@@ -283,7 +283,7 @@ Partial Public Class frmPrint
                     g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
-                    Picture1.Image.Save(m_Path & "\" & strName & ".jpg")
+                    Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
                     thumb.Dispose()
                     UploadFTPFile(strName & ".jpg")
                     File.Delete(m_Path & "\" & strName & ".jpg")
