@@ -123,7 +123,7 @@ Public Class PrintTests
             bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Db.Exec("MyChildrenPic", "INSERT INTO BirthDayPictures (ChildNo, BirthdayField, PictureName, PictureInDatabase, BirthdayPicture) VALUES (1, 7, 'The cake', 1, ?)", png.ToArray())
-        Dim ftp As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -p " & port & " -w -d " & dir & " -u anna -P secret") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim ftp As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & port & " -w -d " & dir & " -u anna -P secret", AppWinStyle.Hide)
         Try
             For i As Integer = 1 To 50
                 Try
@@ -150,8 +150,7 @@ Public Class PrintTests
             Assert.Contains(web & "The_cake.jpg", html)
             Assert.False(File.Exists(Path.Combine(Db.AppDir, "Anna_Birthdays.html")))
         Finally
-            ftp.Kill()
-            ftp.WaitForExit()
+            Shell("kill " & ftp, AppWinStyle.Hide, True)
             Directory.Delete(dir, True)
         End Try
     End Sub
