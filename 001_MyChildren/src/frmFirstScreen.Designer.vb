@@ -25,14 +25,14 @@ Partial Class frmFirstScreen
         Me.SuspendLayout()
         Me.Label1.Location = New System.Drawing.Point(12, 12)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(406, 150)
-        Me.cmdOK.Location = New System.Drawing.Point(298, 180)
+        Me.Label1.Size = New System.Drawing.Size(406, 60)
+        Me.cmdOK.Location = New System.Drawing.Point(298, 84)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(120, 28)
         Me.cmdOK.Text = "OK"
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(430, 240)
+        Me.ClientSize = New System.Drawing.Size(430, 124)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.cmdOK)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
