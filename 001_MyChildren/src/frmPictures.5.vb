@@ -38,6 +38,8 @@ Partial Friend Class frmPictures
         txtNotes = {txtBirthNote, txtInfantNote, txtChildNote}
         chkInDatabase = {chkBirth, chkInfant, chkChild}
         picAlbum = {Picture1, Picture2, Picture3}
+        ' The birth album's own boxes lie under the leftover GroupBox1 of the same layout.
+        Frame2.BringToFront()
         ' Each step catches its own errors; LoadMyRec comes before LoadKids, which reads it.
         LoadMyRec()
         ShowText()
