@@ -544,7 +544,7 @@ Partial Friend Class frmBaptism
                 'get the picture from the Clipboard
                 Image1.Image = My.Computer.Clipboard.GetImage
                 'temporarily save the Picture to the App path 
-                Image1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Image1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 ' The clipboard image was just written as JPEG to this file and is read back as
                 ' bytes, so the stored data always matches the "jpeg" type. Every paste and show
                 ' button reuses TempPicture.jpeg and overwrites it.
@@ -584,7 +584,7 @@ Partial Friend Class frmBaptism
             ' ===================================================================
             If Not dsBaptism.Tables("Baptism").Rows(0)("ChurchPicture") Is Nothing Then
 
-                Image1.Image.Save(m_Path & "\TempPicture.jpeg")
+                Image1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 PictureToShow = m_Path & "\TempPicture.jpeg"
 
                 Dim ProcessPictureShow As New Process
@@ -767,7 +767,7 @@ Partial Friend Class frmBaptism
             ' ===================================================================
             If Not dsBaptismPictures.Tables("BaptismPictures").Rows(0)("BabtismPicture") Is Nothing Then
 
-                PictureBox1.Image.Save(m_Path & "\TempPicture.jpeg")
+                PictureBox1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 PictureToShow = m_Path & "\TempPicture.jpeg"
 
                 Dim ProcessPictureShow As New Process
@@ -930,7 +930,7 @@ Partial Friend Class frmBaptism
                 'get the picture from the Clipboard
                 PictureBox1.Image = My.Computer.Clipboard.GetImage
                 'temporarily save the Picture to the App path 
-                PictureBox1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                PictureBox1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 ' As in cmdPastePic, the bytes come from the JPEG just saved to the shared temp
                 ' file.
                 datFile = New IO.FileStream(m_Path & "\TempPicture.jpeg", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)

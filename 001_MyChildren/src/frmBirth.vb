@@ -742,7 +742,7 @@ Partial Class frmBirth
             ' record as it was last read.
             If Not IsDBNull(dsBirth.Tables("Birth").Rows(0).Item("HospitalPicture")) Then
                 ' save the image to disk as a JPEG
-                picHospital.Image.Save(m_Path & "\TempPicture.jpeg")
+                picHospital.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 Dim tPath As String = m_Path & "\TempPicture.jpeg"
                 ' Starting a process on a file path opens it with whatever program is registered
                 ' for the .jpeg extension.

@@ -651,7 +651,7 @@ Friend Class frmBirthDates
         Try
             If My.Computer.Clipboard.ContainsImage = True Then
                 PictureBox1.Image = My.Computer.Clipboard.GetImage
-                PictureBox1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                PictureBox1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim datFile As New FileStream(m_Path & "\TempPicture.jpeg", FileMode.Open, FileAccess.Read, FileShare.Read)
                 Dim bytPicture() As Byte
                 ReDim bytPicture(CInt(datFile.Length - 1))
@@ -685,7 +685,7 @@ Friend Class frmBirthDates
                 MsgBox("No Picture found !")
                 Exit Sub
             End If
-            PictureBox1.Image.Save(m_Path & "\TempPicture.jpeg")
+            PictureBox1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
             Dim ProcessPictureShow As New Process
             ProcessPictureShow.StartInfo.FileName = m_Path & "\TempPicture.jpeg"
             ProcessPictureShow.Start()

@@ -871,7 +871,7 @@ Friend Class frmBooks
                 ' A clipboard image has no file bytes of its own. It is therefore encoded as JPEG
                 ' into TempPicture.jpeg under m_Path and read back to get bytes for the field. The
                 ' paste and show buttons of both tabs all overwrite this same temp file.
-                Picture1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim MyStream As New IO.FileStream(m_Path & "\TempPicture.jpeg", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim FileReader As New IO.StreamReader(MyStream)
                 Dim MyData(MyStream.Length - 1) As Byte
@@ -898,7 +898,7 @@ Friend Class frmBooks
                 Picture2.Image = My.Computer.Clipboard.GetImage
                 ' As on the infant tab, the clipboard image goes through the shared temp file to
                 ' get its bytes.
-                Picture2.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Picture2.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim MyStream As New IO.FileStream(m_Path & "\TempPicture.jpeg", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim FileReader As New IO.StreamReader(MyStream)
                 Dim MyData(MyStream.Length - 1) As Byte
@@ -924,7 +924,7 @@ Friend Class frmBooks
             If Not Picture1.Image Is Nothing Then
                 ' Writes to the shared temp file and opens it with the program the shell
                 ' associates with .jpeg. This shows the picture outside the form's stretched box.
-                Picture1.Image.Save(m_Path & "\TempPicture.jpeg")
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 Dim Pic As String = m_Path & "\TempPicture.jpeg"
                 Dim MyProcess As New Process()
                 MyProcess.StartInfo.FileName = Pic
@@ -944,7 +944,7 @@ Friend Class frmBooks
 
         Try
             If Not Picture2.Image Is Nothing Then
-                Picture2.Image.Save(m_Path & "\TempPicture.jpeg")
+                Picture2.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"))
                 Dim Pic As String = m_Path & "\TempPicture.jpeg"
                 Dim MyProcess As New Process()
                 MyProcess.StartInfo.FileName = Pic

@@ -690,7 +690,7 @@ Public Class frmCountry
 
                 ' The clipboard image goes through a file so that its bytes can be read back and
                 ' stored.
-                Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
 
                 Dim bfile As New FileStream(My.Application.Info.DirectoryPath & "\TempPicture.bmp", _
                                             FileMode.Open, FileAccess.Read, FileShare.Read)

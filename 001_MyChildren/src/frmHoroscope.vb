@@ -337,7 +337,7 @@ Public Class frmHoroscope
         Try
             If My.Computer.Clipboard.ContainsImage Then
                 Picture1.Image = My.Computer.Clipboard.GetImage
-                Picture1.Image.Save(m_Path & "\TempPicture.bmp")
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
                 Dim bfile As New FileStream(m_Path & "\TempPicture.bmp", FileMode.Open, FileAccess.Read, FileShare.Read)
                 Dim buffer() As Byte
                 ReDim buffer(bfile.Length - 1)

@@ -628,7 +628,7 @@ Public Class frmHospital
             Dim fileName As String
 
             If Not Picture1.Image Is Nothing Then
-                Picture1.Image.Save(m_Path & "\TempPicture.bmp")
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
 
                 fileName = m_Path & "\TempPicture.bmp"
 

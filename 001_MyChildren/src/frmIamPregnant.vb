@@ -373,7 +373,7 @@ Partial Class frmIamPregnant
                 ' A clipboard image has no file behind it. It is written as JPEG to TempPicture.jpeg
                 ' in m_Path so its bytes can be stored.
                 Dim imgClip As Image = My.Computer.Clipboard.GetImage()
-                imgClip.Save(m_Path & "\TempPicture.jpeg", Imaging.ImageFormat.Jpeg)
+                imgClip.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), Imaging.ImageFormat.Jpeg)
                 Dim bytes As Byte() = IO.File.ReadAllBytes(m_Path & "\TempPicture.jpeg")
                 StretchSourcePictureFromPicture(New Bitmap(imgClip), picScan)
 

@@ -349,7 +349,7 @@ Public Class frmTeeth
             If My.Computer.Clipboard.ContainsImage() Then
                 picTeeth.Image = My.Computer.Clipboard.GetImage
                 ' Saved as a JPEG file first, so the stored bytes are always a JPEG.
-                picTeeth.Image.Save(m_Path & "\TempPicture.jpeg", Imaging.ImageFormat.Jpeg)
+                picTeeth.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), Imaging.ImageFormat.Jpeg)
                 Dim myPictureFileStream As New System.IO.FileStream(m_Path & "\TempPicture.jpeg", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
                 ReDim myPicture(myPictureFileStream.Length - 1)
                 myPictureFileStream.Read(myPicture, 0, myPictureFileStream.Length)
@@ -377,7 +377,7 @@ Public Class frmTeeth
                 MsgBox("No Picture found !")
                 Exit Sub
             End If
-            picTeeth.Image.Save(m_Path & "\TempPicture.jpg")
+            picTeeth.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpg"))
             Dim myProcess As New Process
             myProcess.StartInfo.FileName = m_Path & "\TempPicture.jpg"
             myProcess.Start()

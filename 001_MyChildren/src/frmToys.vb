@@ -384,7 +384,7 @@ Public Class frmToys
                 Me.Picture1.Image = My.Computer.Clipboard.GetImage
 
                 ' save the image to file
-                Me.Picture1.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Me.Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim rs As New FileStream(m_Path & "\TempPicture.jpeg",
                           FileMode.Open, FileAccess.Read,
                           FileShare.Read)
@@ -419,7 +419,7 @@ Public Class frmToys
             If Not (Picture1.Image Is Nothing) Then
                 ' The picture is written to a temporary file so that Process.Start can open it
                 ' with the program associated with the file type.
-                Picture1.Image.Save(m_Path & "\TempPicture.jpg")
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpg"))
                 strFile = m_Path & "\TempPicture.jpg"
                 Dim p As New Process()
                 p.StartInfo.FileName = strFile
@@ -835,7 +835,7 @@ Public Class frmToys
                 Picture2.Image = My.Computer.Clipboard.GetImage
 
                 ' save the image to file
-                Picture2.Image.Save(m_Path & "\TempPicture.jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Picture2.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpeg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim rs As New FileStream(m_Path & "\TempPicture.jpeg",
                           FileMode.Open, FileAccess.Read,
                           FileShare.Read)
@@ -872,7 +872,7 @@ Public Class frmToys
         Try
             Dim strFile As String
             If Not (Picture2.Image Is Nothing) Then
-                Picture2.Image.Save(m_Path & "\TempPicture.jpg")
+                Picture2.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpg"))
                 strFile = m_Path & "\TempPicture.jpg"
                 Dim p As New Process()
                 p.StartInfo.FileName = strFile

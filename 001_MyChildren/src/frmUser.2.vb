@@ -606,7 +606,7 @@ Partial Public Class frmUser
         Try
             If My.Computer.Clipboard.ContainsImage Then
                 Picture3.Image = My.Computer.Clipboard.GetImage
-                Picture3.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                Picture3.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
                 SaveBackPicture(IO.File.ReadAllBytes(My.Application.Info.DirectoryPath & "\TempPicture.bmp"))
             Else
                 MsgBox("The Clipbord does not contain any valid image!")

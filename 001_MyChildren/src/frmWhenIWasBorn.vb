@@ -492,7 +492,7 @@ Public Class frmWhenIWasBorn
             If (Picture1.Image IsNot Nothing) Then
                 ' The picture goes to a fixed temp file, overwritten each time, and is opened with
                 ' whatever program the shell links to .jpg files.
-                Picture1.Image.Save(m_Path & "\TempPicture.jpg")
+                Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.jpg"))
                 strPic = m_Path & "\TempPicture.jpg"
             Else
                 Beep()
