@@ -79,7 +79,7 @@ Partial Class frmRegister
         Me.cmdMail.Text = "Registration mail"
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(430, 240)
+        Me.ClientSize = New System.Drawing.Size(430, 200)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.txtDaysUsed)
         Me.Controls.Add(Me.Label2)
