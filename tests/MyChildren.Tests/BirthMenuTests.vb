@@ -37,27 +37,13 @@ Public Class BirthMenuTests
 
     ''' <summary>A small picture file of the given name in the temp folder, as a user would pick it.</summary>
     Private Shared Function ImageFile(ByVal name As String) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), name)
+        Dim file As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Db.AppDir, "TestPictures")).FullName, name)
         Using b As New Drawing.Bitmap(8, 6)
             b.SetPixel(1, 1, Drawing.Color.Red)
             b.Save(file, If(name.EndsWith(".png"), Drawing.Imaging.ImageFormat.Png, Drawing.Imaging.ImageFormat.Jpeg))
         End Using
         Return file
     End Function
-
-    ''' <summary>Answers the next showing of the file dialog with the names typed into it and Open.</summary>
-    Private Shared Sub Pick(ByVal dialog As FileDialog, ByVal names As String)
-        Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim open As Button = CType(field("openSaveButton"), Button)
-                               If open Is Nothing OrElse open.FindForm() Is Nothing OrElse Not open.FindForm().Visible Then Return
-                               t.Stop()
-                               CType(field("fileNameComboBox"), ComboBox).Text = names
-                               open.PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
 
     <Fact>
     Public Sub Birth_KeepsTheRecordPerChildThroughSwitchAndReopen()
@@ -211,7 +197,7 @@ Public Class BirthMenuTests
                    Raise(f.dpPurchaseDate, "OnLostFocus")
                    f.txtPrice.Text = "1234.5"
                    f.txtWhere.Text = "Babyland"
-                   Pick(f.Cmd1, pram)
+                   Ui.ChooseFile(f.Cmd1, pram)
                    f.cmdPramPicLoad.PerformClick()
                    Assert.NotNull(f.Picture1.Image)
                    f.cboChild.SelectedIndex = 1
@@ -288,7 +274,7 @@ Public Class BirthMenuTests
                    Dim f As frmPictures = Forms.frmPictures
                    Assert.Same(f.TabPage2, f.Tab1.SelectedTab)
                    Assert.Equal("Crawling", f.txtInfantName.Text)
-                   Pick(f.Cmd1, crawl)
+                   Ui.ChooseFile(f.Cmd1, crawl)
                    f.cmdInfantPicLoad.PerformClick()
                    Assert.True(f.chkInfant.Checked)
                    f.cmdInfantPicCopy.PerformClick()
@@ -324,7 +310,7 @@ Public Class BirthMenuTests
                    f.cmdCopyChild.PerformClick()
                    Ui.Pump()
                    Dim import As frmCopyAllPictures = Forms.frmCopyAllPictures
-                   Pick(import.Cmd1, """" & a & """ """ & b & """")
+                   Ui.ChooseFile(import.Cmd1, """" & a & """ """ & b & """")
                    import.cmdSelectFile.PerformClick()
                    import.cmdCopy.PerformClick()
                    Assert.Equal({"cake.jpeg", "party.png"}, f.List3.Items.Cast(Of String).OrderBy(Function(n) n))
@@ -374,7 +360,7 @@ Public Class BirthMenuTests
     <Fact>
     Public Sub Video_ImportedFilesAreListedInTheirSectionAndDeleted()
         TwoChildren()
-        Dim a As String = Path.Combine(Path.GetTempPath(), "christening.mp4"), b As String = Path.Combine(Path.GetTempPath(), "cake.mp4")
+        Dim a As String = Path.Combine(Db.AppDir, "christening.mp4"), b As String = Path.Combine(Db.AppDir, "cake.mp4")
         File.WriteAllText(a, "")
         File.WriteAllText(b, "")
         Ui.Run(Sub()
@@ -386,7 +372,7 @@ Public Class BirthMenuTests
                    f.cmdImport.PerformClick()
                    Ui.Pump()
                    Dim import As frmCopyAllVideo = Forms.frmCopyAllVideo
-                   Pick(import.Cmd1, """" & a & """ """ & b & """")
+                   Ui.ChooseFile(import.Cmd1, """" & a & """ """ & b & """")
                    import.cmdSelectFile.PerformClick()
                    import.List1.SelectedItem = b
                    import.cmdDeletePic.PerformClick()

@@ -177,20 +177,6 @@ Public Class PregnancyTests
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyControl"))
     End Sub
 
-    ''' <summary>Picks the file in the program's open-file dialog once it shows (Mono's dialog).</summary>
-    Private Shared Sub Choose(ByVal dialog As FileDialog, ByVal file As String)
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim name As ComboBox = GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog)
-                               If Not name.Visible Then Return
-                               t.Stop()
-                               name.Text = file
-                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub IamPregnant_OneRecordPerChildWithItsScanPicture()
         TwoChildren()
@@ -205,7 +191,7 @@ Public Class PregnancyTests
                    f.cmdNewRecord.PerformClick()
                    Leave(f.dpConfirmationDate, #1/15/2024#)
                    f.txtFirstPersonToKnow.Text = "Tom"
-                   Choose(f.Cmd1, file)
+                   Ui.ChooseFile(f.Cmd1, file)
                    f.Tab1.SelectedTab = f.TabPage2
                    f.cmdNewPic.PerformClick()
                    Assert.NotNull(f.picScan.Image)

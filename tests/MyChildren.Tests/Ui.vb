@@ -28,8 +28,9 @@ Friend Module Ui
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The windows were still waiting after two minutes.")
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
 
@@ -40,6 +41,29 @@ Friend Module Ui
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next showing of a file dialog (Mono's own dialog) with the names typed into
+    ''' its file name box and Open, clicking again until the dialog has gone.
+    ''' </summary>
+    Friend Sub ChooseFile(ByVal dialog As FileDialog, ByVal names As String)
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim clicked As Boolean = False
+        ' Mono opens the dialog in the folder it last used, which may be gone or very large.
+        dialog.InitialDirectory = Path.GetDirectoryName(names.Split(""""c).First(Function(n) n.Trim() <> ""))
+        AddHandler t.Tick, Sub()
+                               Dim open As Button = CType(field("openSaveButton"), Button)
+                               If open Is Nothing OrElse open.FindForm() Is Nothing OrElse Not open.FindForm().Visible Then
+                                   If clicked Then t.Stop()
+                                   Return
+                               End If
+                               CType(field("fileNameComboBox"), ComboBox).Text = names
+                               open.PerformClick()
+                               clicked = True
+                           End Sub
+        t.Start()
     End Sub
 
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
