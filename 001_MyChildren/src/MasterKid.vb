@@ -659,6 +659,27 @@ Module MasterKid
     End Function
 
     ''' <summary>
+    ''' Short date of a date column for the printed, Word and HTML pages; an empty or unreadable
+    ''' date gives an empty text.
+    ''' </summary>
+    Public Function DateText(ByVal objValue As Object) As String
+        If IsDate(objValue) Then Return CDate(objValue).ToShortDateString
+        Return ""
+    End Function
+
+    ''' <summary>Short time of a time column; an empty or unreadable time gives an empty text.</summary>
+    Public Function TimeText(ByVal objValue As Object) As String
+        If IsDate(objValue) Then Return CDate(objValue).ToShortTimeString
+        Return ""
+    End Function
+
+    ''' <summary>An amount in m_strNumberFormat, as the pages show prices, or the value as it is.</summary>
+    Public Function PriceText(ByVal objValue As Object) As String
+        If IsNumeric(objValue) Then Return Format(objValue, m_strNumberFormat)
+        Return objValue.ToString
+    End Function
+
+    ''' <summary>
     ''' This reads the current culture's currency decimal separator, not its number one. For en-US
     ''' it gives "." and the group sign below gives ",".
     ''' </summary>

@@ -130,13 +130,4 @@ Partial Public Class frmCompleteMemoryBook
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Short date of a date column; an empty date gives an empty text instead of an error that
-    ''' would lose the page.
-    ''' </summary>
-    Private Function BookDate(ByVal objValue As Object) As String
-        If IsDate(objValue) Then Return CDate(objValue).ToShortDateString
-        Return ""
-    End Function
-
 End Class

@@ -136,29 +136,13 @@ Partial Public Class frmCompleteMemoryBook
     End Function
 
     ''' <summary>
-    ''' Short time of a time column, or an empty text.
-    ''' </summary>
-    Private Function BookTime(ByVal objValue As Object) As String
-        If IsDate(objValue) Then Return CDate(objValue).ToShortTimeString
-        Return ""
-    End Function
-
-    ''' <summary>
-    ''' An amount in m_strNumberFormat, as the HTML pages show prices, or the value as it is.
-    ''' </summary>
-    Private Function BookPrice(ByVal objValue As Object) As String
-        If IsNumeric(objValue) Then Return Format(objValue, m_strNumberFormat)
-        Return objValue.ToString
-    End Function
-
-    ''' <summary>
     ''' A dated list (date and note per row) under two captions: the notes, antenatal classes
     ''' and father's notes sections.
     ''' </summary>
     Private Sub WordNotes(ByVal dtNotes As DataTable, ByVal strDateColumn As String, ByVal strNoteColumn As String, ByVal strDateLabel As String, ByVal strNoteLabel As String)
         Dim strCells As New List(Of String) From {BookLabel(strDateLabel), BookLabel(strNoteLabel)}
         For Each drNote As DataRow In dtNotes.Rows
-            strCells.AddRange({BookDate(drNote.Item(strDateColumn)), drNote.Item(strNoteColumn).ToString})
+            strCells.AddRange({DateText(drNote.Item(strDateColumn)), drNote.Item(strNoteColumn).ToString})
         Next
         WordSection()
         WordTable(2, strCells)
@@ -170,7 +154,7 @@ Partial Public Class frmCompleteMemoryBook
     Private Sub WordPictures(ByVal dtPictures As DataTable)
         Dim strCells As New List(Of String) From {BookLabel("Label12"), BookLabel("Label4"), BookLabel("Label3")}
         For Each drPicture As DataRow In dtPictures.Rows
-            strCells.AddRange({drPicture.Item("PictureName").ToString, BookDate(drPicture.Item("PictureDate")), drPicture.Item("PictureCaption").ToString})
+            strCells.AddRange({drPicture.Item("PictureName").ToString, DateText(drPicture.Item("PictureDate")), drPicture.Item("PictureCaption").ToString})
         Next
         WordSection()
         WordTable(3, strCells)
@@ -187,7 +171,7 @@ Partial Public Class frmCompleteMemoryBook
         For Each drBook As DataRow In dtBooks.Rows
             With drBook
                 strCells.AddRange({.Item("BookName").ToString, .Item("BookAuthor").ToString, .Item("BookSynopsis").ToString, .Item("BookIsbn").ToString,
-                                   BookDate(.Item("PurchaseDate")), BookPrice(.Item("PurchasePrice")), .Item("WherePurchased").ToString})
+                                   DateText(.Item("PurchaseDate")), PriceText(.Item("PurchasePrice")), .Item("WherePurchased").ToString})
             End With
         Next
         WordSection()
@@ -205,7 +189,7 @@ Partial Public Class frmCompleteMemoryBook
         Next
         For Each drToy As DataRow In dtToys.Rows
             With drToy
-                strCells.AddRange({.Item("ToyName").ToString, BookDate(.Item("PurchaseDate")), BookPrice(.Item("PurchasePrice")), .Item("ToyNote").ToString,
+                strCells.AddRange({.Item("ToyName").ToString, DateText(.Item("PurchaseDate")), PriceText(.Item("PurchasePrice")), .Item("ToyNote").ToString,
                                    If(.Item("ToyPicture").ToString <> "", .Item("ToyName").ToString, "")})
             End With
         Next
@@ -224,7 +208,7 @@ Partial Public Class frmCompleteMemoryBook
         If blnControl = True Then
             Dim strCells As New List(Of String) From {BookLabel("Label1"), BookLabel("Label7")}
             For Each drControl As DataRow In dtControl.Rows
-                strCells.AddRange({BookDate(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString})
+                strCells.AddRange({DateText(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString})
             Next
             WordText(BookLabel("FormName1"))
             WordTable(2, strCells)
@@ -233,7 +217,7 @@ Partial Public Class frmCompleteMemoryBook
             Dim strCells As New List(Of String) From {BookLabel("Label8"), BookLabel("Label3"), BookLabel("Label4"), BookLabel("Label7")}
             For Each drVaccination As DataRow In dtVaccination.Rows
                 With drVaccination
-                    strCells.AddRange({BookDate(.Item("VaccinationDate")), .Item("VaccinationByDoctor").ToString, .Item("VaccinationWhere").ToString, .Item("VaccinationNote").ToString})
+                    strCells.AddRange({DateText(.Item("VaccinationDate")), .Item("VaccinationByDoctor").ToString, .Item("VaccinationWhere").ToString, .Item("VaccinationNote").ToString})
                 End With
             Next
             WordText(BookLabel("FormName2"))
@@ -243,7 +227,7 @@ Partial Public Class frmCompleteMemoryBook
             Dim strCells As New List(Of String) From {BookLabel("Label10"), BookLabel("Label21"), BookLabel("Label6"), BookLabel("Label9")}
             For Each drIllness As DataRow In dtIllness.Rows
                 With drIllness
-                    strCells.AddRange({BookDate(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessDoctorName").ToString, .Item("IllnessNote").ToString})
+                    strCells.AddRange({DateText(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessDoctorName").ToString, .Item("IllnessNote").ToString})
                 End With
             Next
             WordText(BookLabel("FormName3"))
@@ -260,7 +244,7 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As List(Of String)
         With dsIamPregnant.Tables("IamPregnant").Rows(0)
             strCells = New List(Of String) From {
-                BookLabel("Frame1"), BookDate(.Item("ConfirmationDate")),
+                BookLabel("Frame1"), DateText(.Item("ConfirmationDate")),
                 BookLabel("Frame3"), .Item("TestTaken").ToString,
                 BookLabel("Frame2"), .Item("DoctorName").ToString,
                 BookLabel("Frame4"), .Item("FirstSign").ToString,
@@ -282,7 +266,7 @@ Partial Public Class frmCompleteMemoryBook
         Next
         For Each drControl As DataRow In dsPregnancyControl.Tables("PregnancyControl").Rows
             With drControl
-                strCells.AddRange({BookDate(.Item("ControlDate")), .Item("MidwifeName").ToString, .Item("Results").ToString, .Item("MidwifeComments").ToString,
+                strCells.AddRange({DateText(.Item("ControlDate")), .Item("MidwifeName").ToString, .Item("Results").ToString, .Item("MidwifeComments").ToString,
                                    .Item("MyWeight").ToString & " " & .Item("MyWeightDim").ToString, .Item("MyTommy").ToString & " " & .Item("MyTommyDim").ToString,
                                    .Item("Questions").ToString, .Item("OwnNotes").ToString})
             End With
@@ -311,16 +295,16 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As List(Of String)
         With dsBirth.Tables("Birth").Rows(0)
             strCells = New List(Of String) From {
-                BookLabel("Label1"), BookDate(.Item("LabourDate")),
-                BookLabel("Label3"), BookTime(.Item("LabourStartAt")),
+                BookLabel("Label1"), DateText(.Item("LabourDate")),
+                BookLabel("Label3"), TimeText(.Item("LabourStartAt")),
                 BookLabel("Label4"), .Item("LabourWhere").ToString,
                 BookLabel("Label5"), .Item("Symptoms").ToString,
-                BookLabel("Label6"), BookDate(.Item("WentToHospitalDate")),
-                BookLabel("Label7"), BookTime(.Item("WentToHospitalTime")),
+                BookLabel("Label6"), DateText(.Item("WentToHospitalDate")),
+                BookLabel("Label7"), TimeText(.Item("WentToHospitalTime")),
                 BookLabel("Label8"), .Item("WasMetBy").ToString,
                 BookLabel("Label9"), .Item("LaburDuration").ToString & " " & .Item("LaburDurationDim").ToString,
-                BookLabel("Label10"), BookDate(.Item("BirthDate")),
-                BookLabel("Label11"), BookTime(.Item("BirthTime")),
+                BookLabel("Label10"), DateText(.Item("BirthDate")),
+                BookLabel("Label11"), TimeText(.Item("BirthTime")),
                 BookLabel("WhatSex"), BookLabel(If(.Item("Girl").ToString <> "" AndAlso CBool(.Item("Girl")), "chkGirl", "chkBoy")),
                 BookLabel("Label12"), .Item("EyeColor").ToString,
                 BookLabel("Label13"), .Item("HairColor").ToString,
@@ -352,8 +336,8 @@ Partial Public Class frmCompleteMemoryBook
             strCells = New List(Of String) From {
                 BookLabel("Frame1"), .Item("DiaryNotes").ToString,
                 BookLabel("Frame2"), .Item("AcquaintanceNote").ToString,
-                BookLabel("Label1"), BookDate(.Item("LeftHospitalDate")),
-                BookLabel("Label2"), BookTime(.Item("LeftHospitalHour")),
+                BookLabel("Label1"), DateText(.Item("LeftHospitalDate")),
+                BookLabel("Label2"), TimeText(.Item("LeftHospitalHour")),
                 BookLabel("Label3"), .Item("DrivenBy").ToString,
                 BookLabel("Label4"), .Item("OurCar").ToString}
             If .Item("OurCarPic").ToString <> "" Then strCells.AddRange({BookLabel("Label5"), ""})
@@ -361,9 +345,9 @@ Partial Public Class frmCompleteMemoryBook
             strCells.AddRange({
                 BookLabel("Frame4"), "",
                 BookLabel("Label6"), .Item("OurAddress").ToString,
-                BookLabel("Label7"), BookTime(.Item("CameHomeTime")),
+                BookLabel("Label7"), TimeText(.Item("CameHomeTime")),
                 BookLabel("Label8"), .Item("WasMetBy").ToString,
-                BookLabel("Label9"), BookTime(.Item("FirstNightSleptAt")),
+                BookLabel("Label9"), TimeText(.Item("FirstNightSleptAt")),
                 BookLabel("Label10"), .Item("WokeNoOfTimes").ToString,
                 BookLabel("Label11"), .Item("FirstToVisit").ToString})
         End With
@@ -376,8 +360,8 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As List(Of String)
         With dsFirstPram.Tables("FirstPram").Rows(0)
             strCells = New List(Of String) From {
-                BookLabel("Label1"), BookDate(.Item("PurchaseDate")),
-                BookLabel("Label2"), BookPrice(.Item("PurchasePrice")),
+                BookLabel("Label1"), DateText(.Item("PurchaseDate")),
+                BookLabel("Label2"), PriceText(.Item("PurchasePrice")),
                 BookLabel("Label3"), .Item("PurchaseWhere").ToString,
                 BookLabel("Label4"), .Item("Description").ToString}
         End With
@@ -394,16 +378,16 @@ Partial Public Class frmCompleteMemoryBook
             strCells = New List(Of String) From {
                 BookLabel("Frame1"), .Item("NewsPapers").ToString,
                 BookLabel("Frame2"), "",
-                BookLabel("Label1"), BookPrice(.Item("CostBread")) & strCurrency,
-                BookLabel("Label26"), BookPrice(.Item("CostMilk")) & strCurrency,
-                BookLabel("Label2"), BookPrice(.Item("CostNewspaper")) & strCurrency,
-                BookLabel("Label3"), BookPrice(.Item("CostPetrol")) & " " & .Item("CostPetrolim").ToString & strCurrency,
-                BookLabel("Label4"), BookPrice(.Item("NormalWageHour")) & strCurrency,
+                BookLabel("Label1"), PriceText(.Item("CostBread")) & strCurrency,
+                BookLabel("Label26"), PriceText(.Item("CostMilk")) & strCurrency,
+                BookLabel("Label2"), PriceText(.Item("CostNewspaper")) & strCurrency,
+                BookLabel("Label3"), PriceText(.Item("CostPetrol")) & " " & .Item("CostPetrolim").ToString & strCurrency,
+                BookLabel("Label4"), PriceText(.Item("NormalWageHour")) & strCurrency,
                 BookLabel("Frame3"), "",
-                BookLabel("Label9"), BookPrice(.Item("ExRateYen")) & strRate,
-                BookLabel("Label10"), BookPrice(.Item("ExRateMark")) & strRate,
-                BookLabel("Label11"), BookPrice(.Item("ExRateDollar")) & strRate,
-                BookLabel("Label12"), BookPrice(.Item("ExRateEuro")) & strRate,
+                BookLabel("Label9"), PriceText(.Item("ExRateYen")) & strRate,
+                BookLabel("Label10"), PriceText(.Item("ExRateMark")) & strRate,
+                BookLabel("Label11"), PriceText(.Item("ExRateDollar")) & strRate,
+                BookLabel("Label12"), PriceText(.Item("ExRateEuro")) & strRate,
                 BookLabel("Frame4"), .Item("Fashions").ToString}
             If .Item("FashionPic").ToString <> "" Then strCells.AddRange({BookLabel("Frame5"), ""})
         End With
@@ -427,8 +411,8 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As List(Of String)
         With dsBaptism.Tables("Baptism").Rows(0)
             strCells = New List(Of String) From {
-                BookLabel("Label1"), BookDate(.Item("BaptismDate")),
-                BookLabel("Label2"), BookTime(.Item("BaptismTime")),
+                BookLabel("Label1"), DateText(.Item("BaptismDate")),
+                BookLabel("Label2"), TimeText(.Item("BaptismTime")),
                 BookLabel("Label3"), .Item("BaptismWhere").ToString,
                 BookLabel("Label4"), .Item("BaptismMinisterName").ToString,
                 BookLabel("Frame2"), .Item("GodFatherGodMother").ToString,
@@ -465,7 +449,7 @@ Partial Public Class frmCompleteMemoryBook
                 BookLabel("Label2") & " (" & .Item("LengthDim").ToString & ")",
                 BookLabel("Label3") & " (" & .Item("WeightDim").ToString & ")"}
             For intCheck As Integer = 0 To 12
-                strCells.AddRange({BookLabel("TabPage" & intCheck + 1), BookDate(.Item(intCheck & "Date")),
+                strCells.AddRange({BookLabel("TabPage" & intCheck + 1), DateText(.Item(intCheck & "Date")),
                                    .Item(intCheck & "Length").ToString, .Item(intCheck & "Weight").ToString})
             Next
         End With
@@ -500,7 +484,7 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As New List(Of String) From {BookLabel("FirstTimes"), BookLabel("Label1"), BookLabel("Label2")}
         With dsFirstTime.Tables("FirstTime").Rows(0)
             For intFirst As Integer = 0 To 10
-                strCells.AddRange({BookLabel("Frame" & intFirst + 1), BookDate(.Item(strDates(intFirst))), .Item(strNotes(intFirst)).ToString})
+                strCells.AddRange({BookLabel("Frame" & intFirst + 1), DateText(.Item(strDates(intFirst))), .Item(strNotes(intFirst)).ToString})
             Next
         End With
         WordSection()
@@ -553,7 +537,7 @@ Partial Public Class frmCompleteMemoryBook
         Dim strCells As New List(Of String) From {BookLabel("Label4"), BookLabel("Label11"), BookLabel("Label10")}
         For Each drBirthday As DataRow In dsBirthDays.Tables("BirthDays").Rows
             With drBirthday
-                strCells.AddRange({BookDate(.Item("BirthDayDate")), .Item("BirthDayGuest").ToString, .Item("BirthDayNote").ToString})
+                strCells.AddRange({DateText(.Item("BirthDayDate")), .Item("BirthDayGuest").ToString, .Item("BirthDayNote").ToString})
                 If SelectBirthdayPictures(CLng(.Item("LineCounter"))) = True Then
                     For Each drPicture As DataRow In dsBirthDayPictures.Tables("BirthDayPictures").Rows
                         strCells.AddRange({"", drPicture.Item("PictureName").ToString, ""})

@@ -65,67 +65,67 @@ Partial Public Class frmCompleteMemoryBook
                                                         "<tr>" + _
                                                         "</tr><tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage1").ToString + "</b></font></td></tr>" + _
-                                                            "<td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("0Date")) + "</font></td>" + _
+                                                            "<td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("0Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("0Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("0Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage2").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("1Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("1Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("1Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("1Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage3").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("2Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("2Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("2Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("2Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage4").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("3Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("3Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("3Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("3Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage5").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("4Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("4Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("4Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("4Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage6").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("5Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("5Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("5Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("5Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage7").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("6Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("6Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("6Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("6Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage8").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("7Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("7Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("7Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("7Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage9").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("8Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("8Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("8Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("8Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage10").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("9Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("9Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("9Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("9Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage11").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("10Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("10Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("10Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("10Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage12").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("11Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("11Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("11Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("11Weight").ToString + "</font></td></tr>" + _
                                                         "<tr>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("TabPage13").ToString + "</font></b></td></tr>" + _
-                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + BookDate(Row.Item("12Date")) + "</font></td>" + _
+                                                            "<tr><td width=""7%"" align=""center"" ><font size=""2"">" + DateText(Row.Item("12Date")) + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("12Length").ToString + "</font></td>" + _
                                                             "<td width=""7%"" align=""center"" ><font size=""2"">" + Row.Item("12Weight").ToString + "</font></td></tr>" + _
                                                     "</table>"

@@ -83,31 +83,6 @@ Partial Public Class frmPrint
     End Function
 
     ''' <summary>
-    ''' Short date of a date column; an empty or unreadable date gives an empty cell.
-    ''' </summary>
-    Private Function WordDate(ByVal objValue As Object) As String
-        If IsDate(objValue) Then Return CDate(objValue).ToShortDateString
-        Return ""
-    End Function
-
-    ''' <summary>
-    ''' Short time of a time column; an empty or unreadable time gives an empty cell.
-    ''' </summary>
-    Private Function WordTime(ByVal objValue As Object) As String
-        If IsDate(objValue) Then Return CDate(objValue).ToShortTimeString
-        Return ""
-    End Function
-
-    ''' <summary>
-    ''' An amount in m_strNumberFormat, as the printer twins show prices; an empty amount gives an
-    ''' empty cell.
-    ''' </summary>
-    Private Function WordPrice(ByVal objValue As Object) As String
-        If IsNumeric(objValue) Then Return Format(objValue, m_strNumberFormat)
-        Return objValue.ToString
-    End Function
-
-    ''' <summary>
     ''' True when a picture column holds a picture (the printer twins' test). Word gets the
     ''' picture's caption as text, not the picture itself.
     ''' </summary>
@@ -123,7 +98,7 @@ Partial Public Class frmPrint
         Try
             Dim strCells As New List(Of String) From {WordLabel(strDateLabel), WordLabel(strNoteLabel)}
             For Each drNote As DataRow In dsNotes.Tables(strTable).Rows
-                strCells.AddRange({WordDate(drNote.Item(strDateColumn)), drNote.Item(strNoteColumn).ToString})
+                strCells.AddRange({DateText(drNote.Item(strDateColumn)), drNote.Item(strNoteColumn).ToString})
             Next
             WordBegin(strSection)
             WordTable(2, strCells)
@@ -143,7 +118,7 @@ Partial Public Class frmPrint
         Try
             Dim strCells As New List(Of String) From {WordLabel("Label12"), WordLabel("Label4"), WordLabel("Label3")}
             For Each drPicture As DataRow In dsPictures.Tables(strTable).Rows
-                strCells.AddRange({drPicture.Item("PictureName").ToString, WordDate(drPicture.Item("PictureDate")), drPicture.Item("PictureCaption").ToString})
+                strCells.AddRange({drPicture.Item("PictureName").ToString, DateText(drPicture.Item("PictureDate")), drPicture.Item("PictureCaption").ToString})
             Next
             WordBegin(strSection)
             WordTable(3, strCells)
@@ -167,7 +142,7 @@ Partial Public Class frmPrint
             Dim strCells As List(Of String)
             With dsIamPregnant.Tables("IamPregnant").Rows(0)
                 strCells = New List(Of String) From {
-                    WordLabel("Frame1"), WordDate(.Item("ConfirmationDate")),
+                    WordLabel("Frame1"), DateText(.Item("ConfirmationDate")),
                     WordLabel("Frame3"), .Item("TestTaken").ToString,
                     WordLabel("Frame2"), .Item("DoctorName").ToString,
                     WordLabel("Frame4"), .Item("FirstSign").ToString,
@@ -199,7 +174,7 @@ Partial Public Class frmPrint
             Next
             For Each drControl As DataRow In dsPregnancyControl.Tables("PregnancyControl").Rows
                 With drControl
-                    strCells.AddRange({WordDate(.Item("ControlDate")), .Item("MidwifeName").ToString,
+                    strCells.AddRange({DateText(.Item("ControlDate")), .Item("MidwifeName").ToString,
                                        .Item("Results").ToString, .Item("MidwifeComments").ToString,
                                        .Item("MyWeight").ToString & "  " & .Item("MyWeightDim").ToString,
                                        .Item("MyTommy").ToString & "  " & .Item("MyTommyDim").ToString,
@@ -237,7 +212,7 @@ Partial Public Class frmPrint
         Try
             Dim strCells As New List(Of String) From {WordLabel("Label3"), WordLabel("Label1"), WordLabel("Label7")}
             For Each drRemember As DataRow In dsToRember.Tables("ToRember").Rows
-                strCells.AddRange({WordDate(drRemember.Item("WhenToRember")), drRemember.Item("Purpose").ToString, drRemember.Item("ToRemember").ToString})
+                strCells.AddRange({DateText(drRemember.Item("WhenToRember")), drRemember.Item("Purpose").ToString, drRemember.Item("ToRemember").ToString})
             Next
             WordBegin("To_Remember")
             WordTable(3, strCells)
@@ -268,16 +243,16 @@ Partial Public Class frmPrint
             Dim strCells As List(Of String)
             With dsBirth.Tables("Birth").Rows(0)
                 strCells = New List(Of String) From {
-                    WordLabel("Label1"), WordDate(.Item("LabourDate")),
-                    WordLabel("Label3"), WordTime(.Item("LabourStartAt")),
+                    WordLabel("Label1"), DateText(.Item("LabourDate")),
+                    WordLabel("Label3"), TimeText(.Item("LabourStartAt")),
                     WordLabel("Label4"), .Item("LabourWhere").ToString,
                     WordLabel("Label5"), .Item("Symptoms").ToString,
-                    WordLabel("Label6"), WordDate(.Item("WentToHospitalDate")),
-                    WordLabel("Label7"), WordTime(.Item("WentToHospitalTime")),
+                    WordLabel("Label6"), DateText(.Item("WentToHospitalDate")),
+                    WordLabel("Label7"), TimeText(.Item("WentToHospitalTime")),
                     WordLabel("Label8"), .Item("WasMetBy").ToString,
                     WordLabel("Label9"), .Item("LaburDuration").ToString & " " & .Item("LaburDurationDim").ToString,
-                    WordLabel("Label10"), WordDate(.Item("BirthDate")),
-                    WordLabel("Label11"), WordTime(.Item("BirthTime")),
+                    WordLabel("Label10"), DateText(.Item("BirthDate")),
+                    WordLabel("Label11"), TimeText(.Item("BirthTime")),
                     WordLabel("WhatSex"), WordLabel(If(Not IsDBNull(.Item("Girl")) AndAlso CBool(.Item("Girl")), "chkGirl", "chkBoy")),
                     WordLabel("Label12"), .Item("EyeColor").ToString,
                     WordLabel("Label13"), .Item("HairColor").ToString,
@@ -311,17 +286,17 @@ Partial Public Class frmPrint
                 strCells = New List(Of String) From {
                     WordLabel("Frame1"), .Item("DiaryNotes").ToString,
                     WordLabel("Frame2"), .Item("AcquaintanceNote").ToString,
-                    WordLabel("Label1"), WordDate(.Item("LeftHospitalDate")),
-                    WordLabel("Label2"), WordTime(.Item("LeftHospitalHour")),
+                    WordLabel("Label1"), DateText(.Item("LeftHospitalDate")),
+                    WordLabel("Label2"), TimeText(.Item("LeftHospitalHour")),
                     WordLabel("Label3"), .Item("DrivenBy").ToString,
                     WordLabel("Label4"), .Item("OurCar").ToString}
                 If WordHasPicture(.Item("OurCarPic")) Then strCells.AddRange({WordLabel("Label5"), ""})
                 If WordHasPicture(.Item("HospitalPic")) Then strCells.AddRange({WordLabel("Label13"), ""})
                 strCells.AddRange({
                     WordLabel("Label6"), .Item("OurAddress").ToString,
-                    WordLabel("Label7"), WordTime(.Item("CameHomeTime")),
+                    WordLabel("Label7"), TimeText(.Item("CameHomeTime")),
                     WordLabel("Label8"), .Item("WasMetBy").ToString,
-                    WordLabel("Label9"), WordTime(.Item("FirstNightSleptAt")),
+                    WordLabel("Label9"), TimeText(.Item("FirstNightSleptAt")),
                     WordLabel("Label10"), .Item("WokeNoOfTimes").ToString,
                     WordLabel("Label11"), .Item("FirstToVisit").ToString})
             End With
@@ -351,8 +326,8 @@ Partial Public Class frmPrint
             Dim strCells As List(Of String)
             With dsFirstPram.Tables("FirstPram").Rows(0)
                 strCells = New List(Of String) From {
-                    WordLabel("Label1"), WordDate(.Item("PurchaseDate")),
-                    WordLabel("Label2"), WordPrice(.Item("PurchasePrice")),
+                    WordLabel("Label1"), DateText(.Item("PurchaseDate")),
+                    WordLabel("Label2"), PriceText(.Item("PurchasePrice")),
                     WordLabel("Label3"), .Item("PurchaseWhere").ToString,
                     WordLabel("Label4"), .Item("Description").ToString}
             End With
@@ -379,16 +354,16 @@ Partial Public Class frmPrint
                 strCells = New List(Of String) From {
                     WordLabel("Frame1"), .Item("NewsPapers").ToString,
                     WordLabel("Frame2"), "",
-                    WordLabel("Label1"), WordPrice(.Item("CostBread")) & strCurrency,
-                    WordLabel("Label26"), WordPrice(.Item("CostMilk")) & strCurrency,
-                    WordLabel("Label2"), WordPrice(.Item("CostNewspaper")) & strCurrency,
+                    WordLabel("Label1"), PriceText(.Item("CostBread")) & strCurrency,
+                    WordLabel("Label26"), PriceText(.Item("CostMilk")) & strCurrency,
+                    WordLabel("Label2"), PriceText(.Item("CostNewspaper")) & strCurrency,
                     WordLabel("Label3"), .Item("CostPetrol").ToString & " " & .Item("CostPetrolim").ToString & strCurrency,
-                    WordLabel("Label4"), WordPrice(.Item("NormalWageHour")) & strCurrency,
+                    WordLabel("Label4"), PriceText(.Item("NormalWageHour")) & strCurrency,
                     WordLabel("Frame3"), "",
-                    WordLabel("Label9"), WordPrice(.Item("ExRateYen")) & strRate,
-                    WordLabel("Label10"), WordPrice(.Item("ExRateMark")) & strRate,
-                    WordLabel("Label11"), WordPrice(.Item("ExRateDollar")) & strRate,
-                    WordLabel("Label12"), WordPrice(.Item("ExRateEuro")) & strRate,
+                    WordLabel("Label9"), PriceText(.Item("ExRateYen")) & strRate,
+                    WordLabel("Label10"), PriceText(.Item("ExRateMark")) & strRate,
+                    WordLabel("Label11"), PriceText(.Item("ExRateDollar")) & strRate,
+                    WordLabel("Label12"), PriceText(.Item("ExRateEuro")) & strRate,
                     WordLabel("Frame4"), .Item("Fashions").ToString}
                 If WordHasPicture(.Item("FashionPic")) Then strCells.AddRange({WordLabel("Frame5"), ""})
             End With
@@ -421,8 +396,8 @@ Partial Public Class frmPrint
             Dim strCells As List(Of String)
             With dsBaptism.Tables("Baptism").Rows(0)
                 strCells = New List(Of String) From {
-                    WordLabel("Label1"), WordDate(.Item("BaptismDate")),
-                    WordLabel("Label2"), WordTime(.Item("BaptismTime")),
+                    WordLabel("Label1"), DateText(.Item("BaptismDate")),
+                    WordLabel("Label2"), TimeText(.Item("BaptismTime")),
                     WordLabel("Label3"), .Item("BaptismWhere").ToString,
                     WordLabel("Label4"), .Item("BaptismMinisterName").ToString}
                 If WordHasPicture(.Item("ChurchPicture")) Then strCells.AddRange({WordLabel("Label5"), ""})

@@ -16,7 +16,7 @@ Partial Public Class frmPrint
                     WordLabel("Label2") & " (" & .Item("LengthDim").ToString & ")",
                     WordLabel("Label3") & " (" & .Item("WeightDim").ToString & ")"}
                 For intCheck As Integer = 0 To 12
-                    strCells.AddRange({WordLabel("TabPage" & intCheck + 1), WordDate(.Item(intCheck & "Date")),
+                    strCells.AddRange({WordLabel("TabPage" & intCheck + 1), DateText(.Item(intCheck & "Date")),
                                        .Item(intCheck & "Length").ToString, .Item(intCheck & "Weight").ToString})
                 Next
             End With
@@ -67,7 +67,7 @@ Partial Public Class frmPrint
             Dim strCells As New List(Of String) From {WordLabel("FirstTimes"), WordLabel("Label1"), WordLabel("Label2")}
             With dsFirstTime.Tables("FirstTime").Rows(0)
                 For intFirst As Integer = 0 To 10
-                    strCells.AddRange({WordLabel("Frame" & intFirst + 1), WordDate(.Item(strDates(intFirst))), .Item(strNotes(intFirst)).ToString})
+                    strCells.AddRange({WordLabel("Frame" & intFirst + 1), DateText(.Item(strDates(intFirst))), .Item(strNotes(intFirst)).ToString})
                 Next
             End With
             WordBegin("First_Times")
@@ -131,13 +131,13 @@ Partial Public Class frmPrint
             Dim strIllnesses As New List(Of String) From {WordLabel("Label10"), WordLabel("label21"), WordLabel("label9"), WordLabel("chk" & strAge & "CalledIll"), WordLabel("Label6")}
             If boolPrint1 = True Then
                 For Each drControl As DataRow In dsControl.Tables("HealthControl" & strAge).Rows
-                    strControls.AddRange({WordDate(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString})
+                    strControls.AddRange({DateText(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString})
                 Next
             End If
             If boolPrint2 = True Then
                 For Each drVaccination As DataRow In dsVaccination.Tables("Vaccination" & strAge).Rows
                     With drVaccination
-                        strVaccinations.AddRange({WordDate(.Item("VaccinationDate")), .Item("VaccinationByDoctor").ToString, .Item("VaccinationWhere").ToString, .Item("VaccinationNote").ToString})
+                        strVaccinations.AddRange({DateText(.Item("VaccinationDate")), .Item("VaccinationByDoctor").ToString, .Item("VaccinationWhere").ToString, .Item("VaccinationNote").ToString})
                     End With
                 Next
             End If
@@ -147,9 +147,9 @@ Partial Public Class frmPrint
                         ' The doctor's name is shown only when the doctor was called, as in the
                         ' printer twins.
                         If Not IsDBNull(.Item("IllnessDoctor")) AndAlso CBool(.Item("IllnessDoctor")) Then
-                            strIllnesses.AddRange({WordDate(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessNote").ToString, WordLabel("Yes"), .Item("IllnessDoctorName").ToString})
+                            strIllnesses.AddRange({DateText(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessNote").ToString, WordLabel("Yes"), .Item("IllnessDoctorName").ToString})
                         Else
-                            strIllnesses.AddRange({WordDate(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessNote").ToString, WordLabel("No"), ""})
+                            strIllnesses.AddRange({DateText(.Item("IllnessDate")), .Item("IllnessSymptom").ToString, .Item("IllnessNote").ToString, WordLabel("No"), ""})
                         End If
                     End With
                 Next
@@ -196,7 +196,7 @@ Partial Public Class frmPrint
             For Each drBook As DataRow In dsBooks.Tables(strTable).Rows
                 With drBook
                     strCells.AddRange({.Item("BookName").ToString, .Item("BookAuthor").ToString, .Item("BookSynopsis").ToString, .Item("BookIsbn").ToString,
-                                       WordDate(.Item("PurchaseDate")), WordPrice(.Item("PurchasePrice")), .Item("WherePurchased").ToString})
+                                       DateText(.Item("PurchaseDate")), PriceText(.Item("PurchasePrice")), .Item("WherePurchased").ToString})
                 End With
             Next
             WordBegin(strSection, "Form", True)
@@ -228,7 +228,7 @@ Partial Public Class frmPrint
             Next
             For Each drToy As DataRow In dsToys.Tables(strTable).Rows
                 With drToy
-                    strCells.AddRange({.Item("ToyName").ToString, WordDate(.Item("PurchaseDate")), WordPrice(.Item("PurchasePrice")), .Item("ToyNote").ToString,
+                    strCells.AddRange({.Item("ToyName").ToString, DateText(.Item("PurchaseDate")), PriceText(.Item("PurchasePrice")), .Item("ToyNote").ToString,
                                        If(WordHasPicture(.Item("ToyPicture")), .Item("ToyName").ToString, "")})
                 End With
             Next
@@ -269,7 +269,7 @@ Partial Public Class frmPrint
             Dim strCells As New List(Of String) From {WordLabel("Label4"), WordLabel("Label11"), WordLabel("Label10")}
             For Each drBirthday As DataRow In dsBirthDays.Tables("BirthDays").Rows
                 With drBirthday
-                    strCells.AddRange({WordDate(.Item("BirthDayDate")), .Item("BirthDayGuest").ToString, .Item("BirthDayNote").ToString})
+                    strCells.AddRange({DateText(.Item("BirthDayDate")), .Item("BirthDayGuest").ToString, .Item("BirthDayNote").ToString})
                     If SelectBirthdayPictures(CLng(.Item("LineCounter"))) = True Then
                         For Each drPicture As DataRow In dsBirthDayPictures.Tables("BirthDayPictures").Rows
                             strCells.AddRange({"", drPicture.Item("PictureName").ToString, ""})

@@ -60,14 +60,6 @@ Partial Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' Short date of a date column, or an empty cell when the date is empty.
-    ''' </summary>
-    Private Function HtmlDate(ByVal objValue As Object) As String
-        If IsDate(objValue) Then Return CDate(objValue).ToShortDateString
-        Return ""
-    End Function
-
-    ''' <summary>
     ''' The growth page (frmCompleteMemoryBook WriteHTMLWeightHeight): one row of dsWeightLength
     ''' holds the thirteen checkups; checkup n is captioned TabPage(n+1) and reads nDate, nLength
     ''' and nWeight.
@@ -82,7 +74,7 @@ Partial Public Class frmPrint
                                             dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString & " (" & .Item("WeightDim").ToString & ")")
                 For intCheck As Integer = 0 To 12
                     strHTMLDocument &= "<tr><td width=""7%"" align=""left"" colspan=""3""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("TabPage" & intCheck + 1).ToString & "</font></b></td></tr>"
-                    strHTMLDocument &= HtmlCell(HtmlDate(.Item(intCheck & "Date")), .Item(intCheck & "Length").ToString, .Item(intCheck & "Weight").ToString)
+                    strHTMLDocument &= HtmlCell(DateText(.Item(intCheck & "Date")), .Item(intCheck & "Length").ToString, .Item(intCheck & "Weight").ToString)
                 Next
             End With
             strHTMLDocument &= "</table></body></html>"
@@ -131,14 +123,14 @@ Partial Public Class frmPrint
                 If boolPrint1 = True Then
                     strHTMLDocument &= HtmlHead(strChildName & " - " & .Item("FormName1").ToString, .Item("Label1").ToString, .Item("Label7").ToString)
                     For Each drControl As DataRow In dsControl.Tables("HealthControl" & strAge).Rows
-                        strHTMLDocument &= HtmlCell(HtmlDate(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString)
+                        strHTMLDocument &= HtmlCell(DateText(drControl.Item("ControlDate")), drControl.Item("ControlNote").ToString)
                     Next
                     strHTMLDocument &= "</table>"
                 End If
                 If boolPrint2 = True Then
                     strHTMLDocument &= "<br>" & HtmlHead(.Item("FormName2").ToString, .Item("Label8").ToString, .Item("Label3").ToString, .Item("Label4").ToString, .Item("Label7").ToString)
                     For Each drVaccination As DataRow In dsVaccination.Tables("Vaccination" & strAge).Rows
-                        strHTMLDocument &= HtmlCell(HtmlDate(drVaccination.Item("VaccinationDate")), drVaccination.Item("VaccinationByDoctor").ToString,
+                        strHTMLDocument &= HtmlCell(DateText(drVaccination.Item("VaccinationDate")), drVaccination.Item("VaccinationByDoctor").ToString,
                                                     drVaccination.Item("VaccinationWhere").ToString, drVaccination.Item("VaccinationNote").ToString)
                     Next
                     strHTMLDocument &= "</table>"
@@ -146,7 +138,7 @@ Partial Public Class frmPrint
                 If boolPrint3 = True Then
                     strHTMLDocument &= "<br>" & HtmlHead(.Item("FormName3").ToString, .Item("Label10").ToString, .Item("Label21").ToString, .Item("Label6").ToString, .Item("Label9").ToString)
                     For Each drIllness As DataRow In dsIllness.Tables("Illness" & strAge).Rows
-                        strHTMLDocument &= HtmlCell(HtmlDate(drIllness.Item("IllnessDate")), drIllness.Item("IllnessSymptom").ToString,
+                        strHTMLDocument &= HtmlCell(DateText(drIllness.Item("IllnessDate")), drIllness.Item("IllnessSymptom").ToString,
                                                     drIllness.Item("IllnessDoctorName").ToString, drIllness.Item("IllnessNote").ToString)
                     Next
                     strHTMLDocument &= "</table>"
