@@ -23,15 +23,10 @@ Public Class BaptismInfancyTests
         Db.Exec("MyChildren", "INSERT INTO Children (ChildNo, ChildCallingName) VALUES (1, 'Anna'), (2, 'Ben')")
     End Sub
 
-    ''' <summary>Raises a control's event as the user's mouse or focus change would.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
-    End Sub
-
     ''' <summary>A date taken with the picker: the picker leaves focus with the date set.</summary>
     Private Shared Sub Pick(ByVal dp As DateTimePicker, ByVal d As Date)
         dp.Value = d
-        Raise(dp, "LostFocus")
+        Ui.Raise(dp, "LostFocus")
     End Sub
 
     Private Shared Function Png() As Byte()
@@ -174,7 +169,7 @@ Public Class BaptismInfancyTests
                    Assert.Equal(#1/10/2020#.ToShortDateString, f.txt0Date.Text)
                    Assert.Equal("kg", f.cboWeight.Text)
                    f.TabControl1.SelectedTab = f.TabPage2
-                   Raise(f.txt1Date, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(f.txt1Date, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                    Assert.True(f.dp1Date.Visible)
                    Pick(f.dp1Date, #2/10/2020#)
                    f.txt1Weight.Text = (4.25).ToString
@@ -210,7 +205,7 @@ Public Class BaptismInfancyTests
                    Assert.Equal("Right canine", f.Label1_12.Text)
                    f.cboChild.SelectedIndex = 0
                    f.cmdNewTeeth.PerformClick()
-                   Raise(f.txtTeeth3, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(f.txtTeeth3, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                    Assert.Equal(f.txtTeeth3.Location, f.dpTeeth.Location)
                    Pick(f.dpTeeth, #9/1/2020#)
                    f.txtNote.Text = "Bit the spoon."
@@ -244,7 +239,7 @@ Public Class BaptismInfancyTests
                    Assert.Equal("Walked", f.Frame8.Text)
                    f.cboChild.SelectedIndex = 0
                    f.cmdNewFirst.PerformClick()
-                   Raise(f.txtDate8, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(f.txtDate8, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                    Assert.Same(f.Frame8, f.dpFirst.Parent)
                    Pick(f.dpFirst, #3/14/2021#)
                    f.txtNote8.Text = "Three steps to the cat."
@@ -325,7 +320,7 @@ Public Class BaptismInfancyTests
                    Main().mnuInfHealth.PerformClick()
                    Ui.Pump()
                    Dim f As frmHealth = Global.MyChildren.My.MyProject.Forms.frmHealth
-                   Raise(f, "Activated")
+                   Ui.Raise(f, "Activated")
                    Assert.Equal({"Eva  Berg"}, f.cboDoctorInfantVac.Items.Cast(Of String))
                    Assert.Equal(Drawing.Color.LightBlue, f.GroupBox1.BackColor)
                    f.cboChild.SelectedIndex = 0
@@ -377,11 +372,11 @@ Public Class BaptismInfancyTests
                    Main().mnuInfToys.PerformClick()
                    Ui.Pump()
                    Dim f As frmToys = Global.MyChildren.My.MyProject.Forms.frmToys
-                   Raise(f, "Activated")
+                   Ui.Raise(f, "Activated")
                    f.cboChild.SelectedIndex = 0
                    f.cmdbabyNew.PerformClick()
                    f.txtBabyName.Text = "Teddy"
-                   Raise(f.txtBabyName, "LostFocus")
+                   Ui.Raise(f.txtBabyName, "LostFocus")
                    Assert.Equal({"Teddy"}, f.List1.Items.Cast(Of String))
                    Pick(f.dpBabyDate, #12/24/2020#)
                    f.txtbabyPurchase.Text = "12"

@@ -4,10 +4,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class BirthMenuTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     ''' <summary>Fresh databases with two children; Anna (1) is the preferred child.</summary>
     Private Shared Sub TwoChildren()
         Db.Fresh()
@@ -28,12 +24,6 @@ Public Class BirthMenuTests
         Ui.Pump()
         Return main.MdiChildren.OfType(Of T).Single()
     End Function
-
-    ''' <summary>Raises a protected event method (OnLostFocus, OnMouseDown) as the control would.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String)
-        Dim e As EventArgs = If(method = "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0), EventArgs.Empty)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
 
     ''' <summary>A small picture file of the given name in the temp folder, as a user would pick it.</summary>
     Private Shared Function ImageFile(ByVal name As String) As String
@@ -87,12 +77,12 @@ Public Class BirthMenuTests
                    main.mnuBirthThe.PerformClick()
                    Dim f As frmBirth = Child(Of frmBirth)(main)
                    m_NewRecord = True
-                   Raise(f.txtDateLabour, "OnMouseDown")
-                   Raise(f.dpDateLabour, "OnLostFocus")
+                   Ui.Raise(f.txtDateLabour, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                   Ui.Raise(f.dpDateLabour, "LostFocus")
                    f.cboChild.SelectedIndex = 1
-                   Raise(f.txtDateLabour, "OnMouseDown")
+                   Ui.Raise(f.txtDateLabour, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                    f.dpDateLabour.Value = New Date(2021, 3, 2)
-                   Raise(f.dpDateLabour, "OnLostFocus")
+                   Ui.Raise(f.dpDateLabour, "LostFocus")
                    m_NewRecord = False
                End Sub)
         Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Birth WHERE ChildNo = 1"))
@@ -163,9 +153,9 @@ Public Class BirthMenuTests
                    Dim f As frmFathersNotesBirth = Child(Of frmFathersNotesBirth)(main)
                    Assert.Equal("Fathers Birth Notes", f.Text)
                    f.cmdNewNote.PerformClick()
-                   Raise(f.txtNoteDate, "OnMouseDown")
+                   Ui.Raise(f.txtNoteDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                    f.dpNoteDate.Value = New Date(2022, 1, 9)
-                   Raise(f.dpNoteDate, "OnLostFocus")
+                   Ui.Raise(f.dpNoteDate, "LostFocus")
                    f.txtNoteText.Text = "She cried at once"
                    f.cboChild.SelectedIndex = 1
                    Assert.Empty(f.List1.Items)
@@ -192,9 +182,9 @@ Public Class BirthMenuTests
                    Dim f As frmFirstPram = Child(Of frmFirstPram)(main)
                    Assert.Equal("My First Pram", f.Text)
                    f.cmdPramNew.PerformClick()
-                   Raise(f.txtPurchaseDate, "OnMouseDown")
+                   Ui.Raise(f.txtPurchaseDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                    f.dpPurchaseDate.Value = New Date(2019, 12, 1)
-                   Raise(f.dpPurchaseDate, "OnLostFocus")
+                   Ui.Raise(f.dpPurchaseDate, "LostFocus")
                    f.txtPrice.Text = "1234.5"
                    f.txtWhere.Text = "Babyland"
                    Ui.ChooseFile(f.Cmd1, pram)
@@ -237,9 +227,9 @@ Public Class BirthMenuTests
                    Assert.Same(f.TabPage1, f.Tab1.SelectedTab)
                    f.cmdNewBirth.PerformClick()
                    f.txtBirthName.Text = "First bath"
-                   Raise(f.txtBirthDate, "OnMouseDown")
+                   Ui.Raise(f.txtBirthDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                    f.dpBirthDate.Value = New Date(2020, 5, 6)
-                   Raise(f.dpBirthDate, "OnLostFocus")
+                   Ui.Raise(f.dpBirthDate, "LostFocus")
                    Assert.Equal({"First bath"}, f.List1.Items.Cast(Of String))
                    f.txtBirthNote.Text = "Warm water"
                    f.cboChild.SelectedIndex = 1

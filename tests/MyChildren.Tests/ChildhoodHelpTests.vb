@@ -4,10 +4,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class ChildhoodHelpTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     ''' <summary>Two children, Emma (ChildNo 1) the preferred one, and Noah (2).</summary>
     Private Shared Sub TwoChildren()
         Db.Fresh()
@@ -18,7 +14,7 @@ Public Class ChildhoodHelpTests
     Private Shared Function OpenBirthDates(ByVal main As frmMyChildren) As frmBirthDates
         main.mnuChildBirthDays.PerformClick()
         Ui.Pump()
-        DatabaseMenuTests.Raise(Forms.frmBirthDates, "Activated")
+        Ui.Raise(Forms.frmBirthDates, "Activated")
         Return Forms.frmBirthDates
     End Function
 
@@ -31,9 +27,9 @@ Public Class ChildhoodHelpTests
                    Dim bd As frmBirthDates = OpenBirthDates(main)
                    Assert.Equal("Emma", bd.cboChild.Text)
                    bd.cmdNew.PerformClick()
-                   DatabaseMenuTests.Raise(bd.txtDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(bd.txtDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                    bd.dpDate.Value = day
-                   DatabaseMenuTests.Raise(bd.dpDate, "LostFocus")
+                   Ui.Raise(bd.dpDate, "LostFocus")
                    Assert.Equal(day.ToShortDateString, bd.ListBox1.SelectedItem)
                    bd.txtGuest.Text = "Grandma and Grandpa"
                    bd.txtNote.Text = "Chocolate cake"
@@ -73,7 +69,7 @@ Public Class ChildhoodHelpTests
 
                        bd.cmdNewPicture.PerformClick()
                        bd.txtPicName.Text = "Candles"
-                       DatabaseMenuTests.Raise(bd.txtPicName, "LostFocus")
+                       Ui.Raise(bd.txtPicName, "LostFocus")
                        bd.txtPictureNote.Text = "Five candles"
                        bd.ListBox1.SelectedIndex = 0
                        Assert.Empty(bd.List2.Items)
@@ -114,7 +110,7 @@ Public Class ChildhoodHelpTests
                    Dim main As frmMyChildren = DatabaseMenuTests.OpenMain()
                    main.mnuChildFaNotes.PerformClick()
                    Ui.Pump()
-                   DatabaseMenuTests.Raise(Forms.frmFathersNotesChild, "Activated")
+                   Ui.Raise(Forms.frmFathersNotesChild, "Activated")
                    Dim fn As frmFathersNotesChild = Forms.frmFathersNotesChild
                    Assert.Equal(1, fn.List1.Items.Count)
                    fn.cboChild.SelectedIndex = 1

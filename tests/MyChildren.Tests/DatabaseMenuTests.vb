@@ -20,14 +20,6 @@ Public Class DatabaseMenuTests
         Return main.MdiChildren.OfType(Of T).Single()
     End Function
 
-    ''' <summary>
-    ''' Raises a control's event as Windows Forms does, through its On... method. A window shown
-    ''' under Xvfb without a window manager is never activated, so tests raise Activated this way.
-    ''' </summary>
-    Friend Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
-    End Sub
-
     <Fact>
     Public Sub Children_AddRenameReopenAndDelete()
         Db.Fresh()
@@ -37,7 +29,7 @@ Public Class DatabaseMenuTests
                    Dim kids As frmKids = Child(Of frmKids)(main)
                    kids.cmdNew.PerformClick()
                    kids.Text1.Text = "Emma"
-                   Raise(kids.Text1, "LostFocus")
+                   Ui.Raise(kids.Text1, "LostFocus")
                    Assert.Equal("Emma", kids.List1.SelectedItem)
                    kids.Text1.Text = "Emmy"
                    kids.Close()
@@ -61,13 +53,13 @@ Public Class DatabaseMenuTests
                    Dim kids As frmKids = Child(Of frmKids)(main)
                    kids.cmdNew.PerformClick()
                    kids.Text1.Text = "Lucas"
-                   Raise(kids.Text1, "LostFocus")
+                   Ui.Raise(kids.Text1, "LostFocus")
                    kids.chkPreferred.Checked = True
                    kids.Close()
                    main.mnuChildBirthDays.PerformClick()
                    Ui.Pump()
                    Dim bd As frmBirthDates = Global.MyChildren.My.MyProject.Forms.frmBirthDates
-                   Raise(bd, "Activated")
+                   Ui.Raise(bd, "Activated")
                    Assert.Equal({"Anna", "Lucas"}, bd.cboChild.Items.Cast(Of String).ToArray)
                    Assert.Equal("Lucas", bd.cboChild.Text)
                    Assert.Equal(bd.lstChild.Items(1).ToString, bd.txtChild.Text)
@@ -84,7 +76,7 @@ Public Class DatabaseMenuTests
                    Dim mw As frmMidWife = Child(Of frmMidWife)(main)
                    mw.cmdNew.PerformClick()
                    mw.txtFirstName.Text = "Anna"
-                   Raise(mw.txtFirstName, "LostFocus")
+                   Ui.Raise(mw.txtFirstName, "LostFocus")
                    mw.txtLastName.Text = "Berg"
                    mw.txtTown.Text = "Bergen"
                    mw.txtMidwifeEmail.Text = "anna@example.org"
@@ -112,7 +104,7 @@ Public Class DatabaseMenuTests
                    mw.cmdNew.PerformClick()
                    mw.txtFirstName.Text = "Cecilie"
                    mw.txtTown.Text = "Tromso"
-                   Raise(mw.txtFirstName, "LostFocus")
+                   Ui.Raise(mw.txtFirstName, "LostFocus")
                    mw.Close()
                End Sub)
         Assert.Equal("Oslo", Db.Scalar("MyChildren", "SELECT Town FROM Midwife WHERE FirstName = 'Berit'"))
@@ -128,7 +120,7 @@ Public Class DatabaseMenuTests
                    Dim net As frmInternet = Child(Of frmInternet)(main)
                    net.cmdNew.PerformClick()
                    net.Text1.Text = "Health office"
-                   Raise(net.Text1, "LostFocus")
+                   Ui.Raise(net.Text1, "LostFocus")
                    net.Text2.Text = "http://127.0.0.1:21099/health"
                    net.txtNote.Text = "Vaccination plan"
                    net.Close()
@@ -155,7 +147,7 @@ Public Class DatabaseMenuTests
                    dims.optLength.Checked = True
                    dims.cmdNew.PerformClick()
                    dims.Text1.Text = "mm"
-                   Raise(dims.Text1, "LostFocus")
+                   Ui.Raise(dims.Text1, "LostFocus")
                    Assert.Equal({"cm", "inch", "mm"}, dims.List1.Items.Cast(Of String).ToArray)
                    dims.Close()
                    main.mnuBirthThe.PerformClick()
@@ -208,7 +200,7 @@ Public Class DatabaseMenuTests
                    Assert.Null(horo.Picture1.Image)
                    horo.cmdNew.PerformClick()
                    horo.txtShort.Text = "Ophiuchus"
-                   Raise(horo.txtShort, "LostFocus")
+                   Ui.Raise(horo.txtShort, "LostFocus")
                    horo.txtFromDate.Text = "29.11"
                    horo.txtToDate.Text = "17.12"
                    horo.txtText.Text = "The thirteenth sign."

@@ -4,10 +4,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class FilesMenuTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     Private Shared Function Started() As frmMyChildren
         Dim f As frmMyChildren = Forms.frmMyChildren
         f.Show()
@@ -21,11 +17,6 @@ Public Class FilesMenuTests
         Ui.Pump()
         Return Forms.frmMyChildren.MdiChildren.OfType(Of T).Single()
     End Function
-
-    ''' <summary>Raises a control's event (Click, LostFocus, Activated) through its On... method.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
-        c.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     Private Shared Function Png() As Byte()
         Using ms As New MemoryStream
@@ -90,7 +81,7 @@ Public Class FilesMenuTests
                    f.Tab1.SelectedTab = f.TabPage2
                    f.cmdNewBackgroundPicRecord.PerformClick()
                    f.txtBackPictureName.Text = "Clouds"
-                   Raise(f.txtBackPictureName, "OnLostFocus")
+                   Ui.Raise(f.txtBackPictureName, "LostFocus")
                    Assert.Equal("Clouds", f.List3.Text)
                    f.List3.SelectedItem = "Stars"
                    Assert.NotNull(f.Picture3.Image)
@@ -177,7 +168,7 @@ Public Class FilesMenuTests
                    f.TabControl1.SelectedTab = f.TabPage2
                    f.cmdNew.PerformClick()
                    f.Text1.Text = "Finland"
-                   Raise(f.Text1, "OnLostFocus")
+                   Ui.Raise(f.Text1, "LostFocus")
                    Assert.Equal("Finland", f.List2.Text)
                    f.txtCapital.Text = "Helsinki"
                    f.Close()
@@ -195,7 +186,7 @@ Public Class FilesMenuTests
                    Dim f As frmCountry = Open(Of frmCountry)(Started().ToolStripMenuItem6)
                    f.TabControl1.SelectedTab = f.TabPage2
                    f.cmdNew.PerformClick()
-                   Raise(f.Text1, "OnLostFocus")
+                   Ui.Raise(f.Text1, "LostFocus")
                    f.Close()
                End Sub)
         Assert.Equal(before, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM Country"))
@@ -241,7 +232,7 @@ Public Class FilesMenuTests
                    Ui.Pump()
                    Dim help As frmHelp = Forms.frmHelp
                    ' Xvfb has no window manager to activate the new window, as a click on it would.
-                   Raise(help, "OnActivated")
+                   Ui.Raise(help, "Activated")
                    Assert.Contains("Fill in the mother", help.Text1.Text)
                    help.Text1.Text = "Type the names."
                    help.Close()
@@ -258,7 +249,7 @@ Public Class FilesMenuTests
                    Dim f As frmUser = Open(Of frmUser)(Started().ToolStripMenuItem1)
                    f.btnHelp.PerformClick()
                    Ui.Pump()
-                   Raise(Forms.frmHelp.Label1, "OnClick")
+                   Ui.Raise(Forms.frmHelp.Label1, "Click")
                    Ui.Pump()
                    Dim edit As frmEditHelp = Forms.frmEditHelp
                    Assert.Contains("Norwegian", edit.cmbLanguage1.Items.Cast(Of String))

@@ -6,10 +6,6 @@ Public Class MemoryBookTests
 
     Private Const FtpPort As Integer = 21201
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     Private Shared Function Main() As frmMyChildren
         Dim f As frmMyChildren = Forms.frmMyChildren
         f.Show()

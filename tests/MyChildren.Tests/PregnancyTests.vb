@@ -4,10 +4,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class PregnancyTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     ''' <summary>Two children, Anna (1) chosen in MyRecord and Ben (2).</summary>
     Private Shared Sub TwoChildren()
         Db.Fresh()

@@ -6,10 +6,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class PrintTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     Private Shared Function Field(ByVal f As frmPrint, ByVal name As String) As Object
         Return GetType(frmPrint).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function

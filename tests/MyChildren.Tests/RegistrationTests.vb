@@ -4,10 +4,6 @@ Imports MyChildren
 <Collection("Windows")>
 Public Class RegistrationTests
 
-    Private Shared Function Forms() As Global.MyChildren.My.MyProject.MyForms
-        Return Global.MyChildren.My.MyProject.Forms
-    End Function
-
     Private Shared Sub Installed(ByVal daysAgo As Integer)
         Db.Exec("MyChildren", "UPDATE MyRecord SET DateInstalled = ?", Today.AddDays(-daysAgo).ToString("yyyy-MM-dd HH:mm:ss"))
     End Sub

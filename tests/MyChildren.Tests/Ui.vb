@@ -34,6 +34,19 @@ Friend Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
 
+    ''' <summary>The program's default form instances (My.Forms) on this thread.</summary>
+    Friend Function Forms() As Global.MyChildren.My.MyProject.MyForms
+        Return Global.MyChildren.My.MyProject.Forms
+    End Function
+
+    ''' <summary>
+    ''' Raises a control's event through its On method, as Windows would (a click on a window
+    ''' that Xvfb without a window manager never activates, a focus leaving a box).
+    ''' </summary>
+    Friend Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
     ''' <summary>Lets the message loop run for a while, as a user waiting would.</summary>
     Friend Sub Pump(Optional ByVal milliseconds As Integer = 300)
         Dim until As Date = Now.AddMilliseconds(milliseconds)
