@@ -38,8 +38,10 @@ Partial Friend Class frmPictures
         txtNotes = {txtBirthNote, txtInfantNote, txtChildNote}
         chkInDatabase = {chkBirth, chkInfant, chkChild}
         picAlbum = {Picture1, Picture2, Picture3}
-        ' The birth album's own boxes lie under the leftover GroupBox1 of the same layout.
+        ' The birth album's own boxes lie under the leftover GroupBox1 of the same layout,
+        ' and most of them under the leftover GroupBox2 inside Frame2.
         Frame2.BringToFront()
+        GroupBox2.SendToBack()
         ' Each step catches its own errors; LoadMyRec comes before LoadKids, which reads it.
         LoadMyRec()
         ShowText()

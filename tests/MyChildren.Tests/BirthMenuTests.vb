@@ -253,6 +253,17 @@ Public Class BirthMenuTests
     End Sub
 
     <Fact>
+    Public Sub Pictures_TheBirthAlbumsBoxesTakeTheirOwnClicks()
+        TwoChildren()
+        Ui.Run(Sub()
+                   Dim f As frmPictures = OpenPictures(OpenMain())
+                   For Each c As Control In {f.cmdCopyPic, f.cmdDeletePic, f.cmdNewPic, f.cmdBirthPath, f.chkBirth, f.txtBirthPath, f.txtBirthDate, f.txtBirthNote, f.label1, f.Label2, f.Label3, f.Label4, f.Picture1}
+                       Assert.Same(c, f.Frame2.GetChildAtPoint(New Drawing.Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2), GetChildAtPointSkip.Invisible))
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Pictures_FromFileCopyPasteShowAndDelete()
         TwoChildren()
         Db.Exec("MyChildrenPic", "INSERT INTO InfancyPictures (ChildNo, PictureName, PictureDate) VALUES (1, 'Crawling', '2021-01-02 00:00:00'), (1, 'Walking', '2021-06-02 00:00:00')")
