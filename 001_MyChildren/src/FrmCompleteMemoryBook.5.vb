@@ -71,25 +71,25 @@ Partial Public Class frmCompleteMemoryBook
                     strHTMLDocument = strHTMLDocument & "<p align=""left""><b><font size=""3"">" & WebUtility.HtmlEncode(strChildName) & " - " & dsLanguage2.Tables("Language2").Rows(0).Item("Form").ToString & "</font></b></p>"
                     strHTMLDocument = strHTMLDocument & "<table border=""1"" cellpadding=""4"" cellspacing=""0"" style=""border-collapse: collapse"" bordercolor=""#111111"" width=""100%"" id=""AutoNumber2"">" & _
                             "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label1").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("LabourDate")).ToShortDateString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(.Item("LabourDate")) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label3").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("LabourStartAt")).ToShortTimeString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(.Item("LabourStartAt")) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label4").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" & WebUtility.HtmlEncode(.Item("LabourWhere").ToString) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" & WebUtility.HtmlEncode(.Item("Symptoms").ToString) & "</font></b></td></tr>" & _
                         "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("WentToHospitalDate")).ToShortDateString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(.Item("WentToHospitalDate")) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label7").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("WentToHospitalTime")).ToShortTimeString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(.Item("WentToHospitalTime")) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label8").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" & WebUtility.HtmlEncode(.Item("WasMetBy").ToString) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label9").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" & WebUtility.HtmlEncode(.Item("LaburDuration").ToString) & " " & WebUtility.HtmlEncode(.Item("LaburDurationDim").ToString) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label10").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("BirthDate")).ToShortDateString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(.Item("BirthDate")) & "</font></b></td>" & _
                         "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label11").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(.Item("BirthTime")).ToShortTimeString & "</font></b></td></tr>"
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(.Item("BirthTime")) & "</font></b></td></tr>"
                     ' Anything CBool reads as False shows the boy label. A DBNull value throws,
                     ' and no page is written.
                     If CBool(dsBirth.Tables("Birth").Rows(0).Item("Girl")) = True Then

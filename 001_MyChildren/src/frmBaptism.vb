@@ -337,11 +337,10 @@ Partial Friend Class frmBaptism
             cmdBaptism.Parameters.AddWithValue("@IWasCalled", CStr(txtNamed.Text))
             cmdBaptism.Parameters.AddWithValue("@NameChosenBy", CStr(txtChosenBy.Text))
             cmdBaptism.Parameters.AddWithValue("@GotTheNameBecause", CStr(txtGotName.Text))
-            ' Date and time are written as short strings in the current culture's format. If
-            ' txtTime is empty or not a time, CDate throws and the catch skips the whole UPDATE,
-            ' not just the time.
+            ' Date and time are written as short strings in the current culture's format; an
+            ' empty or unreadable time is written empty.
             cmdBaptism.Parameters.AddWithValue("@BaptismDate", CDate(Date1.Text).ToShortDateString)
-            cmdBaptism.Parameters.AddWithValue("@BaptismTime", CDate(txtTime.Text).ToShortTimeString)
+            cmdBaptism.Parameters.AddWithValue("@BaptismTime", If(IsDate(txtTime.Text), CDate(txtTime.Text).ToShortTimeString, ""))
             cmdBaptism.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
             cmdBaptism.ExecuteNonQuery()
 

@@ -33,8 +33,7 @@ Partial Public Class frmCompleteMemoryBook
                 For i = 0 To dsIamPregnant.Tables("IamPregnant").Rows.Count - 1
                     ' Stored values such as the child name and record fields are HtmlEncoded.
                     ' Label text from dsLanguage2 is inserted as it stands, so any markup in a
-                    ' translation is rendered. ConfirmationDate goes through CDate, so a DBNull
-                    ' date throws and the page is lost.
+                    ' translation is rendered. An empty ConfirmationDate is written empty.
                     strHTMLDocument = strHTMLDocument & "<p align=" & Chr(34) + "left" + Chr(34) + "><b><font size=" & Chr(34) + "3" + Chr(34) + ">" + _
                         System.Net.WebUtility.HtmlEncode(strChildName) + " - " + _
                         dsLanguage2.Tables("Language2").Rows(0).Item("Form").ToString + _
@@ -45,7 +44,7 @@ Partial Public Class frmCompleteMemoryBook
                             "<b><font size=" & Chr(34) + "2" + Chr(34) + ">" + dsLanguage2.Tables("Language2").Rows(0).Item("Frame1").ToString + "</font></b>" + _
                         "</td>" + _
                         "<td width=" & Chr(34) + "7%" + Chr(34) + " align=" & Chr(34) + "left" + Chr(34) + " " + _
-                            "<b><font size=" & Chr(34) + "2" + Chr(34) + ">" + CDate(dr.Item("ConfirmationDate")).ToShortDateString + "</font></b>" + _
+                            "<b><font size=" & Chr(34) + "2" + Chr(34) + ">" + DateText(dr.Item("ConfirmationDate")) + "</font></b>" + _
                         "</td>"
 
                     strHTMLDocument = strHTMLDocument + _

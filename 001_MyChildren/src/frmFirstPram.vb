@@ -332,7 +332,7 @@ Public Class frmFirstPram
             cmdInsert.CommandText = "INSERT INTO FirstPram ([ChildNo]) VALUES (?)"
             cmdInsert.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
             cmdInsert.ExecuteNonQuery()
-            SelectPram()
+            If SelectPram() Then ShowFields()
             txtPurchaseDate.Focus()
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)

@@ -542,7 +542,8 @@ Public Class frmToys
             txtBabyName.Text = myrow("ToyName").ToString & ""
             If IsDate(myrow("PurchaseDate")) Then txtBabyDate.Text = CDate(myrow("PurchaseDate")).ToShortDateString
             ' The price is shown with m_strNumberFormat, and UpdateBaby reads it back with CDbl.
-            txtbabyPurchase.Text = Format(myrow("PurchasePrice"), m_strNumberFormat)
+            ' A toy without a price keeps the "0" of ClearBaby.
+            If Not IsDBNull(myrow("PurchasePrice")) Then txtbabyPurchase.Text = Format(myrow("PurchasePrice"), m_strNumberFormat)
             txtBabyNote.Text = myrow("ToyNote").ToString & ""
             If Not myrow("ToyPicture") Is Nothing Then
 
@@ -578,7 +579,7 @@ Public Class frmToys
 
             txtChildName.Text = myrow("ToyName").ToString & ""
             If IsDate(myrow("PurchaseDate")) Then txtChildDate.Text = CDate(myrow("PurchaseDate")).ToShortDateString
-            txtChildPurchase.Text = Format(myrow("PurchasePrice"), m_strNumberFormat)
+            If Not IsDBNull(myrow("PurchasePrice")) Then txtChildPurchase.Text = Format(myrow("PurchasePrice"), m_strNumberFormat)
             txtChildNote.Text = myrow("ToyNote").ToString & ""
             If Not myrow("ToyPicture") Is Nothing Then
 
@@ -610,8 +611,7 @@ Public Class frmToys
     End Sub
     ''' <summary>
     ''' Writes the baby fields back to the row whose LineCounter is selected in List1_1. A form with
-    ''' no name writes nothing. All columns go in one statement, so a date or price that CDate or
-    ''' CDbl cannot convert skips the whole update into the Catch.
+    ''' no name writes nothing. An empty or unreadable date or price is written empty.
     ''' </summary>
     Private Sub UpdateBaby()
         Try
@@ -623,8 +623,8 @@ Public Class frmToys
                  "[PurchaseDate] = ?,[PurchasePrice] = ?,[ToyNote] = ? WHERE " & _
                  "[LineCounter] = ?"
             cmd.Parameters.AddWithValue("@ToyName", txtBabyName.Text)
-            cmd.Parameters.AddWithValue("@PurchaseDate", CDate(txtBabyDate.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@PurchasePrice", CDbl(txtbabyPurchase.Text))
+            cmd.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtBabyDate.Text), CDate(txtBabyDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtbabyPurchase.Text), CDbl(txtbabyPurchase.Text), ""))
             cmd.Parameters.AddWithValue("@ToyNote", Trim(txtBabyNote.Text))
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List1_1.SelectedItem))
             cmd.ExecuteNonQuery()
@@ -648,8 +648,8 @@ Public Class frmToys
                  "[PurchaseDate] = ?,[PurchasePrice] = ?,[ToyNote] = ? WHERE " & _
                  "[LineCounter] = ?"
             cmd.Parameters.AddWithValue("@ToyName", txtChildName.Text)
-            cmd.Parameters.AddWithValue("@PurchaseDate", CDate(txtChildDate.Text).ToShortDateString)
-            cmd.Parameters.AddWithValue("@PurchasePrice", CDbl(txtChildPurchase.Text))
+            cmd.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtChildDate.Text), CDate(txtChildDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtChildPurchase.Text), CDbl(txtChildPurchase.Text), ""))
             cmd.Parameters.AddWithValue("@ToyNote", Trim(txtChildNote.Text))
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List2_1.SelectedItem))
             cmd.ExecuteNonQuery()

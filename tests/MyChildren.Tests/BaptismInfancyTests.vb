@@ -93,6 +93,24 @@ Public Class BaptismInfancyTests
     End Sub
 
     <Fact>
+    Public Sub Baptism_WithoutATimeTheOtherFieldsAreSaved()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO Baptism (ChildNo, ChildName, BaptismDate) VALUES (1, 'Anna', '2020-05-03 00:00:00')")
+        Ui.Run(Sub()
+                   Main().mnuBapChrist.PerformClick()
+                   Dim f As frmBaptism = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("", f.txtTime.Text)
+                   f.txtWhere.Text = "St. Mary"
+                   f.txtGoodMother.Text = "Aunt Eva"
+                   f.Close()
+               End Sub)
+        Assert.Equal("St. Mary", Db.Scalar("MyChildren", "SELECT BaptismWhere FROM Baptism WHERE ChildNo = 1"))
+        Assert.Equal("Aunt Eva", Db.Scalar("MyChildren", "SELECT GodFatherGodMother FROM Baptism WHERE ChildNo = 1"))
+    End Sub
+
+    <Fact>
     Public Sub Baptism_ANewPictureThenADateEditAddsNoSecondBaptism()
         Db.Fresh()
         Kids()
@@ -364,6 +382,28 @@ Public Class BaptismInfancyTests
     End Sub
 
     <Fact>
+    Public Sub Books_AnEmptiedPriceKeepsTheOtherFieldsOnBothTabs()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO BooksToRememberInfant (ChildNo, BookName, PurchasePrice) VALUES (1, 'Gruffalo', 9.5)")
+        Db.Exec("MyChildren", "INSERT INTO BooksToRememberChild (ChildNo, BookName, PurchasePrice) VALUES (1, 'Matilda', 4)")
+        Ui.Run(Sub()
+                   Main().mnuInfBooks.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmBooks = Global.MyChildren.My.MyProject.Forms.frmBooks
+                   f.cboChild.SelectedIndex = 0
+                   f.txtInfantPrice.Text = ""
+                   f.txtInfantAuthor.Text = "Julia Donaldson"
+                   f.txtChildPrice.Text = ""
+                   f.txtChildAuthor.Text = "Roald Dahl"
+                   f.Close()
+               End Sub)
+        Assert.Equal("Julia Donaldson", Db.Scalar("MyChildren", "SELECT BookAuthor FROM BooksToRememberInfant"))
+        Assert.Equal("Roald Dahl", Db.Scalar("MyChildren", "SELECT BookAuthor FROM BooksToRememberChild"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT PurchasePrice FROM BooksToRememberChild"))
+    End Sub
+
+    <Fact>
     Public Sub Toys_ANewToysDetailsAreKept()
         Db.Fresh()
         Kids()
@@ -388,5 +428,34 @@ Public Class BaptismInfancyTests
                    f.cmdbabyDelete.PerformClick()
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM ToysToRememberInfant WHERE ChildNo = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Toys_ANewToyWithoutADateOrPriceKeepsItsDetailsOnBothTabs()
+        Db.Fresh()
+        Kids()
+        Ui.Run(Sub()
+                   Main().mnuInfToys.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmToys = Global.MyChildren.My.MyProject.Forms.frmToys
+                   Ui.Raise(f, "Activated")
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdbabyNew.PerformClick()
+                   f.txtBabyName.Text = "Teddy"
+                   Ui.Raise(f.txtBabyName, "LostFocus")
+                   f.txtbabyPurchase.Text = "12"
+                   f.txtBabyNote.Text = "From grandma."
+                   f.TabControl1.SelectedTab = f.TabPage2
+                   f.cmdChildNew.PerformClick()
+                   f.txtChildName.Text = "Bike"
+                   Ui.Raise(f.txtChildName, "LostFocus")
+                   f.txtChildPurchase.Text = ""
+                   f.txtChildNote.Text = "Red."
+                   f.cboChild.SelectedIndex = 1
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("Red.", f.txtChildNote.Text)
+               End Sub)
+        Assert.Equal(12.0, Db.Scalar("MyChildren", "SELECT PurchasePrice FROM ToysToRememberInfant WHERE ToyNote = 'From grandma.'"))
+        Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT PurchasePrice FROM ToysToRememberChild WHERE ToyNote = 'Red.'"))
     End Sub
 End Class

@@ -211,6 +211,21 @@ Public Class BirthMenuTests
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstPram"))
     End Sub
 
+    <Fact>
+    Public Sub FirstPram_NewForAChildWithAPramKeepsTheStoredPram()
+        TwoChildren()
+        Db.Exec("MyChildren", "INSERT INTO FirstPram (ChildNo, PurchaseWhere, Description) VALUES (1, 'Babyland', 'Blue')")
+        Ui.Run(Sub()
+                   Dim main As frmMyChildren = OpenMain()
+                   main.mnuBirthPram.PerformClick()
+                   Dim f As frmFirstPram = Child(Of frmFirstPram)(main)
+                   f.cmdPramNew.PerformClick()
+                   Assert.Equal("Babyland", f.txtWhere.Text)
+                   f.Close()
+               End Sub)
+        Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM FirstPram WHERE ChildNo = 1 AND (PurchaseWhere IS NOT 'Babyland' OR Description IS NOT 'Blue')"))
+    End Sub
+
     ''' <summary>The picture window as the Birth menu opens it, showing Anna's albums.</summary>
     Private Shared Function OpenPictures(ByVal main As frmMyChildren) As frmPictures
         main.mnuBirthPic.PerformClick()

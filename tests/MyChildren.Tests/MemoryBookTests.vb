@@ -81,6 +81,9 @@ Public Class MemoryBookTests
     <Fact>
     Public Sub HtmlBook_PutsTheIndexAndEverySectionPageOnTheFtpServer()
         Emma()
+        ' Pages with empty dates and times are written all the same.
+        Db.Exec("MyChildren", "INSERT INTO IamPregnant (ChildNo, DoctorName) VALUES (1, 'Dr. Berg')")
+        Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, LabourWhere, Girl) VALUES (1, 'At home', 1)")
         Dim dir As String = Path.Combine(Path.GetTempPath(), "MemoryBookFtp")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
@@ -119,6 +122,8 @@ Public Class MemoryBookTests
         Assert.Equal(28, Directory.GetFiles(dir, "Emma_*.html").Length - 1)
         Assert.Contains("Felt the first kick", File.ReadAllText(Path.Combine(dir, "Emma_Pregnancy_Notes.html")))
         Assert.Contains("A long night", File.ReadAllText(Path.Combine(dir, "Emma_Fathers_Birth_Notes.html")))
+        Assert.Contains("Dr. Berg", File.ReadAllText(Path.Combine(dir, "Emma_I_Am_Pregnant.html")))
+        Assert.Contains("At home", File.ReadAllText(Path.Combine(dir, "Emma_The_Birth.html")))
         ' A checkup without a date no longer loses the growth page.
         Assert.Contains("6.2", File.ReadAllText(Path.Combine(dir, "Emma_Height_Weight.html")))
         ' The hospital picture has its caption from frmHospital.
