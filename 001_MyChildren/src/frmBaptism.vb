@@ -276,8 +276,10 @@ Partial Friend Class frmBaptism
 
     Private Sub frmBaptism_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Saves the shown baptism before the form closes; an empty Date1 skips the save.
+        ' Saves the shown baptism and picture before the form closes; an empty Date1 skips the
+        ' baptism's save.
         UpdateFields()
+        UpdatePictureFields()
         UpdateMyRec("frmBaptism")
 
     End Sub
@@ -831,14 +833,13 @@ Partial Friend Class frmBaptism
                                   " WHERE [RecordID] = ?"
                 cmdBaptismPictures.Parameters.AddWithValue("@BabtismPicture", bytPicture)
                 cmdBaptismPictures.Parameters.AddWithValue("@PictureType", Typ)
-                ' CLng(Nothing) is 0, so with no picture selected the WHERE matches only a
-                ' RecordID of 0.
                 cmdBaptismPictures.Parameters.AddWithValue("@RecordID", CLng(List2_1.SelectedItem))
                 cmdBaptismPictures.ExecuteNonQuery()
 
-                ' These form fields reach the database only when UpdatePictureFields runs, for
-                ' example on the next picture selection or on New Picture.
+                ' These form fields reach the database when UpdatePictureFields runs: on the next
+                ' picture selection, on New Picture or when the form closes.
                 txtPicturePath.Text = ""
+                txtType.Text = Typ
                 chkInDatabase.Checked = True
 
             End With
@@ -949,6 +950,7 @@ Partial Friend Class frmBaptism
 
                 ' NO PATH - ONLY DATABASE PICTURE !
                 txtPicturePath.Text = ""
+                txtType.Text = "jpeg"
                 chkInDatabase.Checked = True
 
             Else
@@ -1187,6 +1189,9 @@ Partial Friend Class frmBaptism
                 Next ix
 
                 boolNewPicture = False
+                ' The new picture is the last by RecordID; selecting it shows it, and a picture
+                ' loaded or pasted next is saved into it.
+                List2.SelectedIndex = List2.Items.Count - 1
 
             End If
 

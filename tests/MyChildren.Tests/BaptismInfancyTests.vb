@@ -127,6 +127,34 @@ Public Class BaptismInfancyTests
     End Sub
 
     <Fact>
+    Public Sub Baptism_APictureLoadedAfterNewPictureIsStoredAndShownAfterReopening()
+        Db.Fresh()
+        Kids()
+        Dim font As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Db.AppDir, "TestPictures")).FullName, "font.png")
+        File.WriteAllBytes(font, Png())
+        Ui.Run(Sub()
+                   Main().mnuBapChrist.PerformClick()
+                   Dim f As frmBaptism = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   f.Tab1.SelectedTab = f.TabPage7
+                   f.cmdNewPicture.PerformClick()
+                   f.txtPicName.Text = "Font"
+                   Pick(f.dpPicDate, #5/3/2020#)
+                   Ui.ChooseFile(f.Cmd1, font)
+                   f.cmdLoadBapPic.PerformClick()
+                   f.Close()
+                   Main().mnuBapChrist.PerformClick()
+                   f = Open(Of frmBaptism)()
+                   f.cboChild.SelectedIndex = 0
+                   Assert.Equal("Font", f.txtPicName.Text)
+                   Assert.NotNull(f.PictureBox1.Image)
+               End Sub)
+        Assert.Equal(File.ReadAllBytes(font), Db.Scalar("MyChildrenPic", "SELECT BabtismPicture FROM BaptismPictures WHERE PictureName = 'Font'"))
+        Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM BaptismPictures WHERE PictureName = 'Font'")))
+        Assert.Equal("png", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM BaptismPictures WHERE PictureName = 'Font'"))
+    End Sub
+
+    <Fact>
     Public Sub Baptism_DeletingTheChurchPictureEmptiesIt()
         Db.Fresh()
         Kids()
