@@ -659,8 +659,8 @@ Module MasterKid
     End Function
 
     ''' <summary>
-    ''' Short date of a date column for the printed, Word and HTML pages; an empty or unreadable
-    ''' date gives an empty text.
+    ''' Short date of a date column for the printed, Word and HTML pages, or of a date box for a
+    ''' save; an empty or unreadable date gives an empty text.
     ''' </summary>
     Public Function DateText(ByVal objValue As Object) As String
         If IsDate(objValue) Then Return CDate(objValue).ToShortDateString

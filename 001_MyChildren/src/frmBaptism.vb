@@ -342,7 +342,7 @@ Partial Friend Class frmBaptism
             ' Date and time are written as short strings in the current culture's format; an
             ' empty or unreadable time is written empty.
             cmdBaptism.Parameters.AddWithValue("@BaptismDate", CDate(Date1.Text).ToShortDateString)
-            cmdBaptism.Parameters.AddWithValue("@BaptismTime", If(IsDate(txtTime.Text), CDate(txtTime.Text).ToShortTimeString, ""))
+            cmdBaptism.Parameters.AddWithValue("@BaptismTime", TimeText(txtTime.Text))
             cmdBaptism.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
             cmdBaptism.ExecuteNonQuery()
 

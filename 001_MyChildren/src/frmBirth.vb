@@ -288,8 +288,8 @@ Partial Class frmBirth
             ' An empty or unreadable date, time or duration is stored as an empty value. An
             ' unreadable weight or height makes a conversion throw before ExecuteNonQuery, and
             ' then nothing in this UPDATE is saved.
-            cmd.Parameters.AddWithValue("@BirthDate", If(IsDate(txtBirthDate.Text), CDate(txtBirthDate.Text).ToShortDateString, ""))
-            cmd.Parameters.AddWithValue("@BirthTime", If(IsDate(txtBirthTime.Text), CDate(txtBirthTime.Text).ToShortTimeString, ""))
+            cmd.Parameters.AddWithValue("@BirthDate", DateText(txtBirthDate.Text))
+            cmd.Parameters.AddWithValue("@BirthTime", TimeText(txtBirthTime.Text))
             cmd.Parameters.AddWithValue("@LaburDuration", If(IsNumeric(txtLabourDur.Text), CInt(txtLabourDur.Text), ""))
             cmd.Parameters.AddWithValue("@LaburDurationDim", cboLabourDur.Text)
             cmd.Parameters.AddWithValue("@BabyWeight", CDbl(txtWeight.Text))
@@ -582,20 +582,20 @@ Partial Class frmBirth
                                                ",[BabyLengthDim] = ?" & _
                                                ",[BirthNotes] = ?" & _
                                          " WHERE [ChildNo] = ?"
-            cmd.Parameters.AddWithValue("@LabourDate", If(IsDate(txtDateLabour.Text), CDate(txtDateLabour.Text).ToShortDateString, ""))
-            cmd.Parameters.AddWithValue("@LabourStartAt", If(IsDate(txtTimeLabour.Text), CDate(txtTimeLabour.Text).ToShortTimeString, ""))
+            cmd.Parameters.AddWithValue("@LabourDate", DateText(txtDateLabour.Text))
+            cmd.Parameters.AddWithValue("@LabourStartAt", TimeText(txtTimeLabour.Text))
             cmd.Parameters.AddWithValue("@LabourWhere", txtLabourStart.Text)
             cmd.Parameters.AddWithValue("@Symptoms", Trim(txtLabourSymp.Text))
-            cmd.Parameters.AddWithValue("@WentToHospitalDate", If(IsDate(txtHospitalDate.Text), CDate(txtHospitalDate.Text).ToShortDateString, ""))
-            cmd.Parameters.AddWithValue("@WentToHospitalTime", If(IsDate(txtHospitalTime.Text), CDate(txtHospitalTime.Text).ToShortTimeString, ""))
+            cmd.Parameters.AddWithValue("@WentToHospitalDate", DateText(txtHospitalDate.Text))
+            cmd.Parameters.AddWithValue("@WentToHospitalTime", TimeText(txtHospitalTime.Text))
             cmd.Parameters.AddWithValue("@HospitalName", Trim(txtHospitalName.Text))
             cmd.Parameters.AddWithValue("@MidwifeName", Trim(txtDoctor.Text))
             cmd.Parameters.AddWithValue("@NurseNames", Trim(txtNurse.Text))
             cmd.Parameters.AddWithValue("@WasMetBy", Trim(txtMetBy.Text))
             cmd.Parameters.AddWithValue("@LaburDuration", If(IsNumeric(txtLabourDur.Text), CInt(txtLabourDur.Text), ""))
             cmd.Parameters.AddWithValue("@LaburDurationDim", cboLabourDur.Text)
-            cmd.Parameters.AddWithValue("@BirthDate", If(IsDate(txtBirthDate.Text), CDate(txtBirthDate.Text).ToShortDateString, ""))
-            cmd.Parameters.AddWithValue("@BirthTime", If(IsDate(txtBirthTime.Text), CDate(txtBirthTime.Text).ToShortTimeString, ""))
+            cmd.Parameters.AddWithValue("@BirthDate", DateText(txtBirthDate.Text))
+            cmd.Parameters.AddWithValue("@BirthTime", TimeText(txtBirthTime.Text))
             cmd.Parameters.AddWithValue("@Girl", chkGirl.CheckState)
             cmd.Parameters.AddWithValue("@EyeColor", txtEyeColor.Text)
             cmd.Parameters.AddWithValue("@HairColor", txtHairColor.Text)

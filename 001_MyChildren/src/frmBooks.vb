@@ -513,7 +513,7 @@ Friend Class frmBooks
             comm.Parameters.AddWithValue("@BookSynopsis", Trim(txtInfantSynop.Text))
             comm.Parameters.AddWithValue("@BookIsbn", Trim(txtInfantISBN.Text))
             ' An empty or unparsable date or price is written empty; the rest is still saved.
-            comm.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtInfantDate.Text), CDate(txtInfantDate.Text).ToShortDateString, ""))
+            comm.Parameters.AddWithValue("@PurchaseDate", DateText(txtInfantDate.Text))
             comm.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtInfantPrice.Text), CDbl(txtInfantPrice.Text), ""))
             comm.Parameters.AddWithValue("@WherePurchased", Trim(txtInfantWhere.Text))
             comm.Parameters.AddWithValue("@LineCounter", CLng(List1_1.SelectedItem))
@@ -540,7 +540,7 @@ Friend Class frmBooks
             comm.Parameters.AddWithValue("@BookAuthor", Trim(txtChildAuthor.Text))
             comm.Parameters.AddWithValue("@BookSynopsis", Trim(txtChildSynop.Text))
             comm.Parameters.AddWithValue("@BookIsbn", Trim(txtChildISBN.Text))
-            comm.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtChildDate.Text), CDate(txtChildDate.Text).ToShortDateString, ""))
+            comm.Parameters.AddWithValue("@PurchaseDate", DateText(txtChildDate.Text))
             comm.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtChildPrice.Text), CDbl(txtChildPrice.Text), ""))
             comm.Parameters.AddWithValue("@WherePurchased", Trim(txtChildWhere.Text))
             comm.Parameters.AddWithValue("@LineCounter", CLng(List2_1.SelectedItem))

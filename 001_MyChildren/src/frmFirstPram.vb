@@ -204,7 +204,7 @@ Public Class frmFirstPram
             Dim cmdUpdate As New OleDbCommand("Select * from FirstPram")
             cmdUpdate.Connection = ConKids
             cmdUpdate.CommandText = "UPDATE FirstPram SET [PurchaseDate] = ?,[PurchasePrice] = ?,[PurchaseWhere] = ?,[Description] = ? WHERE [ChildNo] = ?"
-            cmdUpdate.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtPurchaseDate.Text), CDate(txtPurchaseDate.Text).ToShortDateString, ""))
+            cmdUpdate.Parameters.AddWithValue("@PurchaseDate", DateText(txtPurchaseDate.Text))
             cmdUpdate.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtPrice.Text), CDbl(txtPrice.Text), ""))
             cmdUpdate.Parameters.AddWithValue("@PurchaseWhere", Trim(txtWhere.Text))
             cmdUpdate.Parameters.AddWithValue("@Description", Trim(txtDescription.Text))

@@ -265,7 +265,7 @@ Partial Friend Class frmPictures
             cmdPicture.Connection = ConKidPic
             cmdPicture.CommandText = "UPDATE " & strTables(i) & " SET [PictureName] = ?,[PictureDate] = ?,[PictureInDatabase] = ?,[PicturePath] = ?,[PictureCaption] = ? WHERE [RecordID] = ?"
             cmdPicture.Parameters.AddWithValue("@PictureName", Trim(txtNames(i).Text))
-            cmdPicture.Parameters.AddWithValue("@PictureDate", If(IsDate(txtDates(i).Text), CDate(txtDates(i).Text).ToShortDateString, ""))
+            cmdPicture.Parameters.AddWithValue("@PictureDate", DateText(txtDates(i).Text))
             cmdPicture.Parameters.AddWithValue("@PictureInDatabase", chkInDatabase(i).Checked)
             cmdPicture.Parameters.AddWithValue("@PicturePath", txtPaths(i).Text)
             cmdPicture.Parameters.AddWithValue("@PictureCaption", txtNotes(i).Text)

@@ -623,7 +623,7 @@ Public Class frmToys
                  "[PurchaseDate] = ?,[PurchasePrice] = ?,[ToyNote] = ? WHERE " & _
                  "[LineCounter] = ?"
             cmd.Parameters.AddWithValue("@ToyName", txtBabyName.Text)
-            cmd.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtBabyDate.Text), CDate(txtBabyDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@PurchaseDate", DateText(txtBabyDate.Text))
             cmd.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtbabyPurchase.Text), CDbl(txtbabyPurchase.Text), ""))
             cmd.Parameters.AddWithValue("@ToyNote", Trim(txtBabyNote.Text))
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List1_1.SelectedItem))
@@ -648,7 +648,7 @@ Public Class frmToys
                  "[PurchaseDate] = ?,[PurchasePrice] = ?,[ToyNote] = ? WHERE " & _
                  "[LineCounter] = ?"
             cmd.Parameters.AddWithValue("@ToyName", txtChildName.Text)
-            cmd.Parameters.AddWithValue("@PurchaseDate", If(IsDate(txtChildDate.Text), CDate(txtChildDate.Text).ToShortDateString, ""))
+            cmd.Parameters.AddWithValue("@PurchaseDate", DateText(txtChildDate.Text))
             cmd.Parameters.AddWithValue("@PurchasePrice", If(IsNumeric(txtChildPurchase.Text), CDbl(txtChildPurchase.Text), ""))
             cmd.Parameters.AddWithValue("@ToyNote", Trim(txtChildNote.Text))
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List2_1.SelectedItem))
