@@ -25,16 +25,6 @@ Public Class BirthMenuTests
         Return main.MdiChildren.OfType(Of T).Single()
     End Function
 
-    ''' <summary>A small picture file of the given name in the temp folder, as a user would pick it.</summary>
-    Private Shared Function ImageFile(ByVal name As String) As String
-        Dim file As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Db.AppDir, "TestPictures")).FullName, name)
-        Using b As New Drawing.Bitmap(8, 6)
-            b.SetPixel(1, 1, Drawing.Color.Red)
-            b.Save(file, If(name.EndsWith(".png"), Drawing.Imaging.ImageFormat.Png, Drawing.Imaging.ImageFormat.Jpeg))
-        End Using
-        Return file
-    End Function
-
     <Fact>
     Public Sub Birth_KeepsTheRecordPerChildThroughSwitchAndReopen()
         TwoChildren()

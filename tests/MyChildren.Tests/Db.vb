@@ -17,6 +17,16 @@ Friend Module Db
         Next
     End Sub
 
+    ''' <summary>A small picture file of the given name in the program folder, as a user would pick it.</summary>
+    Friend Function ImageFile(ByVal name As String) As String
+        Dim file As String = Path.Combine(Directory.CreateDirectory(Path.Combine(AppDir, "TestPictures")).FullName, name)
+        Using b As New Drawing.Bitmap(8, 6)
+            b.SetPixel(1, 1, Drawing.Color.Red)
+            b.Save(file, If(name.EndsWith(".png"), Drawing.Imaging.ImageFormat.Png, Drawing.Imaging.ImageFormat.Jpeg))
+        End Using
+        Return file
+    End Function
+
     Friend Function Exec(ByVal file As String, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Using con As New SqliteConnection("Data Source=" & Path.Combine(AppDir, file & ".accdb"))
             con.Open()
