@@ -555,6 +555,8 @@ Friend Class frmBooks
     Private Sub cmdNewBookInfant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewBookInfant.Click
         UpdateFieldsInfant()
         ClearFieldsInfant()
+        ' No book stays selected, so a save before the insert finds no row to overwrite.
+        List1.SelectedIndex = -1
         ' No row is written here. The INSERT happens only in dpInfantDate_LostFocus, so a new book
         ' exists only after the user opens the date picker and leaves it with a title typed. The
         ' one m_NewRecord flag is shared with the child tab.
@@ -564,7 +566,9 @@ Friend Class frmBooks
     Private Sub cmdNewBookChild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewBookChild.Click
         UpdateFieldsChild()
         ClearFieldsChild()
-        ' As on the infant tab, the row is inserted later, when dpChildDate loses focus.
+        List2.SelectedIndex = -1
+        ' As on the infant tab, no book stays selected and the row is inserted later, when
+        ' dpChildDate loses focus.
         m_NewRecord = True
         txtChildBookName.Focus()
     End Sub

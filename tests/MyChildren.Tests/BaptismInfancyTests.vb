@@ -409,6 +409,39 @@ Public Class BaptismInfancyTests
     End Sub
 
     <Fact>
+    Public Sub Books_NewThenAnotherBookKeepsBothStoredBooksAndAPickedDateInsertsTheNewOne()
+        Db.Fresh()
+        Kids()
+        Db.Exec("MyChildren", "INSERT INTO BooksToRememberInfant (ChildNo, BookName, BookAuthor) VALUES (1, 'Gruffalo', 'Julia Donaldson'), (1, 'The Very Hungry Caterpillar', 'Eric Carle')")
+        Db.Exec("MyChildren", "INSERT INTO BooksToRememberChild (ChildNo, BookName, BookAuthor) VALUES (1, 'Matilda', 'Roald Dahl'), (1, 'Heidi', 'Johanna Spyri')")
+        Dim books = Function(table As String) Db.Scalar("MyChildren", "SELECT group_concat(BookName || ':' || IFNULL(BookAuthor, ''), ',') FROM (SELECT * FROM " & table & " ORDER BY LineCounter)")
+        Ui.Run(Sub()
+                   Main().mnuInfBooks.PerformClick()
+                   Ui.Pump()
+                   Dim f As frmBooks = Global.MyChildren.My.MyProject.Forms.frmBooks
+                   f.cboChild.SelectedIndex = 0
+                   f.List1.SelectedIndex = 1
+                   f.cmdNewBookInfant.PerformClick()
+                   f.txtInfantBookName.Text = "Moomin"
+                   f.txtInfantAuthor.Text = "Tove Jansson"
+                   f.List1.SelectedIndex = 0
+                   f.Tab1.SelectedTab = f.TabPage2
+                   f.List2.SelectedIndex = 1
+                   f.cmdNewBookChild.PerformClick()
+                   f.txtChildBookName.Text = "Momo"
+                   f.List2.SelectedIndex = 0
+                   Assert.Equal("Gruffalo:Julia Donaldson,The Very Hungry Caterpillar:Eric Carle", books("BooksToRememberInfant"))
+                   Assert.Equal("Matilda:Roald Dahl,Heidi:Johanna Spyri", books("BooksToRememberChild"))
+                   f.Tab1.SelectedTab = f.TabPage1
+                   f.cmdNewBookInfant.PerformClick()
+                   f.txtInfantBookName.Text = "Moomin"
+                   Pick(f.dpInfantDate, #7/7/2020#)
+                   Assert.Equal("Moomin", f.List1.SelectedItem)
+               End Sub)
+        Assert.Equal("Gruffalo:Julia Donaldson,The Very Hungry Caterpillar:Eric Carle,Moomin:", books("BooksToRememberInfant"))
+    End Sub
+
+    <Fact>
     Public Sub Books_AnEmptiedPriceKeepsTheOtherFieldsOnBothTabs()
         Db.Fresh()
         Kids()
