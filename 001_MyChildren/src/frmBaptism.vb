@@ -1402,9 +1402,10 @@ Partial Friend Class frmBaptism
     Private Sub cboChild_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboChild.SelectedIndexChanged
 
         Try
-            ' This runs while txtChild still holds the previous child's number. The edits are
-            ' saved to that child's Baptism row before txtChild is overwritten below.
+            ' This runs while txtChild still holds the previous child's number. The edits and the
+            ' shown picture are saved to that child's rows before txtChild is overwritten below.
             UpdateFields()
+            UpdatePictureFields()
             ClearFields()
             ' Clear pictures
             Image1.Image = Nothing

@@ -127,7 +127,7 @@ Public Class BaptismInfancyTests
     End Sub
 
     <Fact>
-    Public Sub Baptism_APictureLoadedAfterNewPictureIsStoredAndShownAfterReopening()
+    Public Sub Baptism_APictureLoadedAfterNewPictureIsStoredAndShownAfterAChildChangeAndReopening()
         Db.Fresh()
         Kids()
         Dim font As String = ImageFile("font.png")
@@ -141,6 +141,10 @@ Public Class BaptismInfancyTests
                    Pick(f.dpPicDate, #5/3/2020#)
                    Ui.ChooseFile(f.Cmd1, font)
                    f.cmdLoadBapPic.PerformClick()
+                   f.cboChild.SelectedIndex = 1
+                   f.cboChild.SelectedIndex = 0
+                   Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM BaptismPictures WHERE PictureName = 'Font'")))
+                   Assert.NotNull(f.PictureBox1.Image)
                    f.Close()
                    Main().mnuBapChrist.PerformClick()
                    f = Open(Of frmBaptism)()
