@@ -63,42 +63,41 @@ Partial Public Class frmCompleteMemoryBook
                 ' eleven milestones becomes one line of label, date and note.
                 With dsFirstTime.Tables("FirstTime").Rows(0)
 
-                    ' Every FirstTime date column must hold a value. CDate throws on DBNull, and
-                    ' the Catch then drops the whole page. The note columns go through ToString,
-                    ' which turns DBNull into an empty string. Dates follow the current culture's
+                    ' A first time not reached yet has no date and leaves its cell empty. The note
+                    ' columns go through ToString, which turns DBNull into an empty string. Dates follow the current culture's
                     ' short date format.
                     strHTMLDocument = strHTMLDocument & "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame1").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeSleep")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeSleep")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("SleepNote").ToString & "</font></b></td>" & _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame2").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeSat")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeSat")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("SatNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame3").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeCrawl")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeCrawl")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("CrawlNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame4").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeStood")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeStood")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("StoodNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame5").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeClap")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeClap")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("ClapNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame6").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeVave")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeVave")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("VaveNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame7").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstimeSpeak")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstimeSpeak")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("SpeakNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame8").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeWalk")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeWalk")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("WalkNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame9").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstimeTravel")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstimeTravel")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("TravelNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame10").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstTimeHaircut")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstTimeHaircut")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("HaircutNote").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame11").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(.Item("FirstChristmasYear")).ToShortDateString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(.Item("FirstChristmasYear")) & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " <b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("ChristmasNote").ToString & "</font></b></td></tr>"
 
                 End With

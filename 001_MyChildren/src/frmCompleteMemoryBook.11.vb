@@ -43,8 +43,8 @@ Partial Public Class frmCompleteMemoryBook
                     "<td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("BookAuthor").ToString & "</font></td>" & _
                     "<td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("BookSynopsis").ToString & "</font></td>" & _
                     "<td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("BookIsbn").ToString & "</font></td>" & _
-                    "<td width=""7%"" align=""center"" ><font size=""2"">" & CDate(dRow.Item("PurchaseDate")).ToShortDateString & "</font></td>" & _
-                    "<td width=""7%"" align=""right"" ><font size=""2"">" & Format(dRow.Item("PurchasePrice"), m_strNumberFormat) & "</font></td>" & _
+                    "<td width=""7%"" align=""center"" ><font size=""2"">" & DateText(dRow.Item("PurchaseDate")) & "</font></td>" & _
+                    "<td width=""7%"" align=""right"" ><font size=""2"">" & PriceText(dRow.Item("PurchasePrice")) & "</font></td>" & _
                     "<td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("WherePurchased").ToString & "</font></td></tr>"
                     dRow = Nothing
                 Next i
@@ -111,8 +111,8 @@ Partial Public Class frmCompleteMemoryBook
                     strTempToyName = Replace(strTempToyName, "Å", "Aa")
                     strHTMLDocument = strHTMLDocument & _
                                     "<tr><td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("ToyName").ToString & "</font></td>" & _
-                                    "<td width=""7%"" align=""center"" ><font size=""2"">" & CDate(dRow.Item("PurchaseDate")).ToShortDateString & "</font></td>" & _
-                                "<td width=""7%"" align=""right"" ><font size=""2"">" & Format(dRow.Item("PurchasePrice"), m_strNumberFormat) & "</font></td>" & _
+                                    "<td width=""7%"" align=""center"" ><font size=""2"">" & DateText(dRow.Item("PurchaseDate")) & "</font></td>" & _
+                                "<td width=""7%"" align=""right"" ><font size=""2"">" & PriceText(dRow.Item("PurchasePrice")) & "</font></td>" & _
                                     "<td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("ToyNote").ToString & "</font></td>"
                     ' A DBNull picture gives "" from ToString, so rows without a picture get no
                     ' image cell and nothing is uploaded for them.

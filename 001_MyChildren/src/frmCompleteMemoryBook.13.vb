@@ -348,8 +348,8 @@ Partial Public Class frmCompleteMemoryBook
 
                     drBooksChild = dsBooksToRememberChild.Tables("BooksToRememberChild").Rows(i)
 
-                    ' A null PurchaseDate makes CDate throw and ends the page. The price goes
-                    ' through Format with m_strNumberFormat, so every price on the page uses the
+                    ' An empty purchase date or price leaves its cell empty. The price goes
+                    ' through PriceText with m_strNumberFormat, so every price on the page uses the
                     ' same number pattern.
                     strHTMLDocument = strHTMLDocument + _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & _
@@ -370,11 +370,11 @@ Partial Public Class frmCompleteMemoryBook
                             "</font></td>" & _
                             "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & _
                         " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _
-                        CDate(drBooksChild.Item("PurchaseDate")).ToShortDateString & _
+                        DateText(drBooksChild.Item("PurchaseDate")) & _
                         "</font></td>" & _
                         "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & _
                         " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _
-                        Format(drBooksChild.Item("PurchasePrice"), m_strNumberFormat) & _
+                        PriceText(drBooksChild.Item("PurchasePrice")) & _
                         "</font></td>" & _
                         "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & _
                         " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _
@@ -487,7 +487,7 @@ Partial Public Class frmCompleteMemoryBook
 
                     drToysChild = dsToysToRememberChild.Tables("ToysToRememberChild").Rows(i)
 
-                    ' A null PurchaseDate makes CDate throw and ends the page. ToyName and ToyNote
+                    ' An empty purchase date or price leaves its cell empty. ToyName and ToyNote
                     ' get a trailing space, so an empty value still produces a cell with content.
                     strHTMLDocument = strHTMLDocument + _
                         "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & _
@@ -496,11 +496,11 @@ Partial Public Class frmCompleteMemoryBook
                             "</font></td>" & _
                         "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & _
                             " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _
-                            CDate(drToysChild.Item("PurchaseDate")).ToShortDateString & _
+                            DateText(drToysChild.Item("PurchaseDate")) & _
                             "</font></td>" & _
                         "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & _
                             " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _
-                            Format(drToysChild.Item("PurchasePrice"), m_strNumberFormat) & _
+                            PriceText(drToysChild.Item("PurchasePrice")) & _
                             "</font></td>" & _
                         "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & _
                             " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & _

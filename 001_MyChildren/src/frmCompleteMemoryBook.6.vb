@@ -176,10 +176,10 @@ Partial Public Class frmCompleteMemoryBook
                     strHTMLDocument = strHTMLDocument & "<table border=""1"" cellpadding=""4"" cellspacing=""0"" style=""border-collapse: collapse"" bordercolor=""#111111"" width=""100%"" id=""AutoNumber2"">" & _
                                 "<tr>" & _
                                     "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label1").ToString + "</font></b></td>" & _
-                                    "<td width=""7%"" align=""left"" ><b><font size=""2"">" + CDate(.Item("PurchaseDate")).ToShortDateString + "</font></b></td>" & _
+                                    "<td width=""7%"" align=""left"" ><b><font size=""2"">" + DateText(.Item("PurchaseDate")) + "</font></b></td>" & _
                                 "<tr>" & _
                                     "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label2").ToString + "</font></b></td>" & _
-                                    "<td width=""7%"" align=""left"" ><b><font size=""2"">" + Format(.Item("PurchasePrice"), "###,##0.00") + "</font></b></td>" & _
+                                    "<td width=""7%"" align=""left"" ><b><font size=""2"">" + PriceText(.Item("PurchasePrice")) + "</font></b></td>" & _
                                 "<tr>" & _
                                     "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label3").ToString + "</font></b></td>" & _
                                         "<td width=""7%"" align=""left"" ><b><font size=""2"">" + .Item("PurchaseWhere").ToString + "</font></b></td>" & _

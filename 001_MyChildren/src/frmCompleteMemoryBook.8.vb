@@ -208,7 +208,7 @@ Partial Public Class frmCompleteMemoryBook
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + CDate(row.Item("BaptismDate")).ToShortDateString + "</font></b></td>" + _
                                                             "<tr>" + _
                                                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label2").ToString + "</font></b></td>" + _
-                                                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" + CDate(row.Item("BaptismTime")).ToShortTimeString + "</font></b></td>" + _
+                                                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" + TimeText(row.Item("BaptismTime")) + "</font></b></td>" + _
                                                             "<tr>" + _
                                                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" + dsLanguage2.Tables("Language2").Rows(0).Item("Label3").ToString + "</font></b></td>" + _
                                                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" + row.Item("BaptismWhere").ToString + "</font></b></td>" + _

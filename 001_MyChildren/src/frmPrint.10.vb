@@ -37,8 +37,8 @@ Partial Public Class frmPrint
                 Dim drToysToRememberInfant As DataRow = dsToysToRememberInfant.Tables("ToysToRememberInfant").Rows(I)
 
                 strHTMLDocument = strHTMLDocument & "<tr><td width=""7%"" align=""left"" ><font size=""2"">" & drToysToRememberInfant("ToyName").ToString & "</font></td>" & _
-                "<td width=""7%"" align=""center"" ><font size=""2"">" & CDate(drToysToRememberInfant("PurchaseDate")).ToShortDateString() & "</font></td>" & _
-                "<td width=""7%"" align=""right"" ><font size=""2"">" & Format(drToysToRememberInfant("PurchasePrice"), MasterKid.m_strNumberFormat) & "</font></td>" & _
+                "<td width=""7%"" align=""center"" ><font size=""2"">" & DateText(drToysToRememberInfant("PurchaseDate")) & "</font></td>" & _
+                "<td width=""7%"" align=""right"" ><font size=""2"">" & PriceText(drToysToRememberInfant("PurchasePrice")) & "</font></td>" & _
                 "<td width=""7%"" align=""left"" ><font size=""2"">" & drToysToRememberInfant("ToyNote").ToString & "</font></td>"
 
                 ' A row with no stored picture, whether null or DBNull, gets no picture file and
@@ -152,8 +152,8 @@ Partial Public Class frmPrint
                 Dim drToysToRememberChild As DataRow = dsToysToRememberChild.Tables("ToysToRememberChild").Rows(I)
 
                 strHTMLDocument = strHTMLDocument & "<tr><td width=""7%"" align=""left"" ><font size=""2"">" & drToysToRememberChild("ToyName").ToString & "</font></td>" & _
-                "<td width=""7%"" align=""center"" ><font size=""2"">" & CDate(drToysToRememberChild("PurchaseDate")).ToShortDateString() & "</font></td>" & _
-                "<td width=""7%"" align=""right"" ><font size=""2"">" & Format(drToysToRememberChild("PurchasePrice"), MasterKid.m_strNumberFormat) & "</font></td>" & _
+                "<td width=""7%"" align=""center"" ><font size=""2"">" & DateText(drToysToRememberChild("PurchaseDate")) & "</font></td>" & _
+                "<td width=""7%"" align=""right"" ><font size=""2"">" & PriceText(drToysToRememberChild("PurchasePrice")) & "</font></td>" & _
                 "<td width=""7%"" align=""left"" ><font size=""2"">" & drToysToRememberChild("ToyNote").ToString & "</font></td>"
 
                 If drToysToRememberChild("ToyPicture") IsNot Nothing AndAlso Not IsDBNull(drToysToRememberChild("ToyPicture")) Then

@@ -294,7 +294,7 @@ Partial Public Class frmPrint
                 .pPrint(CType(dsBaptism.Tables("Baptism").Rows(0)("BaptismDate"), Date).ToShortDateString(), 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label2").ToString(), 30, True)
 
-                .pPrint(CDate(dsBaptism.Tables("Baptism").Rows(0)("BaptismTime").ToString()).ToShortTimeString, 300, False)
+                .pPrint(TimeText(dsBaptism.Tables("Baptism").Rows(0)("BaptismTime").ToString()), 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label3").ToString(), 30, True)
 
                 .pPrintM(dsBaptism.Tables("Baptism").Rows(0)("BaptismWhere").ToString() & "", 300, .PageWidth - 30, False, False)
@@ -413,12 +413,12 @@ Partial Public Class frmPrint
                 If IsDate(tabBooks.Rows(i)("PurchaseDate")) = True Then
 
 
-                    cPrint.pPrint(CType(tabBooks.Rows(i)("PurchaseDate"), Date).ToShortDateString(), 830, False)
+                    cPrint.pPrint(DateText(tabBooks.Rows(i)("PurchaseDate")), 830, False)
                 End If
 
                 ' The price uses m_strNumberFormat and is right-justified at 950, so its right
                 ' edge lines up across rows.
-                cPrint.pRightJust(Format(tabBooks.Rows(i)("PurchasePrice"), m_strNumberFormat), 950, False)
+                cPrint.pRightJust(PriceText(tabBooks.Rows(i)("PurchasePrice")), 950, False)
 
                 cPrint.pPrintM(tabBooks.Rows(i)("WherePurchased").ToString() & "", 1000, cPrint.PageWidth - 30, False, False)
 

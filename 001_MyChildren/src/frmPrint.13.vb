@@ -29,10 +29,10 @@ Partial Public Class frmPrint
 
                 .pPrint("", -1, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label1").ToString(), 30, True)
-                .pPrint(CDate(dsFirstPram.Tables("FirstPram").Rows(0).Item("PurchaseDate")).ToShortDateString(), 300, False)
+                .pPrint(DateText(dsFirstPram.Tables("FirstPram").Rows(0).Item("PurchaseDate")), 300, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label2").ToString(), 30, True)
-                .pPrint(Format(dsFirstPram.Tables("FirstPram").Rows(0).Item("PurchasePrice"), MasterKid.m_strNumberFormat), 300, False)
+                .pPrint(PriceText(dsFirstPram.Tables("FirstPram").Rows(0).Item("PurchasePrice")), 300, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString(), 30, True)
                 ' Long text wraps between x 300 and PageWidth - 30, a right margin equal to the 30
@@ -75,7 +75,7 @@ Partial Public Class frmPrint
             End With
         Catch ex As Exception
             ' Debug.Print runs only in debug builds, so in a release build a failure here leaves
-            ' no trace. Examples are an empty FirstPram table or a DBNull PurchaseDate. The
+            ' no trace. An example is an empty FirstPram table. The
             ' failure skips the rest of the page, the footer and pEndDoc.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
         End Try
@@ -110,53 +110,51 @@ Partial Public Class frmPrint
                 ' milestone rows.
                 .FontBold = False
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame1").ToString(), 30, True)
-                ' CDate throws on a DBNull date. The Catch then drops every later milestone, the
-                ' footer and pEndDoc, so every milestone date must hold a value for this page to
-                ' finish.
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeSleep")).ToShortDateString(), 300, True)
+                ' A milestone not reached yet has no date and prints an empty date.
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeSleep")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("SleepNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame2").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeSat")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeSat")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("SatNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame3").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeCrawl")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeCrawl")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("CrawlNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame4").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeStood")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeStood")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("StoodNote").ToString(), 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame5").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeClap")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeClap")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("ClapNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame6").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeVave")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeVave")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("VaveNote").ToString(), 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame7").ToString(), 30, True)
                 ' Column names must match the FirstTime table as spelled, including FirstimeSpeak
                 ' and FirstimeTravel. Changing the spelling here alone throws on a missing column,
                 ' and the Catch then drops the rest of the page.
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstimeSpeak")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstimeSpeak")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("SpeakNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame8").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeWalk")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeWalk")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("WalkNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame9").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstimeTravel")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstimeTravel")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("TravelNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame10").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeHaircut")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstTimeHaircut")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("HaircutNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame11").ToString(), 30, True)
-                .pPrint(CDate(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstChristmasYear")).ToShortDateString(), 300, True)
+                .pPrint(DateText(dsFirstTime.Tables("FirstTime").Rows(0).Item("FirstChristmasYear")), 300, True)
                 .pPrintM(dsFirstTime.Tables("FirstTime").Rows(0).Item("ChristmasNote").ToString() & "", 400, .PageWidth - 30, False, False)
 
                 '' If all fits in one page then print the footer and end the document...
@@ -366,7 +364,7 @@ Partial Public Class frmPrint
                     .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Frame1").ToString(), 30, True)
 
                     .FontBold = False
-                    .pPrintM(CDate(dsIamPregnant.Tables("IamPregnant").Rows(0).Item("ConfirmationDate")).ToShortDateString(), 250, 0, False, False)
+                    .pPrintM(DateText(dsIamPregnant.Tables("IamPregnant").Rows(0).Item("ConfirmationDate")), 250, 0, False, False)
 
                     .pPrint("", -1, False)
 

@@ -24,20 +24,20 @@ Partial Public Class frmPrint
                 ' Printing an empty string at x -1 is used throughout as a blank spacer line.
                 .pPrint("", -1, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label1").ToString, 30, True)
-                ' CDate throws on a DBNull date, which stops the rest of the page. The date is
+                ' An empty date or time prints empty. The date is
                 ' printed in the current culture's short date format.
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("LabourDate")).ToShortDateString, 250, False)
+                .pPrint(DateText(dsBirth.Tables("Birth").Rows(0).Item("LabourDate")), 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString, 30, True)
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("LabourStartAt").ToString).ToShortTimeString, 250, False)
+                .pPrint(TimeText(dsBirth.Tables("Birth").Rows(0).Item("LabourStartAt").ToString), 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label4").ToString, 30, True)
                 ' The right bound PageWidth - 30 mirrors the 30 left margin used for labels.
                 .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("LabourWhere").ToString & "", 250, .PageWidth - 30, False, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString, 30, True)
                 .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("Symptoms").ToString & "", 250, .PageWidth - 30, False, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label6").ToString, 30, True)
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("WentToHospitalDate")).ToShortDateString, 250, False)
+                .pPrint(DateText(dsBirth.Tables("Birth").Rows(0).Item("WentToHospitalDate")), 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label7").ToString, 30, True)
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("WentToHospitalTime").ToString).ToShortTimeString, 250, False)
+                .pPrint(TimeText(dsBirth.Tables("Birth").Rows(0).Item("WentToHospitalTime").ToString), 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label8").ToString, 30, True)
                 .pPrintM(dsBirth.Tables("Birth").Rows(0).Item("WasMetBy").ToString & "", 250, .PageWidth - 30, False, False)
 
@@ -46,9 +46,9 @@ Partial Public Class frmPrint
                 ' as "14 h".
                 .pPrint(dsBirth.Tables("Birth").Rows(0).Item("LaburDuration").ToString & " " & dsBirth.Tables("Birth").Rows(0).Item("LaburDurationDim").ToString & "", 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label10").ToString, 30, True)
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("BirthDate").ToString).ToShortDateString, 250, False)
+                .pPrint(DateText(dsBirth.Tables("Birth").Rows(0).Item("BirthDate").ToString), 250, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("Label11").ToString, 30, True)
-                .pPrint(CDate(dsBirth.Tables("Birth").Rows(0).Item("BirthTime").ToString).ToShortTimeString, 250, False)
+                .pPrint(TimeText(dsBirth.Tables("Birth").Rows(0).Item("BirthTime").ToString), 250, False)
 
                 'print the checkboxes for the fields: Girl and Boy
                 .pPrint(dsLanguage.Tables("Language").Rows(0).Item("WhatSex").ToString, 30, True)
@@ -295,10 +295,10 @@ Partial Public Class frmPrint
                 ' before ending.
                 For intIndex = 0 To tabToys.Rows.Count - 1
                     .pPrint(tabToys.Rows(intIndex).Item("ToyName").ToString, 30, True)
-                    ' A DBNull purchase date makes CDate throw and drops all remaining rows.
-                    .pPrint(CDate(tabToys.Rows(intIndex).Item("PurchaseDate")).ToShortDateString, 300, True)
+                    ' An empty purchase date or price prints empty.
+                    .pPrint(DateText(tabToys.Rows(intIndex).Item("PurchaseDate")), 300, True)
                     ' The price layout follows m_strNumberFormat.
-                    .pRightJust(Format(tabToys.Rows(intIndex).Item("PurchasePrice"), m_strNumberFormat), 450, False)
+                    .pRightJust(PriceText(tabToys.Rows(intIndex).Item("PurchasePrice")), 450, False)
                     .pPrintM(tabToys.Rows(intIndex).Item("ToyNote").ToString & "", 500, .PageWidth - 30, False, False)
                     ' The page-end check runs after every toy. Because intIndex is local and
                     ' starts at 0, a later call begins again at the first row.

@@ -38,7 +38,7 @@ Partial Public Class frmPrint
                 "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                 dsLanguage.Tables("Language").Rows(0).Item("Frame1").ToString & _
                 "</font></b></td><td width=""7%"" align=""left"" <b><font size=""2"">" & _
-                CDate(.Item("ConfirmationDate")).ToShortDateString & "</font></b></td>" & _
+                DateText(.Item("ConfirmationDate")) & "</font></b></td>" & _
                 "</tr><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                 dsLanguage.Tables("Language").Rows(0).Item("Frame3").ToString & _
                 "</font></b></td><td width=""7%"" align=""left"" <b><font size=""2"">" & _

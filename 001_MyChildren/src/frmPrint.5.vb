@@ -50,8 +50,8 @@ Partial Public Class frmPrint
 
             ' Only the first Baptism row is shown. An empty table throws here and no page is made.
             BaptismRow = dsBaptism.Tables("Baptism").Rows(0)
-            ' A null BaptismDate or BaptismTime makes CDate throw, and the whole page is then
-            ' given up in the catch below. The Language columns used as labels carry the names of
+            ' A null BaptismDate makes CDate throw, and the whole page is then given up in the
+            ' catch below; an empty BaptismTime leaves its cell empty. The Language columns used as labels carry the names of
             ' this form's controls (Label1, Frame2 and so on).
             strHTMLDocument = strHTMLDocument & _
                                                 "<p align=""left""><b><font size=""3"">" & strChildName & " - " & _
@@ -62,7 +62,7 @@ Partial Public Class frmPrint
                                                 CDate(BaptismRow.Item("BaptismDate")).ToShortDateString & "</font></b></td><tr>" & _
                                                 "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                                 dsLanguage.Tables("Language").Rows(0).Item("Label2").ToString & "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                                CDate(BaptismRow.Item("BaptismTime")).ToShortTimeString & "</font></b></td><tr>" & _
+                                                TimeText(BaptismRow.Item("BaptismTime")) & "</font></b></td><tr>" & _
                                                 "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                                 dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString & "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
                                                 BaptismRow.Item("BaptismWhere").ToString & "</font></b></td><tr>" & _
@@ -247,41 +247,40 @@ Partial Public Class frmPrint
                                 dsLanguage.Tables("Language").Rows(0).Item("Label2").ToString & "</font></b></td></tr>"
 
             FirstTimeRow = dsFirstTime.Tables("FirstTime").Rows(0)
-            ' Every milestone date goes through CDate, so one null date throws and the page is
-            ' given up in the catch below.
+            ' A milestone not reached yet has no date and leaves its cell empty.
             strHTMLDocument = strHTMLDocument & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame1").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeSleep")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeSleep")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("SleepNote").ToString & "</font></b></td>" & _
                                 "<tr><td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame2").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeSat")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeSat")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("SatNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame3").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeCrawl")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeCrawl")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("CrawlNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame4").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeStood")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeStood")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("StoodNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame5").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeClap")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeClap")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("ClapNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame6").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeVave")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeVave")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("VaveNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame7").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstimeSpeak")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstimeSpeak")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("SpeakNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame8").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeWalk")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeWalk")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("WalkNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame9").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstimeTravel")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstimeTravel")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("TravelNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame10").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstTimeHaircut")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstTimeHaircut")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("HaircutNote").ToString & "</font></b></td></tr>" & _
                                 "<td width=""7%"" align=""right"" <b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0).Item("Frame11").ToString & "</font></b></td>" & _
-                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & CDate(FirstTimeRow.Item("FirstChristmasYear")).ToShortDateString & "</font></b></td>" & _
+                                "<td width=""7%"" align=""center"" ><b><font size=""2"">" & DateText(FirstTimeRow.Item("FirstChristmasYear")) & "</font></b></td>" & _
                                 "<td width=""7%"" align=""left"" <b><font size=""2"">" & FirstTimeRow.Item("ChristmasNote").ToString & "</font></b></td></tr>"
 
             FirstTimeRow = Nothing

@@ -42,11 +42,11 @@ Partial Public Class frmPrint
                 & "<table border=""1"" cellpadding=""4"" cellspacing=""0"" style=""border-collapse: collapse"" bordercolor=""#111111"" width=""100%"" id=""AutoNumber2"">" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label1").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("PurchaseDate")).ToShortDateString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(dr("PurchaseDate")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label2").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(dr("PurchasePrice"), "###,##0.00") _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(dr("PurchasePrice")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label3").ToString _
                 & "</font></b></td>" _
@@ -196,7 +196,7 @@ Partial Public Class frmPrint
 
     ''' <summary>
     ''' Builds the birth page from row 0 of Birth and adds one row per stored birth picture when
-    ''' SelectBirthPictures returns True. Any null date or time aborts the whole page.
+    ''' SelectBirthPictures returns True. An empty date or time leaves its cell empty.
     ''' </summary>
     Public Sub WriteHTMLBirth()
         Try
@@ -227,11 +227,11 @@ Partial Public Class frmPrint
                 & "<table border=""1"" cellpadding=""4"" cellspacing=""0"" style=""border-collapse: collapse"" bordercolor=""#111111"" width=""100%"" id=""AutoNumber2"">" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label1").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("LabourDate")).ToShortDateString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(dr("LabourDate")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label3").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("LabourStartAt").ToString).ToShortTimeString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(dr("LabourStartAt").ToString) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label4").ToString _
                 & "</font></b></td>" _
@@ -243,11 +243,11 @@ Partial Public Class frmPrint
                 & "</font></b></td></tr>" _
                 & "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label6").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("WentToHospitalDate")).ToShortDateString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(dr("WentToHospitalDate")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label7").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("WentToHospitalTime")).ToShortTimeString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(dr("WentToHospitalTime")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label8").ToString _
                 & "</font></b></td>" _
@@ -260,11 +260,11 @@ Partial Public Class frmPrint
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label10").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("BirthDate")).ToShortDateString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & DateText(dr("BirthDate")) _
                 & "</font></b></td>" _
                 & "<tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage.Tables("Language").Rows(0)("Label11").ToString _
                 & "</font></b></td>" _
-                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & CDate(dr("BirthTime")).ToShortTimeString _
+                & "<td width=""7%"" align=""left"" ><b><font size=""2"">" & TimeText(dr("BirthTime")) _
                 & "</font></b></td></tr>"
             ' Girl is parsed from its text. "True" gives the girl label and anything CBool reads
             ' as False gives the boy label, while "" or DBNull throws and aborts the page.

@@ -31,9 +31,9 @@ Partial Public Class frmPrint
                 Dim dRow As DataRow = dsBirthPictures.Tables("BirthPictures").Rows(i)
                 strName = ""
                 strHTMLDocument &= "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureName").ToString) & "</font></td>"
-                ' CDate throws on a DBNull or non-date value, which ends the whole page. The date
+                ' An empty or non-date value leaves the cell empty. The date
                 ' is formatted in the current culture's short pattern.
-                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(dRow("PictureDate")).ToShortDateString & "</font></td>"
+                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(dRow("PictureDate")) & "</font></td>"
                 strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureCaption").ToString) & "</font></td>"
 
                 ' The picture name is also the file name locally, on upload, and in the img link.
@@ -151,7 +151,7 @@ Partial Public Class frmPrint
                 Dim dRow As DataRow = dsChildPictures.Tables("ChildPictures").Rows(i)
                 strName = ""
                 strHTMLDocument &= "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureName").ToString) & "</font></td>"
-                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(dRow("PictureDate")).ToShortDateString & "</font></td>"
+                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(dRow("PictureDate")) & "</font></td>"
                 strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureCaption").ToString) & "</font></td>"
 
                 ' Same name mapping as the birth page. Names that collide after mapping overwrite
@@ -243,7 +243,7 @@ Partial Public Class frmPrint
                 Dim dRow As DataRow = dsInfancyPictures.Tables("InfancyPictures").Rows(i)
                 strName = ""
                 strHTMLDocument &= "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureName").ToString) & "</font></td>"
-                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & CDate(dRow("PictureDate")).ToShortDateString & "</font></td>"
+                strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & DateText(dRow("PictureDate")) & "</font></td>"
                 strHTMLDocument &= "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><font size=" & Chr(34) & "2" & Chr(34) & ">" & WebUtility.HtmlEncode(dRow("PictureCaption").ToString) & "</font></td>"
 
                 ' Same name mapping as the birth page. Names that collide after mapping overwrite

@@ -27,6 +27,23 @@ Friend Module Db
         Return file
     End Function
 
+    ''' <summary>
+    ''' Child 1's rows with the values the windows leave empty: a christening without a time, books
+    ''' without a date or price, toys with only their name, one first time and a pram without a
+    ''' date or price. Each HTML page suffix with a value its page shows.
+    ''' </summary>
+    Friend Function EmptyValueRows() As Dictionary(Of String, String)
+        Exec("MyChildren", "INSERT INTO Baptism (ChildNo, BaptismDate, BaptismWhere) VALUES (1, '2020-05-03 00:00:00', 'St. Mary')")
+        Exec("MyChildren", "INSERT INTO BooksToRememberInfant (ChildNo, BookName, BookAuthor) VALUES (1, 'Gruffalo', 'Julia Donaldson')")
+        Exec("MyChildren", "INSERT INTO BooksToRememberChild (ChildNo, BookName, BookAuthor) VALUES (1, 'Matilda', 'Roald Dahl')")
+        Exec("MyChildren", "INSERT INTO ToysToRememberInfant (ChildNo, ToyName) VALUES (1, 'Teddy')")
+        Exec("MyChildren", "INSERT INTO ToysToRememberChild (ChildNo, ToyName) VALUES (1, 'Red bike')")
+        Exec("MyChildren", "INSERT INTO FirstTime (ChildNo, FirstTimeWalk, WalkNote) VALUES (1, '2021-06-01 00:00:00', 'Into the garden')")
+        Exec("MyChildren", "INSERT INTO FirstPram (ChildNo, Description) VALUES (1, 'A green pram')")
+        Return New Dictionary(Of String, String) From {{"_Babtism", "St. Mary"}, {"_Books_Infant", "Julia Donaldson"}, {"_Books_Child", "Roald Dahl"},
+            {"_Toys_Infant", "Teddy"}, {"_Toys_Child", "Red bike"}, {"_First_Times", "Into the garden"}, {"_First_Pram", "A green pram"}}
+    End Function
+
     Friend Function Exec(ByVal file As String, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Using con As New SqliteConnection("Data Source=" & Path.Combine(AppDir, file & ".accdb"))
             con.Open()

@@ -84,6 +84,7 @@ Public Class MemoryBookTests
         ' Pages with empty dates and times are written all the same.
         Db.Exec("MyChildren", "INSERT INTO IamPregnant (ChildNo, DoctorName) VALUES (1, 'Dr. Berg')")
         Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, LabourWhere, Girl) VALUES (1, 'At home', 1)")
+        Dim emptyValuePages As Dictionary(Of String, String) = Db.EmptyValueRows()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "MemoryBookFtp")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
@@ -124,6 +125,11 @@ Public Class MemoryBookTests
         Assert.Contains("A long night", File.ReadAllText(Path.Combine(dir, "Emma_Fathers_Birth_Notes.html")))
         Assert.Contains("Dr. Berg", File.ReadAllText(Path.Combine(dir, "Emma_I_Am_Pregnant.html")))
         Assert.Contains("At home", File.ReadAllText(Path.Combine(dir, "Emma_The_Birth.html")))
+        For Each page In emptyValuePages
+            Dim html As String = File.ReadAllText(Path.Combine(dir, "Emma" & page.Key & ".html"))
+            Assert.Contains(page.Value, html)
+            Assert.Matches("<font size=""2"">\s*</font>", html)
+        Next
         ' A checkup without a date no longer loses the growth page.
         Assert.Contains("6.2", File.ReadAllText(Path.Combine(dir, "Emma_Height_Weight.html")))
         ' The hospital picture has its caption from frmHospital.

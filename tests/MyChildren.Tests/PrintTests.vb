@@ -44,6 +44,21 @@ Public Class PrintTests
         Return CType(Field(f, "cPrint"), cPrintClass).Pages
     End Function
 
+    ''' <summary>An FTP server on this machine for a book set-up's upload, serving dir; its process id.</summary>
+    Private Shared Function FtpServer(ByVal dir As String, ByVal port As Integer, ByVal user As String) As Integer
+        Dim ftp As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & port & " -w -d " & dir & " -u " & user & " -P secret", AppWinStyle.Hide)
+        For i As Integer = 1 To 50
+            Try
+                Using c As New TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return ftp
+    End Function
+
     <Fact>
     Public Sub Printer_TheBirthPrintsWhereAndWhenLabourStarted()
         Anna()
@@ -119,17 +134,8 @@ Public Class PrintTests
             bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Db.Exec("MyChildrenPic", "INSERT INTO BirthDayPictures (ChildNo, BirthdayField, PictureName, PictureInDatabase, BirthdayPicture) VALUES (1, 7, 'The cake', 1, ?)", png.ToArray())
-        Dim ftp As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & port & " -w -d " & dir & " -u anna -P secret", AppWinStyle.Hide)
+        Dim ftp As Integer = FtpServer(dir, port, "anna")
         Try
-            For i As Integer = 1 To 50
-                Try
-                    Using c As New TcpClient("127.0.0.1", port)
-                    End Using
-                    Exit For
-                Catch ex As SocketException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Next
             Ui.Run(Sub()
                        Dim f As frmPrint = OpenPrint()
                        f.RadioButton29.Checked = True
@@ -145,6 +151,40 @@ Public Class PrintTests
             Assert.Contains("Kræmmerhus cake", html)
             Assert.Contains(web & "The_cake.jpg", html)
             Assert.False(File.Exists(Path.Combine(Db.AppDir, "Anna_Birthdays.html")))
+        Finally
+            Shell("kill " & ftp, AppWinStyle.Hide, True)
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HtmlAndPrinter_SectionsWithEmptyDatesTimesAndPricesKeepTheirPagesAndRows()
+        Anna()
+        Dim pages As Dictionary(Of String, String) = Db.EmptyValueRows()
+        Dim sections As New Dictionary(Of Integer, String) From {{17, "_Babtism"}, {26, "_Books_Infant"}, {31, "_Books_Child"}, {27, "_Toys_Infant"}, {32, "_Toys_Child"}, {23, "_First_Times"}, {14, "_First_Pram"}}
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Const port As Integer = 21103
+        Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
+        Dim ftp As Integer = FtpServer(dir, port, "anna")
+        Try
+            Ui.Run(Sub()
+                       Dim f As frmPrint = OpenPrint()
+                       For Each section In sections
+                           CType(f.Controls.Find("RadioButton" & section.Key, True).Single(), RadioButton).Checked = True
+                           f.CheckBox3.Checked = True
+                           f.cmdPrint.PerformClick()
+                           Dim html As String = File.ReadAllText(Path.Combine(dir, "Anna" & section.Value & ".html"))
+                           Assert.Contains(pages(section.Value), html)
+                           Assert.Matches("<font size=""2"">\s*</font>", html)
+                           f.CheckBox3.Checked = False
+                           f.CheckBox1.Checked = True
+                           Dim printed As List(Of String) = PrintedPages(f).Single()
+                           Assert.Contains(pages(section.Value), printed)
+                           ' The footer's page number ends a page that was printed to its end.
+                           Assert.Equal("1", printed.Last())
+                       Next
+                   End Sub)
         Finally
             Shell("kill " & ftp, AppWinStyle.Hide, True)
             Directory.Delete(dir, True)
