@@ -44,9 +44,9 @@ Public Class PrintTests
         Return CType(Field(f, "cPrint"), cPrintClass).Pages
     End Function
 
-    ''' <summary>An FTP server on this machine for a book set-up's upload, serving dir; its process id.</summary>
-    Private Shared Function FtpServer(ByVal dir As String, ByVal port As Integer, ByVal user As String) As Integer
-        Dim ftp As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & port & " -w -d " & dir & " -u " & user & " -P secret", AppWinStyle.Hide)
+    ''' <summary>An FTP server on this machine for Anna's book set-up, serving dir; its process id.</summary>
+    Private Shared Function FtpServer(ByVal dir As String, ByVal port As Integer) As Integer
+        Dim ftp As Integer = Shell("/usr/bin/python3 -m pyftpdlib -p " & port & " -w -d " & dir & " -u anna -P secret", AppWinStyle.Hide)
         For i As Integer = 1 To 50
             Try
                 Using c As New TcpClient("127.0.0.1", port)
@@ -134,7 +134,7 @@ Public Class PrintTests
             bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Db.Exec("MyChildrenPic", "INSERT INTO BirthDayPictures (ChildNo, BirthdayField, PictureName, PictureInDatabase, BirthdayPicture) VALUES (1, 7, 'The cake', 1, ?)", png.ToArray())
-        Dim ftp As Integer = FtpServer(dir, port, "anna")
+        Dim ftp As Integer = FtpServer(dir, port)
         Try
             Ui.Run(Sub()
                        Dim f As frmPrint = OpenPrint()
@@ -166,7 +166,7 @@ Public Class PrintTests
         Directory.CreateDirectory(dir)
         Const port As Integer = 21103
         Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
-        Dim ftp As Integer = FtpServer(dir, port, "anna")
+        Dim ftp As Integer = FtpServer(dir, port)
         Try
             Ui.Run(Sub()
                        Dim f As frmPrint = OpenPrint()
