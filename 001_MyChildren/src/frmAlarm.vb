@@ -93,6 +93,7 @@ Public Class frmAlarm
             Me.Close()
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MessageBox.Show("The alarm could not be deleted." & vbNewLine & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Closing here as well means a failed delete still dismisses the window.
             Me.Close()
         End Try
