@@ -431,7 +431,9 @@ Partial Friend Class frmBaptism
     Private Sub cmdCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPic.Click
 
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(Image1.Image)
+        If Image1.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(Image1.Image)
+        End If
 
     End Sub
 

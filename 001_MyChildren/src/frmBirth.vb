@@ -695,7 +695,9 @@ Partial Class frmBirth
 
     Private Sub cmdCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPic.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(picHospital.Image)
+        If picHospital.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(picHospital.Image)
+        End If
     End Sub
 
     Private Sub cmdPastePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPastePic.Click

@@ -20,6 +20,8 @@ Friend Class frmBooks
     Private dsBooksToRememberInfant As DataSet
     Private dsChildren As DataSet
     Private dsLanguage As DataSet
+    Private boolNewInfant As Boolean = False
+    Private boolNewChild As Boolean = False
 
 
     Public Sub LoadList1()
@@ -320,6 +322,7 @@ Friend Class frmBooks
 
             UpdateFieldsInfant()
             ClearFieldsInfant()
+            boolNewInfant = False
             ' This runs after UpdateFieldsInfant on purpose. The update finds its row through
             ' List1_1.SelectedItem. Moving the hidden selection first would write the shown fields
             ' onto the newly picked book.
@@ -338,6 +341,7 @@ Friend Class frmBooks
 
             UpdateFieldsChild()
             ClearFieldsChild()
+            boolNewChild = False
             ' This keeps the same order as the infant tab. UpdateFieldsChild must still see the
             ' old List2_1 selection, or the edits land on the newly picked row.
             List2_1.SelectedIndex = List2.SelectedIndex
@@ -433,7 +437,7 @@ Friend Class frmBooks
                     memstreambmp = New IO.MemoryStream(bytes)
                     img = System.Drawing.Image.FromStream(memstreambmp)
                     Picture1.Image = img
-                    bmp = New Bitmap(memstreambmp)
+                    bmp = New Bitmap(img)
                     memstreambmp.Close()
                     Picture1.Image = bmp
                     Picture1.Refresh()
@@ -478,7 +482,7 @@ Friend Class frmBooks
                     memstreambmp = New IO.MemoryStream(bytes)
                     img = System.Drawing.Image.FromStream(memstreambmp)
                     Picture2.Image = img
-                    bmp = New Bitmap(memstreambmp)
+                    bmp = New Bitmap(img)
                     memstreambmp.Close()
                     Picture2.Image = bmp
                     Picture2.Refresh()
@@ -558,9 +562,9 @@ Friend Class frmBooks
         ' No book stays selected, so a save before the insert finds no row to overwrite.
         List1.SelectedIndex = -1
         ' No row is written here. The INSERT happens only in dpInfantDate_LostFocus, so a new book
-        ' exists only after the user opens the date picker and leaves it with a title typed. The
-        ' one m_NewRecord flag is shared with the child tab.
-        m_NewRecord = True
+        ' exists only after the user opens the date picker and leaves it with a title typed. Each
+        ' tab keeps its own pending flag.
+        boolNewInfant = True
         txtInfantBookName.Focus()
     End Sub
     Private Sub cmdNewBookChild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewBookChild.Click
@@ -569,7 +573,7 @@ Friend Class frmBooks
         List2.SelectedIndex = -1
         ' As on the infant tab, no book stays selected and the row is inserted later, when
         ' dpChildDate loses focus.
-        m_NewRecord = True
+        boolNewChild = True
         txtChildBookName.Focus()
     End Sub
 
@@ -641,7 +645,7 @@ Friend Class frmBooks
 
             ' While the title is empty the flag stays True, and the insert is tried again the next
             ' time the picker loses focus.
-            If m_NewRecord = True Then
+            If boolNewInfant = True Then
                 If Len(txtInfantBookName.Text) = 0 Then
                     Beep()
                     txtInfantBookName.Focus()
@@ -673,7 +677,7 @@ Friend Class frmBooks
                 ' Setting SelectedIndex raises List1_SelectedIndexChanged, which reads the new row
                 ' back and shows it.
                 List1.SelectedIndex = List1.Items.Count - 1
-                m_NewRecord = False
+                boolNewInfant = False
 
             End If
         Catch ex As Exception
@@ -688,7 +692,7 @@ Friend Class frmBooks
 
         Try
 
-            If m_NewRecord = True Then
+            If boolNewChild = True Then
                 If Len(txtChildBookName.Text) = 0 Then
                     Beep()
                     txtChildBookName.Focus()
@@ -717,7 +721,7 @@ Friend Class frmBooks
                 ' This raises List2_SelectedIndexChanged, which shows the new row as read back
                 ' from the table.
                 List2.SelectedIndex = List2.Items.Count - 1
-                m_NewRecord = False
+                boolNewChild = False
 
             End If
         Catch ex As Exception
@@ -757,6 +761,7 @@ Friend Class frmBooks
                 ' 2048-byte file gives MyData(0 To 2047).
                 Dim MyData(MyStream.Length - 1) As Byte
                 MyStream.Read(MyData, 0, MyData.Length)
+                MyStream.Close()
 
 
                 ' Store data in Field
@@ -791,6 +796,7 @@ Friend Class frmBooks
                 Dim MyStream As New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim MyData(MyStream.Length - 1) As Byte
                 MyStream.Read(MyData, 0, MyData.Length)
+                MyStream.Close()
 
                 ' Store data in Field
                 Dim comm As New OleDb.OleDbCommand("Select * from BooksToRememberChild")
@@ -860,10 +866,14 @@ Friend Class frmBooks
     End Sub
 
     Private Sub cmdCopyPictureInfant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPictureInfant.Click
-        My.Computer.Clipboard.SetImage(Picture1.Image)
+        If Picture1.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(Picture1.Image)
+        End If
     End Sub
     Private Sub cmdCopyPictureChild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPictureChild.Click
-        My.Computer.Clipboard.SetImage(Picture2.Image)
+        If Picture2.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(Picture2.Image)
+        End If
     End Sub
 
     Private Sub cmdPastePictureInfant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPastePictureInfant.Click

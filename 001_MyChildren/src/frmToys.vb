@@ -20,6 +20,8 @@ Public Class frmToys
     ''' from running again.
     ''' </summary>
     Private boolFirst As Boolean = True
+    Private boolNewBaby As Boolean = False
+    Private boolNewChild As Boolean = False
     ''' <summary>
     ''' Holds either all of the current child's toys (SelectToysChild) or only the selected toy
     ''' (SelectThisToyChild), depending on which ran last. ShowChild relies on the selected toy
@@ -371,7 +373,9 @@ Public Class frmToys
     End Sub
     Private Sub cmdbabyPicCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdbabyPicCopy.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        If Me.Picture1.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        End If
 
     End Sub
     Private Sub cmdBabyPicPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBabyPicPaste.Click
@@ -440,17 +444,17 @@ Public Class frmToys
         ' later, when the name box loses focus.
         UpdateBaby()
         ClearBaby()
-        m_NewRecord = True
+        boolNewBaby = True
         txtBabyName.Focus()
     End Sub
     ''' <summary>
-    ''' m_NewRecord is set only by the New buttons. Leaving the name box empty in that state beeps
+    ''' boolNewBaby is set only by the infant New button. Leaving the name box empty in that state beeps
     ''' and returns focus, so no nameless row is inserted.
     ''' </summary>
     Private Sub txtBabyName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBabyName.LostFocus
 
         Try
-            If m_NewRecord Then
+            If boolNewBaby Then
                 If Len(txtBabyName.Text) = 0 Then
                     Beep()
                     txtBabyName.Focus()
@@ -474,7 +478,7 @@ Public Class frmToys
                 ' The new toy is the child's last; selecting it shows it, and its details are
                 ' then saved under its own LineCounter.
                 List1.SelectedIndex = List1.Items.Count - 1
-                m_NewRecord = False
+                boolNewBaby = False
             End If
 
         Catch ex As Exception
@@ -664,6 +668,7 @@ Public Class frmToys
         ' points at the previously shown toy, so its edits are saved to the right row.
         UpdateBaby()
         ClearBaby()
+        boolNewBaby = False
         Try
             ' Keeps the hidden LineCounter list on the same index as the visible name list.
             List1_1.SelectedIndex = List1.SelectedIndex
@@ -681,17 +686,17 @@ Public Class frmToys
         ' later, when the name box loses focus.
         UpdateChild()
         ClearChild()
-        m_NewRecord = True
+        boolNewChild = True
         txtChildName.Focus()
 
     End Sub
     ''' <summary>
-    ''' m_NewRecord is set only by the New buttons. Leaving the name box empty in that state beeps
+    ''' boolNewChild is set only by the child New button. Leaving the name box empty in that state beeps
     ''' and returns focus, so no nameless row is inserted.
     ''' </summary>
     Private Sub txtChildName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtChildName.LostFocus
         Try
-            If m_NewRecord Then
+            If boolNewChild Then
                 If Len(txtChildName.Text) = 0 Then
                     Beep()
                     txtChildName.Focus()
@@ -715,7 +720,7 @@ Public Class frmToys
                 ' The new toy is the child's last; selecting it shows it, and its details are
                 ' then saved under its own LineCounter.
                 List2.SelectedIndex = List2.Items.Count - 1
-                m_NewRecord = False
+                boolNewChild = False
             End If
 
         Catch ex As Exception
@@ -821,7 +826,9 @@ Public Class frmToys
     End Sub
     Private Sub cmdChildCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChildCopyPic.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(Picture2.Image)
+        If Picture2.Image IsNot Nothing Then
+            My.Computer.Clipboard.SetImage(Picture2.Image)
+        End If
 
     End Sub
     Private Sub cmdChildPastePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChildPastePic.Click
@@ -894,6 +901,7 @@ Public Class frmToys
         ' that was shown until now.
         UpdateChild()
         ClearChild()
+        boolNewChild = False
         Try
             ' Keeps the hidden LineCounter list on the same index as the visible name list.
             List2_1.SelectedIndex = List2.SelectedIndex

@@ -441,6 +441,11 @@ Public Class BaptismInfancyTests
                    f.txtInfantBookName.Text = "Moomin"
                    Pick(f.dpInfantDate, #7/7/2020#)
                    Assert.Equal("Moomin", f.List1.SelectedItem)
+                   ' A new infant book does not make a date picked for a child book insert a copy.
+                   f.cmdNewBookInfant.PerformClick()
+                   f.Tab1.SelectedTab = f.TabPage2
+                   Pick(f.dpChildDate, #8/8/2020#)
+                   Assert.Equal("Matilda:Roald Dahl,Heidi:Johanna Spyri", books("BooksToRememberChild"))
                End Sub)
         Assert.Equal("Gruffalo:Julia Donaldson,The Very Hungry Caterpillar:Eric Carle,Moomin:", books("BooksToRememberInfant"))
     End Sub
