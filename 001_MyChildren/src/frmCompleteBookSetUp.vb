@@ -153,9 +153,10 @@ Public Class frmCompleteBookSetUp
                     Dim m As New IO.MemoryStream(rb)
                     Dim mimg As System.Drawing.Image = Image.FromStream(m)
                     picFrontPicture.Image = mimg
-                    Dim b As New Bitmap(m)
+                    Dim b As New Bitmap(mimg)
                     m.Close()
                     picFrontPicture.Image = b
+                    mimg.Dispose()
                     picFrontPicture.Refresh()
                     StretchSourcePictureFromPicture(b, picFrontPicture)
                 Else
@@ -368,12 +369,15 @@ Public Class frmCompleteBookSetUp
             ' FileName was cleared before the dialog, so a cancelled dialog leaves it empty and
             ' nothing is loaded or stored.
             If Len(Cmd1.FileName) <> 0 Then
-                picFrontPicture.Image = System.Drawing.Image.FromFile(Cmd1.FileName)
+                Using fileImg As System.Drawing.Image = System.Drawing.Image.FromFile(Cmd1.FileName)
+                    picFrontPicture.Image = New Bitmap(fileImg)
+                End Using
                 Dim stream As New System.IO.FileStream(Cmd1.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 ' An upper bound of Length - 1 gives exactly Length bytes. A 2048-byte file fills
                 ' indices 0 to 2047.
                 Dim data(CInt(stream.Length) - 1) As Byte
                 stream.Read(data, 0, data.Length)
+                stream.Close()
                 Dim cmd As New OleDbCommand("Select * from BookSetUp")
                 cmd.Connection = ConKids
                 cmd.CommandText = "UPDATE BookSetUp " & _
