@@ -68,9 +68,10 @@ Partial Public Class frmCompleteMemoryBook
             UploadFTPFile(strName)
 
         Catch ex As Exception
-            ' Failures are only printed to debug output and the user sees nothing. Any exception
+            ' Failures are printed to debug output and shown to the user. Any exception
             ' before FileOpen means no page is saved or uploaded.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLBooksInfant")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -140,6 +141,8 @@ Partial Public Class frmCompleteMemoryBook
                         ' Clears the picture box so the next toy row starts without the previous
                         ' image.
                         Picture2.Image = Nothing
+                        bmp.Dispose()
+                        bmpImage.Dispose()
                         strHTMLDocument = strHTMLDocument & _
                                 "<td><img src=" & strHtmlFolderPath & strTempToyName & _
                                 ".jpg width=""200"" height=""210""></td></tr>"
@@ -160,6 +163,7 @@ Partial Public Class frmCompleteMemoryBook
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLToysInfant")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
