@@ -61,12 +61,13 @@ Partial Public Class frmCompleteMemoryBook
 
                         Picture2.Image = image1
 
-                        ' Both image1 and img are read from ms1, so the stream must stay open
-                        ' until both are built.
-                        img = New Bitmap(ms1)
+                        ' img is copied from image1, which is read from ms1, so the stream must
+                        ' stay open until both are built.
+                        img = New Bitmap(image1)
                         ms1.Close()
 
                         Picture2.Image = img
+                        image1.Dispose()
                         Picture2.Refresh()
 
                         ' Decrease size of image 
@@ -81,6 +82,7 @@ Partial Public Class frmCompleteMemoryBook
                         UploadFTPFile(strName + ".jpg")
                         System.IO.File.Delete(m_Path + "\" + strName + ".jpg")
                         Picture2.Image = Nothing
+                        img.Dispose()
 
                         ' strHtmlFolderPath is joined directly to the file name, so it must
                         ' already end with the separator the web space expects.
@@ -205,10 +207,11 @@ Partial Public Class frmCompleteMemoryBook
 
                                         Picture2.Image = image1
 
-                                        img = New Bitmap(ms1)
+                                        img = New Bitmap(image1)
                                         ms1.Close()
 
                                         Picture2.Image = img
+                                        image1.Dispose()
                                         Picture2.Refresh()
 
                                         ' Decrease size of image 
@@ -223,12 +226,13 @@ Partial Public Class frmCompleteMemoryBook
                                         UploadFTPFile(strPicTemp + ".jpg")
                                         System.IO.File.Delete(m_Path + "\" + strPicTemp + ".jpg")
                                         Picture2.Image = Nothing
+                                        img.Dispose()
 
-                                        strHTMLDocument = strHTMLDocument + "<td width=""7%"" align=""left"" ><font size=""2""> </font></td><td width=""7%"" align=""left"" ><font size=""2"">" + dsBirthDayPictures.Tables("BirthDayPictures").Rows(MyCnt)("PictureName").ToString + "</font></td><td><img src=" + strHtmlFolderPath + strPicTemp + ".jpg width=""200"" height=""210""></td></tr>"
+                                        strHTMLDocument = strHTMLDocument + "<tr><td width=""7%"" align=""left"" ><font size=""2""> </font></td><td width=""7%"" align=""left"" ><font size=""2"">" + dsBirthDayPictures.Tables("BirthDayPictures").Rows(MyCnt)("PictureName").ToString + "</font></td><td><img src=" + strHtmlFolderPath + strPicTemp + ".jpg width=""200"" height=""210""></td></tr>"
                                     End If
                                 Else
-                                    If dRowImg("PicturePath").ToString <> "" Then
-                                        Dim imgBirthday As Bitmap = New Bitmap(dRowImg("PicturePath").ToString)
+                                    If dsBirthDayPictures.Tables("BirthDayPictures").Rows(MyCnt)("PicturePath").ToString <> "" Then
+                                        Dim imgBirthday As Bitmap = New Bitmap(dsBirthDayPictures.Tables("BirthDayPictures").Rows(MyCnt)("PicturePath").ToString)
 
                                         Picture2.Image = imgBirthday
 
@@ -244,7 +248,7 @@ Partial Public Class frmCompleteMemoryBook
                                         System.IO.File.Delete(m_Path + "\" + strPicTemp + ".jpg")
                                         Picture2.Image = Nothing
 
-                                        strHTMLDocument = strHTMLDocument + "<td width=""7%"" align=""left"" ><font size=""2""> </font></td><td width=""7%"" align=""left"" ><font size=""2"">" + dRowImg("PictureName").ToString + "</font></td><td><img src=" + strHtmlFolderPath + strPicTemp + ".jpg width=""200"" height=""210""></td></tr>"
+                                        strHTMLDocument = strHTMLDocument + "<tr><td width=""7%"" align=""left"" ><font size=""2""> </font></td><td width=""7%"" align=""left"" ><font size=""2"">" + dsBirthDayPictures.Tables("BirthDayPictures").Rows(MyCnt)("PictureName").ToString + "</font></td><td><img src=" + strHtmlFolderPath + strPicTemp + ".jpg width=""200"" height=""210""></td></tr>"
                                     End If
                                 End If
                             Next

@@ -84,6 +84,9 @@ Public Class MemoryBookTests
         ' Pages with empty dates and times are written all the same.
         Db.Exec("MyChildren", "INSERT INTO IamPregnant (ChildNo, DoctorName) VALUES (1, 'Dr. Berg')")
         Db.Exec("MyChildren", "INSERT INTO Birth (ChildNo, LabourWhere, Girl) VALUES (1, 'At home', 1)")
+        ' A birthday picture kept as a file, not in the database.
+        Db.Exec("MyChildren", "INSERT INTO BirthDays (LineCounter, ChildNo, BirthDayDate, BirthDayGuest) VALUES (7, 1, ?, 'Granny')", Day(5))
+        Db.Exec("MyChildrenPic", "INSERT INTO BirthDayPictures (ChildNo, BirthdayField, PictureName, PicturePath, PictureInDatabase) VALUES (1, 7, 'Cake', ?, 0)", Db.ImageFile("Cake.png"))
         Dim emptyValuePages As Dictionary(Of String, String) = Db.EmptyValueRows()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "MemoryBookFtp")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
@@ -125,6 +128,8 @@ Public Class MemoryBookTests
         Assert.Contains("A long night", File.ReadAllText(Path.Combine(dir, "Emma_Fathers_Birth_Notes.html")))
         Assert.Contains("Dr. Berg", File.ReadAllText(Path.Combine(dir, "Emma_I_Am_Pregnant.html")))
         Assert.Contains("At home", File.ReadAllText(Path.Combine(dir, "Emma_The_Birth.html")))
+        Assert.Contains("<tr><td width=""7%"" align=""left"" ><font size=""2""> </font></td><td width=""7%"" align=""left"" ><font size=""2"">Cake</font></td><td><img src=http://127.0.0.1:21202/Cake.jpg", File.ReadAllText(Path.Combine(dir, "Emma_Birthdays.html")))
+        Assert.True(File.Exists(Path.Combine(dir, "Cake.jpg")))
         For Each page In emptyValuePages
             Dim html As String = File.ReadAllText(Path.Combine(dir, "Emma" & page.Key & ".html"))
             Assert.Contains(page.Value, html)
