@@ -110,6 +110,9 @@ Partial Public Class frmCompleteMemoryBook
                     strTempToyName = Replace(strTempToyName, "Ø", "Oe")
                     strTempToyName = Replace(strTempToyName, "Æ", "Ae")
                     strTempToyName = Replace(strTempToyName, "Å", "Aa")
+                    For Each c As Char In Path.GetInvalidFileNameChars()
+                        strTempToyName = strTempToyName.Replace(c, "_"c)
+                    Next
                     strHTMLDocument = strHTMLDocument & _
                                     "<tr><td width=""7%"" align=""left"" ><font size=""2"">" & dRow.Item("ToyName").ToString & "</font></td>" & _
                                     "<td width=""7%"" align=""center"" ><font size=""2"">" & DateText(dRow.Item("PurchaseDate")) & "</font></td>" & _

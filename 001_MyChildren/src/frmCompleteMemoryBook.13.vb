@@ -90,6 +90,8 @@ Partial Public Class frmCompleteMemoryBook
                     drHealthControlChild = Nothing
                 Next
 
+                strHTMLDocument = strHTMLDocument + "</table>"
+
             End If
 
             'Vaccination
@@ -518,8 +520,8 @@ Partial Public Class frmCompleteMemoryBook
 
                         ' Spaces become underscores, and the Danish letters ø, æ and å (lower and
                         ' upper case) become two-letter ASCII forms. Example: "Lille bjørn"
-                        ' becomes "Lille_bjoern", giving Lille_bjoern.jpg. Other characters pass
-                        ' through unchanged.
+                        ' becomes "Lille_bjoern", giving Lille_bjoern.jpg. Characters not allowed
+                        ' in file names become underscores.
                         strNewPicture = Replace(strNewPicture, " ", "_")
                         strNewPicture = Replace(strNewPicture, "ø", "oe")
                         strNewPicture = Replace(strNewPicture, "æ", "ae")
@@ -530,6 +532,9 @@ Partial Public Class frmCompleteMemoryBook
                         strNewPicture = Replace(strNewPicture, "Ø", "Oe")
                         strNewPicture = Replace(strNewPicture, "Æ", "Ae")
                         strNewPicture = Replace(strNewPicture, "Å", "Aa")
+                        For Each c As Char In Path.GetInvalidFileNameChars()
+                            strNewPicture = strNewPicture.Replace(c, "_"c)
+                        Next
 
                         ' This is the same row as drToysChild, read again by index.
                         dr = dsToysToRememberChild.Tables("ToysToRememberChild").Rows(i)
@@ -549,6 +554,7 @@ Partial Public Class frmCompleteMemoryBook
                         ' image is replaced for every toy and cleared again once the file has been
                         ' uploaded.
                         Picture2.Image = Bitmap
+                        img.Dispose()
 
                         Picture2.Refresh()
                         StretchSourcePictureFromPicture(Bitmap, Picture2)
@@ -563,6 +569,7 @@ Partial Public Class frmCompleteMemoryBook
                         File.Delete(m_Path & "\" & strNewPicture & ".jpg")
                         ' Cleared so the next toy starts without the previous picture.
                         Picture2.Image = Nothing
+                        Bitmap.Dispose()
                         ' The image reference uses strHtmlFolderPath, so it points at the uploaded
                         ' copy, not the deleted local file. Every picture is shown at a fixed 200
                         ' by 210 pixels, whatever its real size.

@@ -56,6 +56,9 @@ Partial Public Class frmPrint
                     strPictureName = Replace(strPictureName, "Ø", "Oe")
                     strPictureName = Replace(strPictureName, "Æ", "Ae")
                     strPictureName = Replace(strPictureName, "Å", "Aa")
+                    For Each c As Char In Path.GetInvalidFileNameChars()
+                        strPictureName = strPictureName.Replace(c, "_"c)
+                    Next
 
                     Dim data As Byte()
                     data = DirectCast(drToysToRememberInfant("ToyPicture"), Byte())
@@ -165,6 +168,9 @@ Partial Public Class frmPrint
                     strPictureName = Replace(strPictureName, "Ø", "Oe")
                     strPictureName = Replace(strPictureName, "Æ", "Ae")
                     strPictureName = Replace(strPictureName, "Å", "Aa")
+                    For Each c As Char In Path.GetInvalidFileNameChars()
+                        strPictureName = strPictureName.Replace(c, "_"c)
+                    Next
 
                     Dim data As Byte()
                     data = DirectCast(drToysToRememberChild("ToyPicture"), Byte())
