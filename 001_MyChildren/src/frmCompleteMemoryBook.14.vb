@@ -79,9 +79,8 @@ Partial Public Class frmCompleteMemoryBook
                         Dim theImage As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
                         Me.Picture2.Image = theImage
                         ' Both images are decoded from the same memory stream, so the stream is
-                        ' closed only after the Bitmap has been built from it.
+                        ' closed only after both images have been disposed.
                         Dim bmp As New Bitmap(stream)
-                        stream.Close()
                         Me.Picture2.Image = bmp
                         Me.Picture2.Refresh()
                         StretchSourcePictureFromPicture(bmp, Me.Picture2)
@@ -92,6 +91,9 @@ Partial Public Class frmCompleteMemoryBook
                         UploadFTPFile(strName & ".jpg")
                         File.Delete(M_Path & "\" & strName & ".jpg")
                         Me.Picture2.Image = Nothing
+                        bmp.Dispose()
+                        theImage.Dispose()
+                        stream.Close()
 
                         ' The src value is unquoted, and every picture is shown at 200 by 210
                         ' whatever its proportions.
@@ -513,14 +515,19 @@ Partial Public Class frmCompleteMemoryBook
     ''' Cancel both leave the folder untouched.
     ''' </summary>
     Private Overloads Sub DeleteFTPFiles()
-        Dim strFTPfolder As String = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("FtpFolderPath").ToString
-        Dim strFTPUserName As String = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("UserName").ToString
-        Dim strFTPPassWord As String = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("PassWord").ToString
+        Dim strFTPfolder As String
+        Dim strFTPUserName As String
+        Dim strFTPPassWord As String
+        Dim response As WebResponse = Nothing
+        Dim reader As StreamReader = Nothing
 
         Dim dlgr As Integer
 
         Try
             If SelectbookSetUp() = True Then
+                strFTPfolder = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("FtpFolderPath").ToString
+                strFTPUserName = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("UserName").ToString
+                strFTPPassWord = dsBookSetUp.Tables("BookSetUp").Rows(0).Item("PassWord").ToString
 
                 dlgr = MessageBox.Show("Do you really want to delete all the ftp direcotry files ?", Me.Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
 
@@ -531,7 +538,8 @@ Partial Public Class frmCompleteMemoryBook
                     request.Method = WebRequestMethods.Ftp.ListDirectory
                     ' ListDirectory returns bare entry names, one per line, so each is appended to
                     ' the folder path below.
-                    Dim reader As New StreamReader(request.GetResponse().GetResponseStream())
+                    response = request.GetResponse()
+                    reader = New StreamReader(response.GetResponseStream())
                     Dim strFileName As String = reader.ReadLine
 
 
@@ -547,7 +555,7 @@ Partial Public Class frmCompleteMemoryBook
                             ' A failed delete, for example on a subdirectory, jumps to the catch.
                             ' The remaining entries are left in place and no confirmation is
                             ' shown.
-                            request2.GetResponse()
+                            request2.GetResponse().Close()
                         End If
                         strFileName = reader.ReadLine
                     End While
@@ -560,6 +568,9 @@ Partial Public Class frmCompleteMemoryBook
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace & " - frmCompleteMemoryBook: DeleteFTPFiles")
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If response IsNot Nothing Then response.Close()
         End Try
     End Sub
 
