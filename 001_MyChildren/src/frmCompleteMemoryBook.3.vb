@@ -431,12 +431,15 @@ Partial Public Class frmCompleteMemoryBook
                     Dim disImage As Image
                     Dim nms As New MemoryStream(myImage)
                     disImage = Image.FromStream(nms)
+                    Dim oldImage As Image = picFrontPicture.Image
                     picFrontPicture.Image = disImage
-                    Dim myBmp As New Bitmap(nms)
+                    Dim myBmp As New Bitmap(disImage)
                     nms.Close()
-                    ' The Bitmap built from the same bytes replaces the image set just above, and
+                    ' The Bitmap copied from that image replaces the image set just above, and
                     ' it is the one passed on for stretching.
                     picFrontPicture.Image = myBmp
+                    disImage.Dispose()
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
                     picFrontPicture.Refresh()
                     StretchSourcePictureFromPicture(myBmp, picFrontPicture)
                 End If
