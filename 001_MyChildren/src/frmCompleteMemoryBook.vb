@@ -95,11 +95,12 @@ Partial Public Class frmCompleteMemoryBook
                     Dim ms As New System.IO.MemoryStream(bytes)
                     im = Bitmap.FromStream(ms)
                     picFrontPicture.Image = im
-                    ' This bitmap, built from the same stream, replaces the image assigned just
+                    ' This bitmap, copied from that image, replaces the image assigned just
                     ' above as the picture that is shown and stretched.
-                    Dim bmpImage As Bitmap = New System.Drawing.Bitmap(ms)
+                    Dim bmpImage As Bitmap = New System.Drawing.Bitmap(im)
                     ms.Close()
                     picFrontPicture.Image = bmpImage
+                    im.Dispose()
                     picFrontPicture.Refresh()
                     StretchSourcePictureFromPicture(bmpImage, picFrontPicture)
                 End If
