@@ -834,6 +834,7 @@ Partial Friend Class frmHealth
         Try
 
             UpdateHealthInfant()
+            If m_HealthInfantSaveFailed Then Exit Sub
             ClearHealthInfant()
 
 

@@ -3,10 +3,14 @@ Imports System.Data.OleDb
 Partial Friend Class frmHealth
     Inherits System.Windows.Forms.Form
 
+    Private m_HealthInfantSaveFailed As Boolean
+    Private m_HealthChildSaveFailed As Boolean
+
     '=========================Child
     Private Sub List4ChildCont_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles List4ChildCont.SelectedIndexChanged
         Try
             UpdateHealthChild()
+            If m_HealthChildSaveFailed Then Exit Sub
             ClearHealthChild()
             ' List4_1 holds the LineCounter values and must stay index-for-index with
             ' List4ChildCont. Both lists have to be filled in the same order for this to pick the
@@ -19,7 +23,7 @@ Partial Friend Class frmHealth
             End If
         Catch excep As Exception
             ' Debug.Print only runs in builds with DEBUG defined. In a release build any failure
-            ' here, including a failed save, passes silently.
+            ' here passes silently; a failed save is reported by UpdateHealthChild.
             Debug.Print(excep.Message & vbCrLf & excep.StackTrace)
         End Try
     End Sub
@@ -141,6 +145,7 @@ Partial Friend Class frmHealth
         Try
             ' Clearing empties the date box, so a blank date means no entry is loaded and there is
             ' nothing to save. This also keeps CDate from failing on an empty string.
+            m_HealthInfantSaveFailed = False
             If Len(txtInfantControlDate.Text) = 0 Then Exit Sub
 
             cmd = New OleDbCommand("Select * from HealthControlInfant")
@@ -155,6 +160,8 @@ Partial Friend Class frmHealth
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List1_1.SelectedItem))
             cmd.ExecuteNonQuery()
         Catch excep As Exception
+            m_HealthInfantSaveFailed = True
+            MsgBox(excep.Message, MsgBoxStyle.Exclamation)
             Debug.Print(excep.Message & vbCrLf & excep.StackTrace)
         End Try
     End Sub
@@ -276,6 +283,7 @@ Partial Friend Class frmHealth
     Private Sub UpdateHealthChild()
         Dim cmd As OleDbCommand
         Try
+            m_HealthChildSaveFailed = False
             If Len(txtChildControlDate.Text) = 0 Then Exit Sub
 
             cmd = New OleDbCommand("Select * from HealthControlChild")
@@ -287,6 +295,8 @@ Partial Friend Class frmHealth
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List4_1.SelectedItem))
             cmd.ExecuteNonQuery()
         Catch excep As Exception
+            m_HealthChildSaveFailed = True
+            MsgBox(excep.Message, MsgBoxStyle.Exclamation)
             Debug.Print(excep.Message & vbCrLf & excep.StackTrace)
         End Try
     End Sub
