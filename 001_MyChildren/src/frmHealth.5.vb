@@ -51,8 +51,9 @@ Partial Friend Class frmHealth
                 m_NewRecord = False
             End If
         Catch ex As System.Exception
-            ' Errors are only printed to debug output and the user sees nothing.
+            ' Errors are printed to debug output and shown to the user.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox("The record could not be saved." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
