@@ -284,6 +284,7 @@ Friend Class frmPregnancyNotes
                 MyCommand.Parameters.AddWithValue("@NoteDate", CDate(txtDate.Text).ToShortDateString)
 
                 MyCommand.ExecuteNonQuery()
+                m_NewRecord = False
 
                 strSql = "SELECT * FROM PregnancyNotes WHERE CLng(ChildNo) ="
                 strSql = strSql & Chr(34) & CLng(txtChild.Text) & Chr(34)
@@ -306,7 +307,8 @@ Friend Class frmPregnancyNotes
         End Try
     End Sub
     ''' <summary>
-    ''' Saves the shown note first. The new row is only inserted once a date is picked in dpDate.
+    ''' Saves the shown note first. The new row is inserted once a date is picked in dpDate, or
+    ''' when the fields are saved.
     ''' </summary>
     Private Sub cmdNewBaptism_Click(sender As Object, e As System.EventArgs) Handles cmdNewBaptism.Click
         'When you press newButton you want to see empty fields
@@ -315,6 +317,7 @@ Friend Class frmPregnancyNotes
         UpdateFields()
 
         ClearFields()
+        ListBox1.SelectedIndex = -1
 
         m_NewRecord = True
 
@@ -344,7 +347,8 @@ Friend Class frmPregnancyNotes
     End Sub
 
     ''' <summary>
-    ''' Writes the fields back to the note whose LineCounter is selected in ListBox1_1. An empty
+    ''' Writes the fields back to the note whose LineCounter is selected in ListBox1_1, or inserts
+    ''' them as a new note after New. An empty
     ''' txtDate means the fields were cleared, so nothing is written.
     ''' </summary>
     Private Sub UpdateFields()
@@ -359,6 +363,16 @@ Friend Class frmPregnancyNotes
 
             MyCommand.Connection = ConKids
 
+            If m_NewRecord AndAlso ListBox1_1.SelectedIndex = -1 Then
+                MyCommand.CommandText = "INSERT INTO PregnancyNotes ([ChildNo],[NoteDate],[PregnancyNote]) VALUES (?,?,?)"
+                MyCommand.Parameters.AddWithValue("@ChildNo", CLng(txtChild.Text))
+                MyCommand.Parameters.AddWithValue("@NoteDate", CDate(txtDate.Text).ToShortDateString)
+                MyCommand.Parameters.AddWithValue("@PregnancyNote", Trim(txtNote.Text))
+                MyCommand.ExecuteNonQuery()
+                m_NewRecord = False
+                Exit Sub
+            End If
+
             MyCommand.CommandText = "UPDATE PregnancyNotes SET [NoteDate] = ?,[PregnancyNote] = ? WHERE [LineCounter] = ?"
             MyCommand.Parameters.AddWithValue("@NoteDate", CDate(txtDate.Text).ToShortDateString)
             MyCommand.Parameters.AddWithValue("@PregnancyNote", Trim(txtNote.Text))
@@ -369,6 +383,7 @@ Friend Class frmPregnancyNotes
 
         Catch ex As Exception
             Debug.Print(ex.Message & ControlChars.NewLine & ex.StackTrace)
+            MsgBox("The note could not be saved." & ControlChars.NewLine & ex.Message)
         End Try
 
     End Sub
@@ -397,6 +412,7 @@ Friend Class frmPregnancyNotes
     Private Sub cmdDeleteBaptism_Click(sender As Object, e As System.EventArgs) Handles cmdDeleteBaptism.Click
         'cmdDeleteBaptism is clicked
         Dim result As Integer = MessageBox.Show(("Do you really want to delete this Pregnancy Note ?"), Me.Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+        If result <> DialogResult.Yes Then Exit Sub
         Try
             If result = DialogResult.Yes Then
                 strSql = "DELETE * from PregnancyNotes WHERE CLng(LineCounter) = '" & CLng(ListBox1_1.SelectedItem) & "'"
@@ -405,7 +421,7 @@ Friend Class frmPregnancyNotes
                 MyCommand.ExecuteNonQuery()
             End If
 
-            ' Runs on Yes, No and Cancel alike. The list is reloaded and the first note is
+            ' Runs only after Yes. The list is reloaded and the first note is
             ' selected.
             ClearFields()
             ListBox1.Items.Clear()

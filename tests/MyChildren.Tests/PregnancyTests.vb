@@ -47,6 +47,14 @@ Public Class PregnancyTests
                    f.Close()
                    Assert.Equal("First kicks", Db.Scalar("MyChildren", "SELECT PregnancyNote FROM PregnancyNotes WHERE ChildNo = 1"))
                    f = Open(Of frmPregnancyNotes)(Function(m) m.mnuPregnancyNotes)
+                   f.cmdNewBaptism.PerformClick()
+                   f.txtDate.Text = #4/9/2024#.ToShortDateString
+                   f.txtNote.Text = "Hiccups"
+                   f.Close()
+                   Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyNotes WHERE PregnancyNote = 'First kicks'"))
+                   Assert.Equal(1L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM PregnancyNotes WHERE ChildNo = 1 AND PregnancyNote = 'Hiccups'"))
+                   f = Open(Of frmPregnancyNotes)(Function(m) m.mnuPregnancyNotes)
+                   f.cmdDeleteBaptism.PerformClick()
                    f.cmdDeleteBaptism.PerformClick()
                    Assert.Empty(f.ListBox1.Items)
                End Sub)
