@@ -312,7 +312,7 @@ Partial Public Class frmPrint
                     mstr = New System.IO.MemoryStream(bytData)
                     img = System.Drawing.Image.FromStream(mstr)
                     Me.Picture1.Image = img
-                    a = New Bitmap(mstr)
+                    a = New Bitmap(img)
                     mstr.Close()
 
                     Me.Picture1.Image = a
