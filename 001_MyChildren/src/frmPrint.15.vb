@@ -12,7 +12,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Public Sub PrintWeightHeight()
 
-        ' Any error goes only to debug output. An empty WeightLength or Language table is one
+        ' Any error goes to debug output and is shown to the user. An empty WeightLength or Language table is one
         ' example, because Rows(0) then throws. Drawing stops at that point, and the footer and
         ' pEndDoc are skipped.
         Try
@@ -155,6 +155,7 @@ Partial Public Class frmPrint
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -229,12 +230,14 @@ Partial Public Class frmPrint
                     Dim bytBytes() As Byte = CType(dsWhenBorn.Tables("WhenBorn").Rows(0)("FashionPic"), Byte())
                     Dim ms As New MemoryStream(bytBytes)
                     Dim objMImage As Image = Image.FromStream(ms)
+                    If Picture1.Image IsNot Nothing Then Picture1.Image.Dispose()
                     Picture1.Image = objMImage
 
-                    Dim bmp As New Bitmap(ms)
+                    Dim bmp As New Bitmap(objMImage)
                     ms.Close()
 
                     Picture1.Image = bmp
+                    objMImage.Dispose()
                     Picture1.Refresh()
 
                     StretchSourcePictureFromPicture(bmp, Picture1)
@@ -250,9 +253,10 @@ Partial Public Class frmPrint
             End With
 
         Catch ex As Exception
-            ' Errors here go only to debug output too. A bad picture or an empty table leaves the
+            ' Errors here go to debug output and are shown to the user too. A bad picture or an empty table leaves the
             ' page cut short without a footer.
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
