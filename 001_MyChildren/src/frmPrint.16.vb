@@ -410,9 +410,10 @@ Partial Public Class frmPrint
                     End If
             End Select
         Catch ex As Exception
-            ' Any exception raised by an output routine ends up here and goes only to the debug
-            ' output. The user sees no message, and the click simply produces nothing.
+            ' Any exception raised by an output routine ends up here and goes to the debug
+            ' output. The user is shown the error message.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 
