@@ -93,12 +93,14 @@ Partial Public Class frmPrint
                         Dim TeethImageBytes As Byte() = .Item("TeethPic")
                         Dim stream As New System.IO.MemoryStream(TeethImageBytes)
                         Dim img As Image = Image.FromStream(stream)
+                        If Picture2.Image IsNot Nothing Then Picture2.Image.Dispose()
                         Picture2.Image = img
 
                         Dim bit As Bitmap = New Bitmap(stream)
                         stream.Close()
 
                         Picture2.Image = bit
+                        img.Dispose()
                         Picture2.Refresh()
 
                         StretchSourcePictureFromPicture(bit, Picture2)
@@ -145,14 +147,15 @@ Partial Public Class frmPrint
             proStart.Start()
 
             ' The teeth data set is released here. A later call needs dsTeeth loaded again,
-            ' otherwise it fails inside the Try and only the debug message appears.
+            ' otherwise it fails inside the Try and the error message appears.
             dsTeeth.Dispose()
             dsTeeth = Nothing
 
         Catch ex As Exception
-            ' Every failure ends here. It is written to debug output only, so the caller gets no
-            ' signal that the page was not built, uploaded or opened.
+            ' Every failure ends here. It is written to debug output and shown to the user, so
+            ' the user learns that the page was not built, uploaded or opened.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -306,9 +309,10 @@ Partial Public Class frmPrint
             dsHospital.Dispose()
             dsHospital = Nothing
         Catch ex As Exception
-            ' Failures are only printed to debug output. The caller cannot tell whether the page
-            ' was made.
+            ' Failures are printed to debug output and shown to the user, so the user can tell
+            ' the page was not made.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
