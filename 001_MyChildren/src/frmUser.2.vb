@@ -95,12 +95,13 @@ Partial Public Class frmUser
                 .Parameters.AddWithValue("@LineCounter", 1)
 
                 ' The command does not open ConKids, so it must already be open when this runs.
-                ' Any failure is only written to the debug output, and the caller cannot tell that
-                ' nothing was saved.
+                ' Any failure is written to the debug output and shown to the user, so the user
+                ' knows that nothing was saved.
                 .ExecuteNonQuery()
             End With
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
     End Sub
