@@ -93,9 +93,9 @@ Friend Class frmWriteToMe
 	End Sub
 	
 	''' <summary>
-	''' LoadMyRec must run before Send can be pressed, because cmdSend_Click reads dsMyRecord. Each
-	''' step catches its own errors, so a failure keeps the designer captions and colours and the
-	''' form stays open.
+	''' LoadMyRec must run before Send can be pressed, because cmdSend_Click reads dsMyRecord. A
+	''' LoadMyRec failure is passed on to the Load handler. ShowText and ShowColors catch their own
+	''' errors, so a failure there keeps the designer captions and colours and the form stays open.
 	''' </summary>
 	Private Sub Me_Activate()
 		LoadMyRec()
@@ -112,6 +112,7 @@ Friend Class frmWriteToMe
             da.Fill(dsMyRecord, "MyRecord")
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            Throw
         End Try
 	End Sub
 	
@@ -155,7 +156,7 @@ Friend Class frmWriteToMe
                 ' Lets Outlook show its profile dialog and start a new session.
                 myNamespace.Logon(, , True, True)
                 myMailItem = myOutlook.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
-                myOutboxFolder = myNamespace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderOutbox)
+                myOutboxFolder = myNamespace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderSentMail)
                 myMailItem.Subject = "From a MyChildren user"
                 myMailItem.Body = txtBody.Text
                 myMailItem.To = dsMyRecord.Tables("MyRecord").Rows(0)("SupplierEmail").ToString
@@ -166,7 +167,7 @@ Friend Class frmWriteToMe
             Else
 
 
-                Dim mail As New System.Net.Mail.MailMessage
+                Using mail As New System.Net.Mail.MailMessage
 
                 ' A server name stored in MyRecord wins. Otherwise (NULL or empty) the first
                 ' Supplier row supplies it, so Supplier then needs at least one row.
@@ -186,8 +187,10 @@ Friend Class frmWriteToMe
                 mail.Priority = System.Net.Mail.MailPriority.Normal
 
                 ' Only the host is given, so the port and credentials are the SmtpClient defaults.
-                Dim mailclient As New System.Net.Mail.SmtpClient(strServer)
-                mailclient.Send(mail)
+                Using mailclient As New System.Net.Mail.SmtpClient(strServer)
+                    mailclient.Send(mail)
+                End Using
+                End Using
 
             End If
 

@@ -15,7 +15,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
     End Enum
 
     Public Enum OlDefaultFolders
-        olFolderOutbox = 4
+        olFolderSentMail = 5
     End Enum
 
     ''' <summary>The Outlook program. CreateObject("Outlook.Application") makes one through the ProgId.</summary>
