@@ -77,7 +77,11 @@ Public Class frmUpdateExe
             Close()
 
         Catch ex As Exception
+            Timer1.Enabled = False
+            Beep()
+            MsgBox("Error: " & ex.Message)
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            Close()
         End Try
     End Sub
 End Class
