@@ -461,11 +461,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthPram_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthPram.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFirstPram
 			frm.MdiParent = Me
 			frm.Show()
@@ -476,11 +474,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthWhenBorne_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthWhenBorne.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmWhenIWasBorn
 			frm.MdiParent = Me
 			frm.Show()
@@ -503,11 +499,9 @@ Friend Class frmMyChildren
 	Public Sub mnuChildren_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuChildren.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmKids
 			frm.MdiParent = Me
 			frm.Show()
@@ -529,11 +523,9 @@ Friend Class frmMyChildren
 	Public Sub mnuHoroscope_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHoroscope.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmHoroscope
 			frm.MdiParent = Me
 			frm.Show()
@@ -551,11 +543,9 @@ Friend Class frmMyChildren
 	Public Sub mnuAbove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbove.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmAbout
 			frm.MdiParent = Me
 			frm.Show()
@@ -566,11 +556,9 @@ Friend Class frmMyChildren
 	Public Sub mnuAntenatal_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAntenatal.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmAntenatal
 			frm.MdiParent = Me
 			frm.Show()
@@ -581,11 +569,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBapChrist_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBapChrist.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmBaptism
 			frm.MdiParent = Me
 			frm.Show()
@@ -596,11 +582,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBapFaNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBapFaNotes.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFathersNotesBaptism
 			frm.MdiParent = Me
 			frm.Show()
@@ -619,11 +603,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBapNames_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBapNames.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmNames
 			frm.MdiParent = Me
 			frm.Show()
@@ -659,11 +641,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthDairy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthDairy.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmHospital
 			frm.MdiParent = Me
 			frm.Show()
@@ -674,11 +654,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthFaNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthFaNotes.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFathersNotesBirth
 			frm.MdiParent = Me
 			frm.Show()
@@ -709,11 +687,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthRem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthRem.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmRemember
 			frm.MdiParent = Me
 			frm.Show()
@@ -724,11 +700,9 @@ Friend Class frmMyChildren
 	Public Sub mnuBirthThe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBirthThe.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmBirth
 			frm.MdiParent = Me
 			frm.Show()
@@ -784,11 +758,9 @@ Friend Class frmMyChildren
 	Public Sub mnuIamPregnant_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuIamPregnant.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmIamPregnant
 			frm.MdiParent = Me
 			frm.Show()
@@ -810,11 +782,9 @@ Friend Class frmMyChildren
 	Public Sub mnuInfFaNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInfFaNotes.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFathersNotesInfancy
 			frm.MdiParent = Me
 			frm.Show()
@@ -825,11 +795,9 @@ Friend Class frmMyChildren
 	Public Sub mnuInfFirst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInfFirst.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFirstTimes
 			frm.MdiParent = Me
 			frm.Show()
@@ -840,11 +808,9 @@ Friend Class frmMyChildren
 	Public Sub mnuInfFood_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInfFood.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFoodHabits
 			frm.MdiParent = Me
 			frm.Show()
@@ -869,11 +835,9 @@ Friend Class frmMyChildren
 	Public Sub mnuInfWeight_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInfWeight.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmWeightLength
 			frm.MdiParent = Me
 			frm.Show()
@@ -977,11 +941,9 @@ Friend Class frmMyChildren
 	Public Sub mnuMidwife_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuMidwife.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmMidWife
 			frm.MdiParent = Me
 			frm.Show()
@@ -992,11 +954,9 @@ Friend Class frmMyChildren
 	Public Sub mnuPregFaNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPregFaNotes.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmFathersNotesPregnancy
 			frm.MdiParent = Me
 			frm.Show()
@@ -1007,11 +967,9 @@ Friend Class frmMyChildren
 	Public Sub mnuPregnancyControl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPregnancyControl.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmPregnancyControl
 			frm.MdiParent = Me
 			frm.Show()
@@ -1022,11 +980,9 @@ Friend Class frmMyChildren
 	Public Sub mnuPregnancyNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPregnancyNotes.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmPregnancyNotes
 			frm.MdiParent = Me
 			frm.Show()
@@ -1037,11 +993,9 @@ Friend Class frmMyChildren
 	Public Sub mnuPregToRemember_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPregToRemember.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmRemember
 			frm.MdiParent = Me
 			frm.Show()
@@ -1058,11 +1012,9 @@ Friend Class frmMyChildren
 	Public Sub mnuTeeth_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTeeth.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmTeeth
 			frm.MdiParent = Me
 			frm.Show()
@@ -1073,11 +1025,9 @@ Friend Class frmMyChildren
 	Public Sub mnuTerm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTerm.Click
 		Dim frm As System.Windows.Forms.Form
 		Try
-			Dim tempForEachVar As System.Windows.Forms.Form
-			For	Each tempForEachVar In Me.MdiChildren
-				frm = tempForEachVar
+			For	Each frm In Me.MdiChildren
 				frm.Close()
-			Next tempForEachVar
+			Next frm
 			frm = New frmTerm
 			frm.MdiParent = Me
 			frm.Show()
@@ -1089,11 +1039,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             frm = New frmUser
             frm.MdiParent = Me
             frm.Show()
@@ -1105,11 +1053,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             frm = New frmRegister
             frm.MdiParent = Me
             frm.Show()
@@ -1121,11 +1067,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             ' The new window is attached as an MDI child, and the flag is cleared to mark that it
             ' was opened from the menu rather than the startup check.
             frm = New frmUpdate
@@ -1146,11 +1090,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             frm = New frmScreenText
             frm.MdiParent = Me
             frm.Show()
@@ -1162,11 +1104,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             frm = New frmCountry
             frm.MdiParent = Me
             frm.Show()
@@ -1178,11 +1118,9 @@ Friend Class frmMyChildren
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         Dim frm As System.Windows.Forms.Form
         Try
-            Dim tempForEachVar As System.Windows.Forms.Form
-            For Each tempForEachVar In Me.MdiChildren
-                frm = tempForEachVar
+            For Each frm In Me.MdiChildren
                 frm.Close()
-            Next tempForEachVar
+            Next frm
             frm = New frmInternet
             frm.MdiParent = Me
             frm.Show()
