@@ -461,14 +461,14 @@ Partial Public Class frmCompleteMemoryBook
             da.Fill(ds, "FormSetUp")
             If ds.Tables("FormSetUp").Rows.Count > 0 Then
                 With ds.Tables("FormSetUp").Rows(0)
-                    Dim ufa As String = .Item("FormBackColor").ToString
+                    Dim strFormBackColor As String = .Item("FormBackColor").ToString
                     ' The same text colour is applied to all four labels.
-                    Dim ufb As String = .Item("FormTextForeColor").ToString
-                    Me.BackColor = SelectColors(ufa)
-                    Label1.ForeColor = SelectColors(ufb)
-                    Label2.ForeColor = SelectColors(ufb)
-                    Label3.ForeColor = SelectColors(ufb)
-                    Label4.ForeColor = SelectColors(ufb)
+                    Dim strFormTextForeColor As String = .Item("FormTextForeColor").ToString
+                    Me.BackColor = SelectColors(strFormBackColor)
+                    Label1.ForeColor = SelectColors(strFormTextForeColor)
+                    Label2.ForeColor = SelectColors(strFormTextForeColor)
+                    Label3.ForeColor = SelectColors(strFormTextForeColor)
+                    Label4.ForeColor = SelectColors(strFormTextForeColor)
                     Frame1.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
                     Frame1.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
                     cmdStartPrint.ForeColor = SelectColors(.Item("ButtonForeColor").ToString & "")

@@ -269,7 +269,7 @@ Partial Public Class frmPrint
 
 
         Try
-            Dim a As System.Drawing.Bitmap
+            Dim bmp As System.Drawing.Bitmap
             Dim bytData() As Byte
             Dim img As System.Drawing.Image
             Dim mstr As System.IO.MemoryStream
@@ -312,14 +312,14 @@ Partial Public Class frmPrint
                     mstr = New System.IO.MemoryStream(bytData)
                     img = System.Drawing.Image.FromStream(mstr)
                     Me.Picture1.Image = img
-                    a = New Bitmap(img)
+                    bmp = New Bitmap(img)
                     mstr.Close()
 
-                    Me.Picture1.Image = a
+                    Me.Picture1.Image = bmp
                     Me.Picture1.Refresh()
 
 
-                    StretchSourcePictureFromPicture(a, Me.Picture1)
+                    StretchSourcePictureFromPicture(bmp, Me.Picture1)
 
                     ' The photo is drawn in the value column at x 300, starting at the current
                     ' line.

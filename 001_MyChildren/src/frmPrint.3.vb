@@ -151,25 +151,20 @@ Partial Public Class frmPrint
 
         Try
 
-            Dim objFtp As FtpWebRequest
-
             Dim strDestination As String
             ' FtpFolderPath is joined directly to the file name. It must end with "/" or the name
             ' runs into the last folder segment.
             strDestination = ChildBookSetUp().Item("FtpFolderPath").ToString & _
                               strFileName
 
-            objFtp = FtpWebRequest.Create(strDestination)
-
             'delete the file
 
-            Dim go As FtpWebRequest
-            go = FtpWebRequest.Create(strDestination)
+            Dim request As FtpWebRequest
+            request = FtpWebRequest.Create(strDestination)
 
-            go.Method = WebRequestMethods.Ftp.DeleteFile
-            Dim gor As FtpWebResponse = go.GetResponse()
-            gor.Close()
-            go = Nothing
+            request.Method = WebRequestMethods.Ftp.DeleteFile
+            Dim response As FtpWebResponse = request.GetResponse()
+            response.Close()
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)

@@ -133,7 +133,7 @@ Friend Class frmWriteToMe
 		Dim da As OleDb.OleDbDataAdapter
 		Dim myOutlook As Microsoft.Office.Interop.Outlook.Application
 		Dim myNamespace As Microsoft.Office.Interop.Outlook.NameSpace
-		Dim myOutboxFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
+		Dim mySentFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
 		Dim myMailItem As Microsoft.Office.Interop.Outlook._MailItem 'Declare and instance of the MailItem object
 		Dim strServer As String
 		
@@ -156,11 +156,11 @@ Friend Class frmWriteToMe
                 ' Lets Outlook show its profile dialog and start a new session.
                 myNamespace.Logon(, , True, True)
                 myMailItem = myOutlook.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
-                myOutboxFolder = myNamespace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderSentMail)
+                mySentFolder = myNamespace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderSentMail)
                 myMailItem.Subject = "From a MyChildren user"
                 myMailItem.Body = txtBody.Text
                 myMailItem.To = dsMyRecord.Tables("MyRecord").Rows(0)("SupplierEmail").ToString
-                myMailItem.SaveSentMessageFolder = myOutboxFolder
+                myMailItem.SaveSentMessageFolder = mySentFolder
                 myMailItem.Send()
 
 
