@@ -2,8 +2,9 @@
 ' available on Linux/Mono). It is not Word: it keeps the text, paragraphs and table cells that the
 ' program types, shows them in a plain window when Visible is set, and writes them as plain text
 ' to the file named in ExportAsFixedFormat or SaveAs. Only the members the program calls are here
-' (frmPrint.2.vb Writeheading, frmPrint.11.vb WriteMidwife, the declarations in frmPrint.vb,
-' frmCompleteMemoryBook.vb and MasterKid.vb). The enum values are Word's own numbers.
+' (frmPrint.LoadAndHeadings.vb Writeheading, frmPrint.FormAndHealthInfant.vb WriteMidwife, the
+' declarations in frmPrint.vb, frmCompleteMemoryBook.vb and MasterKid.vb). The enum values are
+' Word's own numbers.
 ' The text model (stories, paragraphs, tables, positions) is in WordText.vb, the window in
 ' WordWindow.vb.
 Option Strict On
