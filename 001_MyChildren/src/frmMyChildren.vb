@@ -94,9 +94,8 @@ Friend Class frmMyChildren
                 End If
                 If ok Then
                     Dim result As Integer = MessageBox.Show(dsLanguage.Tables("Language").Rows(0).Item("MsgUpdate").ToString, Me.Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-                    ' 6 is the value of DialogResult.Yes. No and Cancel both skip the update
-                    ' window.
-                    If result = 6 Then 'Yes pressed 
+                    ' No and Cancel both skip the update window.
+                    If result = DialogResult.Yes Then
                         With frmUpdate
                             .Text1.Text = .Text1.Text & vbCrLf & vbCrLf & "Yours MyChildren_Net edition data:" & vbCrLf & "Major: " & MajorOwn & "     Minor: " & MinorOwn & "     Revision: " & RevisionOwn & vbCrLf & vbCrLf & "The net MyChildren edition data:" & vbCrLf & "Major: " & NetMajor & "     Minor: " & NetMinor & "     Revision: " & NetRevision & vbCrLf
                             .btnDownload.Enabled = False

@@ -104,8 +104,8 @@ Friend Class frmPregnancyNotes
                     Label7.ForeColor = SelectColors(CStr(FTxColor))
                     Label8.ForeColor = SelectColors(CStr(FTxColor))
 
-                    GroupBox1.ForeColor = SelectColors(CStr(.Item("FrameForegroundColor").ToString))
-                    GroupBox1.BackColor = SelectColors(CStr(.Item("FrameBackgroundColor").ToString))
+                    GroupBox1.ForeColor = SelectColors(.Item("FrameForegroundColor").ToString)
+                    GroupBox1.BackColor = SelectColors(.Item("FrameBackgroundColor").ToString)
                 End With
             End If
 

@@ -71,7 +71,7 @@ Partial Public Class frmPrint
                     Dim bitmap As New Bitmap(mstream)
                     mstream.Close()
 
-                    Me.Picture1.Image = DirectCast(bitmap, Image)
+                    Me.Picture1.Image = bitmap
                     Me.Picture1.Refresh()
 
                     ' This runs after Picture1 shows the bitmap and before the save, so the file
@@ -182,7 +182,7 @@ Partial Public Class frmPrint
                     ' The stream is closed before Bitmap is handed to Picture1 and saved.
                     mstream.Close()
 
-                    Me.Picture1.Image = DirectCast(bitmap, Image)
+                    Me.Picture1.Image = bitmap
                     Me.Picture1.Refresh()
 
                     StretchSourcePictureFromPicture(bitmap, Me.Picture1)
