@@ -143,9 +143,9 @@ Partial Friend Class frmHealth
     Private Sub UpdateHealthInfant()
         Dim cmd As OleDbCommand
         Try
+            m_HealthInfantSaveFailed = False
             ' Clearing empties the date box, so a blank date means no entry is loaded and there is
             ' nothing to save. This also keeps CDate from failing on an empty string.
-            m_HealthInfantSaveFailed = False
             If Len(txtInfantControlDate.Text) = 0 Then Exit Sub
 
             cmd = New OleDbCommand("Select * from HealthControlInfant")
