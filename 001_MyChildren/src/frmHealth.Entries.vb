@@ -3,14 +3,10 @@ Imports System.Data.OleDb
 Partial Friend Class frmHealth
     Inherits System.Windows.Forms.Form
 
-    Private m_HealthInfantSaveFailed As Boolean
-    Private m_HealthChildSaveFailed As Boolean
-
     '=========================Child
     Private Sub List4ChildCont_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles List4ChildCont.SelectedIndexChanged
         Try
-            UpdateHealthChild()
-            If m_HealthChildSaveFailed Then Exit Sub
+            If Not UpdateHealthChild() Then Exit Sub
             ClearHealthChild()
             ' List4_1 holds the LineCounter values and must stay index-for-index with
             ' List4ChildCont. Both lists have to be filled in the same order for this to pick the
@@ -140,13 +136,13 @@ Partial Friend Class frmHealth
         End Try
     End Sub
 
-    Private Sub UpdateHealthInfant()
+    ''' <summary>Saves the shown infant check-up; False when the save failed.</summary>
+    Private Function UpdateHealthInfant() As Boolean
         Dim cmd As OleDbCommand
         Try
-            m_HealthInfantSaveFailed = False
             ' Clearing empties the date box, so a blank date means no entry is loaded and there is
             ' nothing to save. This also keeps CDate from failing on an empty string.
-            If Len(txtInfantControlDate.Text) = 0 Then Exit Sub
+            If Len(txtInfantControlDate.Text) = 0 Then Return True
 
             cmd = New OleDbCommand("Select * from HealthControlInfant")
             cmd.Connection = ConKids
@@ -160,11 +156,12 @@ Partial Friend Class frmHealth
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List1_1.SelectedItem))
             cmd.ExecuteNonQuery()
         Catch excep As Exception
-            m_HealthInfantSaveFailed = True
             MsgBox(excep.Message, MsgBoxStyle.Exclamation)
             Debug.Print(excep.Message & vbCrLf & excep.StackTrace)
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub ClearVacInfant()
         txtInfantVacDate.Text = ""
@@ -280,11 +277,11 @@ Partial Friend Class frmHealth
         End Try
     End Sub
 
-    Private Sub UpdateHealthChild()
+    ''' <summary>Saves the shown child check-up; False when the save failed.</summary>
+    Private Function UpdateHealthChild() As Boolean
         Dim cmd As OleDbCommand
         Try
-            m_HealthChildSaveFailed = False
-            If Len(txtChildControlDate.Text) = 0 Then Exit Sub
+            If Len(txtChildControlDate.Text) = 0 Then Return True
 
             cmd = New OleDbCommand("Select * from HealthControlChild")
             cmd.Connection = ConKids
@@ -295,11 +292,12 @@ Partial Friend Class frmHealth
             cmd.Parameters.AddWithValue("@LineCounter", CLng(List4_1.SelectedItem))
             cmd.ExecuteNonQuery()
         Catch excep As Exception
-            m_HealthChildSaveFailed = True
             MsgBox(excep.Message, MsgBoxStyle.Exclamation)
             Debug.Print(excep.Message & vbCrLf & excep.StackTrace)
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub ClearVacChild()
         txtChildVacDate.Text = ""

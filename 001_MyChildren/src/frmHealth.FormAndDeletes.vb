@@ -833,8 +833,7 @@ Partial Friend Class frmHealth
     Private Sub List1InfantCont_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1InfantCont.SelectedIndexChanged
         Try
 
-            UpdateHealthInfant()
-            If m_HealthInfantSaveFailed Then Exit Sub
+            If Not UpdateHealthInfant() Then Exit Sub
             ClearHealthInfant()
 
 
