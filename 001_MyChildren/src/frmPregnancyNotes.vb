@@ -297,8 +297,6 @@ Friend Class frmPregnancyNotes
                 ' into the fields.
                 ListBox1.SelectedIndex = ListBox1.Items.Count - 1
 
-                m_NewRecord = False
-
             End If
 
 
@@ -414,12 +412,10 @@ Friend Class frmPregnancyNotes
         Dim result As Integer = MessageBox.Show(("Do you really want to delete this Pregnancy Note ?"), Me.Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
         If result <> DialogResult.Yes Then Exit Sub
         Try
-            If result = DialogResult.Yes Then
-                strSql = "DELETE * from PregnancyNotes WHERE CLng(LineCounter) = '" & CLng(ListBox1_1.SelectedItem) & "'"
+            strSql = "DELETE * from PregnancyNotes WHERE CLng(LineCounter) = '" & CLng(ListBox1_1.SelectedItem) & "'"
 
-                Dim MyCommand As New OleDbCommand(strSql, ConKids)
-                MyCommand.ExecuteNonQuery()
-            End If
+            Dim MyCommand As New OleDbCommand(strSql, ConKids)
+            MyCommand.ExecuteNonQuery()
 
             ' Runs only after Yes. The list is reloaded and the first note is
             ' selected.
