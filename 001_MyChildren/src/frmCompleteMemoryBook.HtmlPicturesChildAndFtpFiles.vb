@@ -559,8 +559,6 @@ Partial Public Class frmCompleteMemoryBook
                         End If
                         strFileName = reader.ReadLine
                     End While
-                    reader.Close()
-                    reader.Dispose()
 
                     MsgBox("FTP directory files is deleted!")
                 End If
