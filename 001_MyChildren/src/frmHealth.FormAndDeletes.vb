@@ -772,10 +772,9 @@ Partial Friend Class frmHealth
         Try
 
 
-            ' Only the date and the note are cleared here. No save is run before clearing.
-            txtChildControlDate.Text = ""
-            txtChildContNote.Text = ""
+            UpdateHealthChild()
 
+            ClearHealthChild()
 
             m_NewRecord = True
 

@@ -365,6 +365,7 @@ Public Class BaptismInfancyTests
         Kids()
         Db.Exec("MyChildren", "INSERT INTO Midwife (FirstName, LastName) VALUES ('Eva', 'Berg')")
         Db.Exec("MyChildren", "UPDATE FormSetUp SET FrameBackgroundColor = 'LightBlue'")
+        Db.Exec("MyChildren", "INSERT INTO HealthControlChild (ChildNo, ControlDate, ControlNote) VALUES (1, '2023-03-04 00:00:00', 'Fit')")
         Ui.Run(Sub()
                    Main().mnuInfHealth.PerformClick()
                    Ui.Pump()
@@ -382,6 +383,12 @@ Public Class BaptismInfancyTests
                    f.cboChild.SelectedIndex = 0
                    Assert.Equal("All fine.", f.txtInfantControlNote.Text)
                    f.cmdDeleteInfantCont.PerformClick()
+                   ' An edited child check-up is saved by New.
+                   f.Tab1.SelectedTab = f.TabPage2
+                   f.List4ChildCont.SelectedIndex = 0
+                   f.txtChildContNote.Text = "Fit and well."
+                   f.cmdNewChildCont.PerformClick()
+                   Assert.Equal("Fit and well.", Db.Scalar("MyChildren", "SELECT ControlNote FROM HealthControlChild"))
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM HealthControlInfant"))
     End Sub
