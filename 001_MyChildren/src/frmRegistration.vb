@@ -212,9 +212,8 @@ Public Class frmRegistration
                 daMyRec.Fill(dsMyRec, "MyRecord")
             End If
 
-            ' A non-null SMTPserver is used even when it is empty. Only DBNull falls back to the
-            ' supplier's server.
-            If Not IsDBNull(dsMyRec.Tables("MyRecord").Rows(0).Item("SMPTServerName")) Then
+            ' An empty or null SMTPserver falls back to the supplier's server.
+            If dsMyRec.Tables("MyRecord").Rows(0).Item("SMPTServerName").ToString <> "" Then
                 strSMTPserver = dsMyRec.Tables("MyRecord").Rows(0).Item("SMPTServerName").ToString
             Else
                 strSMTPserver = CStr(dsSupplier.Tables("Supplier").Rows(0).Item("SupplierSMTPServer"))
@@ -260,6 +259,7 @@ Public Class frmRegistration
             Me.Close()
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
     End Sub
 End Class

@@ -108,4 +108,26 @@ Public Class RegistrationTests
         Assert.Contains(code, text)
         Assert.Equal("Nordmann", Db.Scalar("MyChildren", "SELECT LastName FROM MyRecord"))
     End Sub
+
+    <Fact>
+    Public Sub RegistrationMail_AFailedSendIsShown_AnEmptyServerUsesTheSuppliers()
+        Db.Fresh()
+        Installed(3)
+        Db.Exec("MyChildren", "UPDATE MyRecord SET SMPTServerName = ''")
+        Db.Exec("MyChildren", "UPDATE Supplier SET SupplierSMTPServer = '127.0.0.3'")
+        Dim sink As New SmtpSink
+        Ui.Run(Sub()
+                   Forms.frmMyChildren.Show()
+                   Ui.Pump()
+                   Forms.frmRegister.cmdMail.PerformClick()
+                   Dim mail As frmRegistration = Forms.frmRegistration
+                   mail.txtFirstName.Text = "Kari"
+                   mail.btnSend.PerformClick()
+                   Assert.Single(Ui.Answered)
+                   Assert.True(mail.Visible)
+                   Db.Exec("MyChildren", "UPDATE Supplier SET SupplierSMTPServer = '127.0.0.2'")
+                   mail.btnSend.PerformClick()
+               End Sub)
+        Assert.Contains("Kari", sink.Received())
+    End Sub
 End Class
