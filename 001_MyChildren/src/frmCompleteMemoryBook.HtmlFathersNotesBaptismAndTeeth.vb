@@ -79,6 +79,7 @@ Partial Public Class frmCompleteMemoryBook
             UploadFTPFile(strName)
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLFathersNotesBaptism")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -234,7 +235,7 @@ Partial Public Class frmCompleteMemoryBook
                         image = System.Drawing.Image.FromStream(stream)
                         Picture2.Image = image
                         Dim bImg As System.Drawing.Bitmap
-                        bImg = New System.Drawing.Bitmap(stream)
+                        bImg = New System.Drawing.Bitmap(image)
                         stream.Close()
                         Picture2.Image = bImg
                         Picture2.Refresh()
@@ -271,6 +272,7 @@ Partial Public Class frmCompleteMemoryBook
             UploadFTPFile(strName)
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLTeeth")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 

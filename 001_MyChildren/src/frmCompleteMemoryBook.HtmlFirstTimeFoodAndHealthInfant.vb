@@ -130,11 +130,11 @@ Partial Public Class frmCompleteMemoryBook
             ' bare file name is passed, which is the same name written under m_Path above.
             UploadFTPFile(strName)
         Catch ex As Exception
-            ' Debug.Print is compiled only into debug builds, so in a release build a failed page
-            ' leaves no trace, and the exception is never passed on to the caller. A failure while
-            ' the page text is being built happens before FileOpen, so the earlier local file
-            ' stays as it was and nothing is uploaded.
+            ' A failed page is shown to the user. A failure while the page text is being built
+            ' happens before FileOpen, so the earlier local file stays as it was and nothing is
+            ' uploaded.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLFirstTime")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -152,19 +152,18 @@ Partial Public Class frmCompleteMemoryBook
             If SelectFoodHabits() Then
                 ' Only the first FoodHabits row is used.
                 With dsFoodHabits.Tables("FoodHabits").Rows(0)
-                    ' CInt rounds a fractional month count to the nearest whole number, with
-                    ' halves going to the even number: 2.5 gives 2 and 3.5 gives 4. A DBNull count
-                    ' throws, and the whole page is dropped. The Label6 text follows each count.
+                    ' An empty month count leaves its cell without a number. The Label6 text
+                    ' follows each count.
                     strHTMLDocument = strHTMLDocument & "<p align=" & Chr(34) & "left" & Chr(34) & "><b><font size=" & Chr(34) & "3" & Chr(34) & ">" & strChildName & " - " & dsLanguage2.Tables("Language2").Rows(0).Item("Form").ToString & "</font></b></p>" & _
                     "<table border=" & Chr(34) & "1" & Chr(34) & " cellpadding=" & Chr(34) & "4" & Chr(34) & " cellspacing=" & Chr(34) & "0" & Chr(34) & " style=" & Chr(34) & "border-collapse: collapse" & Chr(34) & " bordercolor=" & Chr(34) & "#111111" & Chr(34) & " width=" & Chr(34) & "100%" & Chr(34) & " id=" & Chr(34) & "AutoNumber2" & Chr(34) & ">" & _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label1").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CInt(.Item("BreastfeedMonths")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("BreastfeedMonths").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label2").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CInt(.Item("DrankOfCupMonths")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("DrankOfCupMonths").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label3").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CInt(.Item("EatPorridgeMonths")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("EatPorridgeMonths").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td>" & _
                     "<tr><td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label4").ToString & "</font></b></td>" & _
-                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & CInt(.Item("EatVegetablesMonths")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td></tr>" & _
+                    "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("EatVegetablesMonths").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label6").ToString & "</font></b></td></tr>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "right" & Chr(34) & " bgcolor=" & Chr(34) & "#FFFF00" & Chr(34) & "><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                     "<td width=" & Chr(34) & "7%" & Chr(34) & " align=" & Chr(34) & "left" & Chr(34) & " ><b><font size=" & Chr(34) & "2" & Chr(34) & ">" & .Item("BestMeal").ToString & "</font></b></td></tr>"
                 End With
@@ -190,6 +189,7 @@ Partial Public Class frmCompleteMemoryBook
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace & " - frmCompleteMemoryBook: WriteHTMLFoodhabits")
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
