@@ -638,6 +638,7 @@ Partial Friend Class frmBaptism
         ' in place, and dpDate1_LostFocus swaps them back.
         Date1.Visible = False
         dpDate1.Visible = True
+        If IsDate(Date1.Text) Then dpDate1.Value = CDate(Date1.Text)
 
     End Sub
 
@@ -705,6 +706,7 @@ Partial Friend Class frmBaptism
 
         txtTime.Visible = False
         dpTime.Visible = True
+        If IsDate(txtTime.Text) Then dpTime.Value = Today.Add(CDate(txtTime.Text).TimeOfDay)
 
     End Sub
 
@@ -1208,6 +1210,7 @@ Partial Friend Class frmBaptism
         ' txtPicDate and dpPicDate share one position; dpPicDate_LostFocus swaps them back.
         txtPicDate.Visible = False
         dpPicDate.Visible = True
+        If IsDate(txtPicDate.Text) Then dpPicDate.Value = CDate(txtPicDate.Text)
 
     End Sub
 

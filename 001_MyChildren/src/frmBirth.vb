@@ -323,6 +323,7 @@ Partial Class frmBirth
     Private Sub txtDateLabour_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDateLabour.MouseDown
         txtDateLabour.Visible = False
         dpDateLabour.Visible = True
+        If IsDate(txtDateLabour.Text) Then dpDateLabour.Value = CDate(txtDateLabour.Text)
     End Sub
 
     ''' <summary>
@@ -365,6 +366,7 @@ Partial Class frmBirth
     Private Sub txtTimeLabour_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTimeLabour.MouseDown
         txtTimeLabour.Visible = False
         dpTimeLabour.Visible = True
+        If IsDate(txtTimeLabour.Text) Then dpTimeLabour.Value = Today.Add(CDate(txtTimeLabour.Text).TimeOfDay)
     End Sub
 
     Private Sub dpTimeLabour_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpTimeLabour.LostFocus
@@ -376,6 +378,7 @@ Partial Class frmBirth
     Private Sub txtHospitalDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtHospitalDate.MouseDown
         txtHospitalDate.Visible = False
         dpHospitalDate.Visible = True
+        If IsDate(txtHospitalDate.Text) Then dpHospitalDate.Value = CDate(txtHospitalDate.Text)
     End Sub
 
     Private Sub dpHospitalDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpHospitalDate.LostFocus
@@ -387,6 +390,7 @@ Partial Class frmBirth
     Private Sub txtHospitalTime_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtHospitalTime.MouseDown
         txtHospitalTime.Visible = False
         dpHospitalTime.Visible = True
+        If IsDate(txtHospitalTime.Text) Then dpHospitalTime.Value = Today.Add(CDate(txtHospitalTime.Text).TimeOfDay)
     End Sub
 
     Private Sub dpHospitalTime_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpHospitalTime.LostFocus
@@ -398,6 +402,7 @@ Partial Class frmBirth
     Private Sub txtBirthDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBirthDate.MouseDown
         txtBirthDate.Visible = False
         dpBirthDate.Visible = True
+        If IsDate(txtBirthDate.Text) Then dpBirthDate.Value = CDate(txtBirthDate.Text)
     End Sub
 
     Private Sub dpBirthDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpBirthDate.LostFocus
@@ -409,6 +414,7 @@ Partial Class frmBirth
     Private Sub txtBirthTime_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBirthTime.MouseDown
         txtBirthTime.Visible = False
         dpBirthTime.Visible = True
+        If IsDate(txtBirthTime.Text) Then dpBirthTime.Value = Today.Add(CDate(txtBirthTime.Text).TimeOfDay)
     End Sub
 
     Private Sub dpBirthTime_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpBirthTime.LostFocus
@@ -536,7 +542,7 @@ Partial Class frmBirth
 
                 imgNewICON = Image.FromStream(ms)
                 picHospital.Image = imgNewICON
-                Dim res As New Bitmap(ms) '' convert it to a bitmap.
+                Dim res As New Bitmap(imgNewICON) '' convert it to a bitmap.
                 ms.Close()
                 picHospital.Image = res
 

@@ -313,6 +313,7 @@ Friend Class frmBirthDates
     Private Sub txtDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDate.MouseDown
         txtDate.Visible = False
         dpDate.Visible = True
+        If IsDate(txtDate.Text) Then dpDate.Value = CDate(txtDate.Text)
         dpDate.Focus()
     End Sub
 

@@ -735,11 +735,13 @@ Friend Class frmBooks
         ' picker's LostFocus swaps them back and copies the date into the text box.
         txtChildDate.Visible = False
         dpChildDate.Visible = True
+        If IsDate(txtChildDate.Text) Then dpChildDate.Value = CDate(txtChildDate.Text)
     End Sub
 
     Private Sub txtInfantDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtInfantDate.MouseDown
         txtInfantDate.Visible = False
         dpInfantDate.Visible = True
+        If IsDate(txtInfantDate.Text) Then dpInfantDate.Value = CDate(txtInfantDate.Text)
     End Sub
     Private Sub cmdLoadPictureInfant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoadPictureInfant.Click
 

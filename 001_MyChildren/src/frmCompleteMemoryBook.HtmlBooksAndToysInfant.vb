@@ -130,7 +130,7 @@ Partial Public Class frmCompleteMemoryBook
                         Dim ms As New System.IO.MemoryStream(arrImage)
                         Dim bmpImage As Image = System.Drawing.Image.FromStream(ms)
                         Picture2.Image = bmpImage
-                        Dim bmp As New Bitmap(ms)
+                        Dim bmp As New Bitmap(bmpImage)
                         ms.Close()
                         Picture2.Image = bmp
                         Picture2.Refresh()

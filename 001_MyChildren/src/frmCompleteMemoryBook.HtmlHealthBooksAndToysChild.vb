@@ -547,7 +547,7 @@ Partial Public Class frmCompleteMemoryBook
 
                         Picture2.Image = img
 
-                        Bitmap = New Bitmap(ms)
+                        Bitmap = New Bitmap(img)
                         ms.Close()
 
                         ' Picture2 is the drawing surface used to produce the saved file. Its

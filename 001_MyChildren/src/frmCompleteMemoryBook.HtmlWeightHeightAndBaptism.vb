@@ -250,7 +250,7 @@ Partial Public Class frmCompleteMemoryBook
                         Dim MemStream As New System.IO.MemoryStream(imageByte)
                         picImage = System.Drawing.Image.FromStream(MemStream)
                         Picture2.Image = picImage
-                        picBitmap = New Bitmap(MemStream)
+                        picBitmap = New Bitmap(picImage)
                         MemStream.Close()
                         Picture2.Image = picBitmap
                         Picture2.Refresh()
@@ -308,7 +308,7 @@ Partial Public Class frmCompleteMemoryBook
                             Dim MemStream As New System.IO.MemoryStream(imageByte)
                             picImage = System.Drawing.Image.FromStream(MemStream)
                             Picture2.Image = picImage
-                            picBitmap = New Bitmap(MemStream)
+                            picBitmap = New Bitmap(picImage)
                             MemStream.Close()
                             Picture2.Image = picBitmap
                             Picture2.Refresh()

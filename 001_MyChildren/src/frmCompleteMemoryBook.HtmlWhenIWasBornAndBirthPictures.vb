@@ -98,7 +98,7 @@ Partial Public Class frmCompleteMemoryBook
             ' --- display it in the pic control
             Picture2.Image = myImage
             ' --- set up bitmap to convert and get a valid picture from the record
-            Dim bitMap As New Bitmap(imageStream)
+            Dim bitMap As New Bitmap(myImage)
             ' --- release the memory stream
             imageStream.Close()
             ' --- import to a bitmap and then assign it
@@ -277,7 +277,7 @@ Partial Public Class frmCompleteMemoryBook
               ' --- display it in the pic control
               Picture2.Image = myImage
               ' --- set up bitmap to convert and get a valid picture from the record
-              Dim bitMap As New Bitmap(imageStream)
+              Dim bitMap As New Bitmap(myImage)
               ' --- release the memory stream
               imageStream.Close()
               ' --- import to a bitmap and then assign it

@@ -283,6 +283,7 @@ Friend Class frmFathersNotesInfancy
 		' The text box and the picker share one spot, so only one is visible at a time.
 		txtNoteDate.Visible = False
 		dpNoteDate.Visible = True
+		If IsDate(txtNoteDate.Text) Then dpNoteDate.Value = CDate(txtNoteDate.Text)
 	End Sub
 
 	Private Sub dpNoteDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpNoteDate.LostFocus

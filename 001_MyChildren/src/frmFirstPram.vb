@@ -358,6 +358,7 @@ Public Class frmFirstPram
     Private Sub txtPurchaseDate_MouseDown(sender As Object, e As MouseEventArgs) Handles txtPurchaseDate.MouseDown
         txtPurchaseDate.Visible = False
         dpPurchaseDate.Visible = True
+        If IsDate(txtPurchaseDate.Text) Then dpPurchaseDate.Value = CDate(txtPurchaseDate.Text)
     End Sub
 
     Private Sub dpPurchaseDate_LostFocus(sender As Object, e As EventArgs) Handles dpPurchaseDate.LostFocus

@@ -275,6 +275,7 @@ Public Class frmFirstTimes
         dpFirst.Tag = txtDate
         txtDate.Visible = False
         dpFirst.Visible = True
+        If IsDate(txtDate.Text) Then dpFirst.Value = CDate(txtDate.Text)
     End Sub
 
     Private Sub dpFirst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpFirst.LostFocus

@@ -59,11 +59,13 @@ Partial Friend Class frmHealth
         ' swapped back when it loses focus.
         txtInfantControlDate.Visible = False
         dpInfantControlDate.Visible = True
+        If IsDate(txtInfantControlDate.Text) Then dpInfantControlDate.Value = CDate(txtInfantControlDate.Text)
     End Sub
 
     Private Sub txtInfantVacDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtInfantVacDate.MouseDown
         txtInfantVacDate.Visible = False
         dpInfantVacDate.Visible = True
+        If IsDate(txtInfantVacDate.Text) Then dpInfantVacDate.Value = CDate(txtInfantVacDate.Text)
     End Sub
 
     Private Sub dpInfantVacDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpInfantVacDate.LostFocus
@@ -395,6 +397,7 @@ Partial Friend Class frmHealth
     Private Sub txtInfantIllDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtInfantIllDate.MouseDown
         txtInfantIllDate.Visible = False
         dpInfantIllDate.Visible = True
+        If IsDate(txtInfantIllDate.Text) Then dpInfantIllDate.Value = CDate(txtInfantIllDate.Text)
     End Sub
 
     Private Sub dpInfantIllDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpInfantIllDate.LostFocus
@@ -443,6 +446,7 @@ Partial Friend Class frmHealth
     Private Sub txtChildControlDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtChildControlDate.MouseDown
         txtChildControlDate.Visible = False
         dpChildControlDate.Visible = True
+        If IsDate(txtChildControlDate.Text) Then dpChildControlDate.Value = CDate(txtChildControlDate.Text)
     End Sub
 
     Private Sub dpChildControlDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpChildControlDate.LostFocus
@@ -485,6 +489,7 @@ Partial Friend Class frmHealth
     Private Sub txtChildVacDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtChildVacDate.MouseDown
         txtChildVacDate.Visible = False
         dpChildVacDate.Visible = True
+        If IsDate(txtChildVacDate.Text) Then dpChildVacDate.Value = CDate(txtChildVacDate.Text)
     End Sub
 
     Private Sub dpChildVacDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpChildVacDate.LostFocus
@@ -531,6 +536,7 @@ Partial Friend Class frmHealth
     Private Sub txtDateChildIll_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDateChildIll.MouseDown
         txtDateChildIll.Visible = False
         dpDateChildIll.Visible = True
+        If IsDate(txtDateChildIll.Text) Then dpDateChildIll.Value = CDate(txtDateChildIll.Text)
     End Sub
 
     Private Sub dpDateChildIll_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpDateChildIll.LostFocus

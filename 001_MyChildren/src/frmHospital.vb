@@ -361,9 +361,10 @@ Public Class frmHospital
                 Dim img As Image = Image.FromStream(stmBLOBData)
                 Picture1.Image = img
 
-                Dim myPic As New System.Drawing.Bitmap(stmBLOBData)
+                Dim myPic As New System.Drawing.Bitmap(img)
                 stmBLOBData.Close()
                 Picture1.Image = myPic
+                img.Dispose()
                 Picture1.Refresh()
                 StretchSourcePictureFromPicture(myPic, Picture1)
             Else
@@ -733,6 +734,7 @@ Public Class frmHospital
 
         txtDateLeft.Visible = False
         dpDateLeft.Visible = True
+        If IsDate(txtDateLeft.Text) Then dpDateLeft.Value = CDate(txtDateLeft.Text)
 
     End Sub
 
@@ -756,6 +758,7 @@ Public Class frmHospital
 
         txtTimeLeft.Visible = False
         dpTimeLeft.Visible = True
+        If IsDate(txtTimeLeft.Text) Then dpTimeLeft.Value = Today.Add(CDate(txtTimeLeft.Text).TimeOfDay)
 
     End Sub
 
@@ -779,6 +782,7 @@ Public Class frmHospital
 
         txtHomeAt.Visible = False
         dpHomeAt.Visible = True
+        If IsDate(txtHomeAt.Text) Then dpHomeAt.Value = Today.Add(CDate(txtHomeAt.Text).TimeOfDay)
 
     End Sub
 
@@ -803,6 +807,7 @@ Public Class frmHospital
 
         txtSleptAt.Visible = False
         dpSleptAt.Visible = True
+        If IsDate(txtSleptAt.Text) Then dpSleptAt.Value = Today.Add(CDate(txtSleptAt.Text).TimeOfDay)
 
     End Sub
 

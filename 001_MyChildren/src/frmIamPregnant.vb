@@ -274,6 +274,7 @@ Partial Class frmIamPregnant
     Private Sub txtConfirmationDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtConfirmationDate.MouseDown
         txtConfirmationDate.Visible = False
         dpConfirmationDate.Visible = True
+        If IsDate(txtConfirmationDate.Text) Then dpConfirmationDate.Value = CDate(txtConfirmationDate.Text)
     End Sub
 
     Private Sub dpConfirmationDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpConfirmationDate.LostFocus

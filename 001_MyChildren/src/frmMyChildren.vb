@@ -216,7 +216,7 @@ Friend Class frmMyChildren
                             img = Image.FromStream(ms)
                             picToolstripBackPicture.Image = img
                             Dim curPicture As Bitmap
-                            curPicture = New Bitmap(ms)
+                            curPicture = New Bitmap(img)
                             ms.Close()
                             picToolstripBackPicture.Image = curPicture
                             picToolstripBackPicture.Refresh()
@@ -253,7 +253,7 @@ Friend Class frmMyChildren
                             img = Image.FromStream(ms)
                             picButtonBackPicture.Image = img
                             Dim curPicture As Bitmap
-                            curPicture = New Bitmap(ms)
+                            curPicture = New Bitmap(img)
                             ms.Close()
                             picButtonBackPicture.Image = curPicture
                             picButtonBackPicture.Refresh()
@@ -279,7 +279,7 @@ Friend Class frmMyChildren
                             img = Image.FromStream(ms)
                             picStatusbackPicture.Image = img
                             Dim curPicture As Bitmap
-                            curPicture = New Bitmap(ms)
+                            curPicture = New Bitmap(img)
                             ms.Close()
                             picStatusbackPicture.Image = curPicture
                             picStatusbackPicture.Refresh()

@@ -304,6 +304,7 @@ Partial Friend Class frmPictures
         Dim i As Integer = AlbumOf(sender)
         txtDates(i).Visible = False
         dpDates(i).Visible = True
+        If IsDate(txtDates(i).Text) Then dpDates(i).Value = CDate(txtDates(i).Text)
     End Sub
 
     ''' <summary>

@@ -447,6 +447,7 @@ Friend Class frmPregnancyNotes
     Private Sub txtDate_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles txtDate.MouseDown
         txtDate.Visible = False
         dpDate.Visible = True
+        If IsDate(txtDate.Text) Then dpDate.Value = CDate(txtDate.Text)
 
     End Sub
 

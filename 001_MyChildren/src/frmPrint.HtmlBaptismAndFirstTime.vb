@@ -99,7 +99,7 @@ Partial Public Class frmPrint
                     ImageStream = New MemoryStream(ImageArray)
                     BabtismImage = Image.FromStream(ImageStream)
                     Picture2.Image = BabtismImage
-                    BapImage = New Bitmap(ImageStream)
+                    BapImage = New Bitmap(BabtismImage)
                     ImageStream.Close()
                     Picture2.Image = BapImage
                     Picture2.Refresh()
@@ -149,7 +149,7 @@ Partial Public Class frmPrint
                             PicImageStream = New MemoryStream(PicImageArray)
                             PicImage = Image.FromStream(PicImageStream)
                             Picture2.Image = PicImage
-                            PicBitmap = New Bitmap(PicImageStream)
+                            PicBitmap = New Bitmap(PicImage)
                             PicImageStream.Close()
                             Picture2.Image = PicBitmap
                             Picture2.Refresh()

@@ -69,7 +69,7 @@ Partial Public Class frmPrint
                     ' the whole page in the Catch.
                     Dim m_Image As Image = Image.FromStream(ms)
                     Picture2.Image = m_Image
-                    bm = New Bitmap(ms)
+                    bm = New Bitmap(m_Image)
                     ms.Close()
                     Picture2.Image = bm
                     Picture2.Refresh()
@@ -354,7 +354,7 @@ Partial Public Class frmPrint
                             Dim ms As New MemoryStream(b)
                             Dim m_Image As Image = Image.FromStream(ms)
                             Picture2.Image = m_Image
-                            bm = New Bitmap(ms)
+                            bm = New Bitmap(m_Image)
                             ms.Close()
                             Picture2.Image = bm
                             Picture2.Refresh()

@@ -233,7 +233,7 @@ Partial Public Class frmPrint
                                         Dim memoryStream As New MemoryStream(pictureData)
                                         Dim myImage As System.Drawing.Image = System.Drawing.Image.FromStream(memoryStream)
                                         Picture2.Image = myImage
-                                        Dim pictureBMP As New Bitmap(memoryStream)
+                                        Dim pictureBMP As New Bitmap(myImage)
                                         memoryStream.Close()
                                         Picture1.Image = pictureBMP
                                         Picture1.Refresh()
@@ -269,7 +269,7 @@ Partial Public Class frmPrint
                                     Dim memoryStream As New MemoryStream(pictureData)
                                     Dim myImage As System.Drawing.Image = System.Drawing.Image.FromStream(memoryStream)
                                     Picture2.Image = myImage
-                                    Dim pictureBMP As New Bitmap(memoryStream)
+                                    Dim pictureBMP As New Bitmap(myImage)
                                     memoryStream.Close()
                                     Picture1.Image = pictureBMP
                                     Picture1.Refresh()

@@ -57,7 +57,7 @@ Partial Public Class frmPrint
                     Dim str As New MemoryStream(bytes)
                     Dim img As Image = Image.FromStream(str)
                     Picture2.Image = img
-                    Dim bm As New Bitmap(str)
+                    Dim bm As New Bitmap(img)
                     str.Close()
                     Picture1.Image = bm
                     Picture1.Refresh()
@@ -84,7 +84,7 @@ Partial Public Class frmPrint
                     Dim thumb As New Bitmap(bm, 480, 640)
                     Dim g As Graphics = Graphics.FromImage(thumb)
                     g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
+                    g.DrawImage(bm, New Rectangle(0, 0, thumb.Width, thumb.Height), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
                     Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
@@ -172,7 +172,7 @@ Partial Public Class frmPrint
                     Dim str As New MemoryStream(bytes)
                     Dim img As Image = Image.FromStream(str)
                     Picture2.Image = img
-                    Dim bm As New Bitmap(str)
+                    Dim bm As New Bitmap(img)
                     str.Close()
                     Picture1.Image = bm
                     Picture1.Refresh()
@@ -188,7 +188,7 @@ Partial Public Class frmPrint
                     Dim thumb As New Bitmap(bm, 480, 640)
                     Dim g As Graphics = Graphics.FromImage(thumb)
                     g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
+                    g.DrawImage(bm, New Rectangle(0, 0, thumb.Width, thumb.Height), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
                     Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))
@@ -264,7 +264,7 @@ Partial Public Class frmPrint
                     Dim str As New MemoryStream(bytes)
                     Dim img As Image = Image.FromStream(str)
                     Picture2.Image = img
-                    Dim bm As New Bitmap(str)
+                    Dim bm As New Bitmap(img)
                     str.Close()
                     Picture1.Image = bm
                     Picture1.Refresh()
@@ -280,7 +280,7 @@ Partial Public Class frmPrint
                     Dim thumb As New Bitmap(bm, 480, 640)
                     Dim g As Graphics = Graphics.FromImage(thumb)
                     g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(thumb, New Rectangle(0, 0, Width, Height), New Rectangle(0, 0, thumb.Width, thumb.Height), GraphicsUnit.Pixel)
+                    g.DrawImage(bm, New Rectangle(0, 0, thumb.Width, thumb.Height), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
                     g.Dispose()
                     Picture1.Image = thumb
                     Picture1.Image.Save(IO.Path.Combine(m_Path, strName & ".jpg"))

@@ -80,7 +80,7 @@ Partial Public Class frmPrint
                         Dim byt1 As Byte() = .Item("ScanPicture")
                         Dim mem1 As System.IO.MemoryStream = New System.IO.MemoryStream(byt1)
                         Picture2.Image = Image.FromStream(mem1)
-                        Dim SourceImage As Bitmap = New Bitmap(mem1)
+                        Dim SourceImage As Bitmap = New Bitmap(Picture2.Image)
 
                         mem1.Close()
 
@@ -417,7 +417,7 @@ Partial Public Class frmPrint
                     Dim byt1 As Byte() = .Item("FashionPic")
                     Dim mem1 As System.IO.MemoryStream = New System.IO.MemoryStream(byt1)
                     Picture1.Image = Image.FromStream(mem1)
-                    Dim SourceImage As Bitmap = New Bitmap(mem1)
+                    Dim SourceImage As Bitmap = New Bitmap(Picture1.Image)
 
                     mem1.Close()
 

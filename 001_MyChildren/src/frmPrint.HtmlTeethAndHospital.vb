@@ -96,7 +96,7 @@ Partial Public Class frmPrint
                         If Picture2.Image IsNot Nothing Then Picture2.Image.Dispose()
                         Picture2.Image = img
 
-                        Dim bit As Bitmap = New Bitmap(stream)
+                        Dim bit As Bitmap = New Bitmap(img)
                         stream.Close()
 
                         Picture2.Image = bit
@@ -223,7 +223,7 @@ Partial Public Class frmPrint
                     Picture1.Image = img
 
 
-                    Dim bit As Bitmap = New Bitmap(stream)
+                    Dim bit As Bitmap = New Bitmap(img)
                     stream.Close()
 
                     Picture1.Image = bit
@@ -249,7 +249,7 @@ Partial Public Class frmPrint
                     Dim img As Image = Image.FromStream(stream)
                     Picture1.Image = img
 
-                    Dim bit As Bitmap = New Bitmap(stream)
+                    Dim bit As Bitmap = New Bitmap(img)
                     stream.Close()
 
                     Picture1.Image = bit

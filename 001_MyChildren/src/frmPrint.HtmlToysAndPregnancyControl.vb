@@ -68,7 +68,7 @@ Partial Public Class frmPrint
                     Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(mstream)
                     Picture2.Image = img
 
-                    Dim bitmap As New Bitmap(mstream)
+                    Dim bitmap As New Bitmap(img)
                     mstream.Close()
 
                     Me.Picture1.Image = bitmap
@@ -178,7 +178,7 @@ Partial Public Class frmPrint
                     Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(mstream)
                     Picture2.Image = img
 
-                    Dim bitmap As New Bitmap(mstream)
+                    Dim bitmap As New Bitmap(img)
                     ' The stream is closed before Bitmap is handed to Picture1 and saved.
                     mstream.Close()
 

@@ -93,7 +93,7 @@ Partial Public Class frmPrint
                     Dim ms As New MemoryStream(MyByteArray)
                     Dim MyImage As Image = System.Drawing.Image.FromStream(ms)
                     Picture1.Image = MyImage
-                    Dim MyBitmap As Bitmap = New Bitmap(ms)
+                    Dim MyBitmap As Bitmap = New Bitmap(MyImage)
                     ms.Close()
                     Picture1.Image = MyBitmap
                     Picture1.Refresh()
@@ -230,7 +230,7 @@ Partial Public Class frmPrint
                     Dim ms As New MemoryStream(MyByteArray)
                     Dim MyImage As Image = System.Drawing.Image.FromStream(ms)
                     Picture2.Image = MyImage
-                    Dim MyBitmap As Bitmap = New Bitmap(ms)
+                    Dim MyBitmap As Bitmap = New Bitmap(MyImage)
                     ms.Close()
                     Picture2.Image = MyBitmap
                     Picture2.Refresh()

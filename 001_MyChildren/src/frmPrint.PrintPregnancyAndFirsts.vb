@@ -54,7 +54,7 @@ Partial Public Class frmPrint
                     ImageLogo = Image.FromStream(Str)
                     Me.Picture1.Image = ImageLogo
 
-                    m_objBitmap = New Bitmap(Str)
+                    m_objBitmap = New Bitmap(ImageLogo)
                     Str.Close()
                     Me.Picture1.Image = m_objBitmap
                     Me.Picture1.Refresh()
@@ -291,7 +291,7 @@ Partial Public Class frmPrint
                     ImageLogo = Image.FromStream(Str)
                     Me.Picture1.Image = ImageLogo
 
-                    m_objBitmap = New Bitmap(Str)
+                    m_objBitmap = New Bitmap(ImageLogo)
                     Str.Close()
                     Me.Picture1.Image = m_objBitmap
                     Me.Picture1.Refresh()

@@ -409,6 +409,7 @@ Friend Class frmRemember
     Private Sub txtDate_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles txtDate.MouseDown
         txtDate.Visible = False
         dpDate.Visible = True
+        If IsDate(txtDate.Text) Then dpDate.Value = CDate(txtDate.Text)
 
     End Sub
 

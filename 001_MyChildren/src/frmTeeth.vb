@@ -274,6 +274,7 @@ Public Class frmTeeth
         dpTeeth.Tag = txtDate
         txtDate.Visible = False
         dpTeeth.Visible = True
+        If IsDate(txtDate.Text) Then dpTeeth.Value = CDate(txtDate.Text)
     End Sub
 
     Private Sub dpTeeth_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpTeeth.LostFocus

@@ -192,7 +192,7 @@ Friend Class frmTerm
                             ms2 = New System.IO.MemoryStream(ZodiacPictureBytes)
                             img2 = System.Drawing.Image.FromStream(ms2)
                             Picture1.Image = img2
-                            bitmap1 = New Bitmap(ms2)
+                            bitmap1 = New Bitmap(img2)
                             ms2.Close()
                             Picture1.Image = bitmap1
                             Picture1.Refresh()

@@ -560,7 +560,7 @@ Public Class frmToys
                 PicImage = Image.FromStream(Mystream)
                 Picture1.Image = PicImage
                 Dim PicBitmap As Drawing.Bitmap
-                PicBitmap = New Bitmap(Mystream)
+                PicBitmap = New Bitmap(PicImage)
                 Mystream.Close()
 
                 ' assign image to pictureBox
@@ -596,7 +596,7 @@ Public Class frmToys
                 PicImage = Image.FromStream(Mystream)
                 Picture2.Image = PicImage
                 Dim PicBitmap As Drawing.Bitmap
-                PicBitmap = New Bitmap(Mystream)
+                PicBitmap = New Bitmap(PicImage)
                 Mystream.Close()
 
                 ' assign image to pictureBox
@@ -921,6 +921,7 @@ Public Class frmToys
     Private Sub txtBabyDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBabyDate.MouseDown
         txtBabyDate.Visible = False
         dpBabyDate.Visible = True
+        If IsDate(txtBabyDate.Text) Then dpBabyDate.Value = CDate(txtBabyDate.Text)
     End Sub
     Private Sub dpBabyDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpBabyDate.LostFocus
         ' The date is written back as a short date string, which UpdateBaby converts again with
@@ -936,6 +937,7 @@ Public Class frmToys
     Private Sub txtChildDate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtChildDate.MouseDown
         txtChildDate.Visible = False
         dpChildDate.Visible = True
+        If IsDate(txtChildDate.Text) Then dpChildDate.Value = CDate(txtChildDate.Text)
     End Sub
     Private Sub dpChildDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpChildDate.LostFocus
         ' The date is written back as a short date string, which UpdateChild converts again with

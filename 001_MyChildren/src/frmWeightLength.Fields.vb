@@ -427,6 +427,7 @@ Partial Public Class frmWeightLength
         Dim txtDate As Control = sender
         txtDate.Visible = False
         txtDate.Parent.Controls("dp" & Mid(txtDate.Name, 4)).Visible = True
+        If IsDate(txtDate.Text) Then CType(txtDate.Parent.Controls("dp" & Mid(txtDate.Name, 4)), DateTimePicker).Value = CDate(txtDate.Text)
     End Sub
 
     Private Sub dpDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dp0Date.LostFocus, dp1Date.LostFocus, dp2Date.LostFocus, dp3Date.LostFocus, dp4Date.LostFocus, dp5Date.LostFocus, dp6Date.LostFocus, dp7Date.LostFocus, dp8Date.LostFocus, dp9Date.LostFocus, dp10Date.LostFocus, dp11Date.LostFocus, dp12Date.LostFocus

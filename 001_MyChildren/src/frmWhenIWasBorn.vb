@@ -336,7 +336,7 @@ Public Class frmWhenIWasBorn
                     Dim memoryStream As New System.IO.MemoryStream(myPictureByteArray)
                     Dim i As Image = Image.FromStream(memoryStream)
                     Picture1.Image = i
-                    bm = New Bitmap(memoryStream)
+                    bm = New Bitmap(i)
                     memoryStream.Close()
                     Picture1.Image = bm
                     Picture1.Refresh()

@@ -103,7 +103,7 @@ Public Class ChildhoodHelpTests
     End Sub
 
     <Fact>
-    Public Sub FathersNotes_AChildWithoutNotesShowsNone()
+    Public Sub FathersNotes_ALeftPickerKeepsTheNotesDate_AChildWithoutNotesShowsNone()
         TwoChildren()
         Db.Exec("MyChildren", "INSERT INTO FathersNotesChild (ChildNo, NoteDate, FathersNote) VALUES (1, '2024-01-02 00:00:00', 'First steps')")
         Ui.Run(Sub()
@@ -113,6 +113,10 @@ Public Class ChildhoodHelpTests
                    Ui.Raise(Forms.frmFathersNotesChild, "Activated")
                    Dim fn As frmFathersNotesChild = Forms.frmFathersNotesChild
                    Assert.Equal(1, fn.List1.Items.Count)
+                   ' The date box opens the picker, which is left without a date chosen.
+                   Ui.Raise(fn.txtNoteDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(fn.dpNoteDate, "LostFocus")
+                   Assert.Equal(#1/2/2024#.ToShortDateString, fn.txtNoteDate.Text)
                    fn.cboChild.SelectedIndex = 1
                    Assert.Empty(fn.List1.Items)
                    Assert.Equal("", fn.txtNoteText.Text)

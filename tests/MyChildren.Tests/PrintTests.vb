@@ -192,6 +192,41 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub Html_ABirthPictureKeptAsAFileIsScaledWholeIntoItsPicture()
+        Anna()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Const port As Integer = 21104
+        Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
+        ' Red on the left half, blue on the right.
+        Dim picture As String = Path.Combine(dir, "bath.png")
+        Using b As New Drawing.Bitmap(100, 100), g As Drawing.Graphics = Drawing.Graphics.FromImage(b)
+            g.Clear(Drawing.Color.Blue)
+            g.FillRectangle(Drawing.Brushes.Red, 0, 0, 50, 100)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Db.Exec("MyChildrenPic", "INSERT INTO BirthPictures (ChildNo, PictureName, PicturePath) VALUES (1, 'Bath', ?)", picture)
+        Dim ftp As Integer = FtpServer(dir, port)
+        Try
+            Ui.Run(Sub()
+                       Dim f As frmPrint = OpenPrint()
+                       f.RadioButton10.Checked = True
+                       f.CheckBox3.Checked = True
+                       f.cmdPrint.PerformClick()
+                   End Sub)
+            Assert.Contains("Bath.jpg", File.ReadAllText(Path.Combine(dir, "Anna_Pictures_Birth.html")))
+            Using jpg As New Drawing.Bitmap(Path.Combine(dir, "Bath.jpg"))
+                Assert.Equal(New Drawing.Size(480, 640), jpg.Size)
+                Assert.True(jpg.GetPixel(200, 320).R > 200 AndAlso jpg.GetPixel(200, 320).B < 50)
+                Assert.True(jpg.GetPixel(290, 320).B > 200 AndAlso jpg.GetPixel(290, 320).R < 50)
+            End Using
+        Finally
+            Shell("kill " & ftp, AppWinStyle.Hide, True)
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Sections_EachRadioButtonSelectsItsOwnSection()
         Anna()
         Ui.Run(Sub()
