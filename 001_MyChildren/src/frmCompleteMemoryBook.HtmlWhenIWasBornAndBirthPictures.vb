@@ -44,33 +44,33 @@ Partial Public Class frmCompleteMemoryBook
                             "<td width=""7%"" align=""left"" ><b><font size=""2""> </font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label1").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("CostBread"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("CostBread")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label26").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("CostMilk"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("CostMilk")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "</tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label2").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("CostNewspaper"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("CostNewspaper")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label3").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("CostPetrol"), m_strNumberFormat) & .Item("CostPetrolim").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("CostPetrol")) & .Item("CostPetrolim").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label4").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("NormalWageHour"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("NormalWageHour")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame3").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2""> </font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label9").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("ExRateYen"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("ExRateYen")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label10").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("ExRateMark"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("ExRateMark")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label11").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("ExRateDollar"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("ExRateDollar")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Label12").ToString & "</font></b></td>" & _
-                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & Format(.Item("ExRateEuro"), m_strNumberFormat) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
+                            "<td width=""7%"" align=""left"" ><b><font size=""2"">" & PriceText(.Item("ExRateEuro")) & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label13").ToString & " " & dsLanguage2.Tables("Language2").Rows(0).Item("Label5").ToString & "</font></b></td>" & _
                             "<tr>" & _
                             "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & dsLanguage2.Tables("Language2").Rows(0).Item("Frame4").ToString & "</font></b></td>" & _
                             "<td width=""7%"" align=""left"" ><b><font size=""2"">" & .Item("Fashions").ToString & "</font></b></td>" & _

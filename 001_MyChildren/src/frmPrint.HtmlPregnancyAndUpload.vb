@@ -352,54 +352,54 @@ Partial Public Class frmPrint
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2""> </font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label1").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostBread"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostBread")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label26").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostMilk"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostMilk")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td></tr>" & _
                                           "<td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label2").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostNewspaper"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostNewspaper")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label3").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostPetrol"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostPetrol")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & "/" & _
                                           dsWhenBorn.Tables("WhenBorn").Rows(0).Item("CostPetrolim").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label4").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("NormalWageHour"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("NormalWageHour")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Frame3").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2""> </font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label9").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateYen"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateYen")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label13").ToString & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label10").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateMark"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateMark")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label13").ToString & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label11").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateDollar"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateDollar")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label13").ToString & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label12").ToString & _
                                           "</font></b></td><td width=""7%"" align=""left"" ><b><font size=""2"">" & _
-                                          Format$(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateEuro"), m_strNumberFormat) & " " & _
+                                          PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0).Item("ExRateEuro")) & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label13").ToString & " " & _
                                           dsLanguage.Tables("Language").Rows(0).Item("Label5").ToString & _
                                           "</font></b></td><tr><td width=""7%"" align=""right"" bgcolor=""#FFFF00""><b><font size=""2"">" & _

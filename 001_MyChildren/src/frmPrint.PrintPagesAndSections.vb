@@ -193,27 +193,27 @@ Partial Public Class frmPrint
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label1").ToString, 30, True)
                 ' Amounts go through m_strNumberFormat and end with the Label5 text. The exchange
                 ' rates below also add Label13 before it.
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostBread"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostBread")) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label26").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostMilk"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostMilk")) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label2").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostNewspaper"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostNewspaper")) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label3").ToString, 30, True)
                 ' Petrol is printed as stored, followed by its CostPetrolim text, without going
                 ' through m_strNumberFormat like the other amounts.
                 .pPrint(dsWhenBorn.Tables("WhenBorn").Rows(0)("CostPetrol").ToString & " " & dsWhenBorn.Tables("WhenBorn").Rows(0)("CostPetrolim").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label4").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("NormalWageHour"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("NormalWageHour")) & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
 
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Frame3").ToString, 30, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label9").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateYen"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateYen")) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label10").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateMark"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateMark")) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label11").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateDollar"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateDollar")) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Label12").ToString, 30, True)
-                .pPrint(Format(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateEuro"), m_strNumberFormat) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
+                .pPrint(PriceText(dsWhenBorn.Tables("WhenBorn").Rows(0)("ExRateEuro")) & " " & dsLanguage.Tables("Language").Rows(0)("Label13").ToString & " " & dsLanguage.Tables("Language").Rows(0)("Label5").ToString, 300, False)
 
                 ' Only this heading gets a colon appended.
                 .pPrint(dsLanguage.Tables("Language").Rows(0)("Frame4").ToString & ":", 30, True)

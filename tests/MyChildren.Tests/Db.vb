@@ -30,8 +30,8 @@ Friend Module Db
     ''' <summary>
     ''' Child 1's rows with the values the windows leave empty: a christening without a time, books
     ''' without a date or price, toys with only their name, one first time, a pram without a
-    ''' date or price and food habits with an empty month count. Each HTML page suffix with a value
-    ''' its page shows.
+    ''' date or price, food habits with an empty month count and a When I Was Born row as New
+    ''' leaves it, without prices. Each HTML page suffix with a value its page shows.
     ''' </summary>
     Friend Function EmptyValueRows() As Dictionary(Of String, String)
         Exec("MyChildren", "INSERT INTO Baptism (ChildNo, BaptismDate, BaptismWhere) VALUES (1, '2020-05-03 00:00:00', 'St. Mary')")
@@ -42,8 +42,9 @@ Friend Module Db
         Exec("MyChildren", "INSERT INTO FirstTime (ChildNo, FirstTimeWalk, WalkNote) VALUES (1, '2021-06-01 00:00:00', 'Into the garden')")
         Exec("MyChildren", "INSERT INTO FirstPram (ChildNo, Description) VALUES (1, 'A green pram')")
         Exec("MyChildren", "INSERT INTO FoodHabits (ChildNo, BreastfeedMonths, DrankOfCupMonths) VALUES (1, '', 9)")
+        Exec("MyChildren", "INSERT INTO WhenBorn (ChildNo, NewsPapers) VALUES (1, 'No newspaper notes is written')")
         Return New Dictionary(Of String, String) From {{"_Babtism", "St. Mary"}, {"_Books_Infant", "Julia Donaldson"}, {"_Books_Child", "Roald Dahl"},
-            {"_Toys_Infant", "Teddy"}, {"_Toys_Child", "Red bike"}, {"_First_Times", "Into the garden"}, {"_First_Pram", "A green pram"}, {"_Food_Habits", "9 months"}}
+            {"_Toys_Infant", "Teddy"}, {"_Toys_Child", "Red bike"}, {"_First_Times", "Into the garden"}, {"_First_Pram", "A green pram"}, {"_Food_Habits", "9 months"}, {"_When_I_Was_Born", "No newspaper notes is written"}}
     End Function
 
     Friend Function Exec(ByVal file As String, ByVal sql As String, ByVal ParamArray values() As Object) As Integer

@@ -161,7 +161,7 @@ Public Class PrintTests
     Public Sub HtmlAndPrinter_SectionsWithEmptyDatesTimesAndPricesKeepTheirPagesAndRows()
         Anna()
         Dim pages As Dictionary(Of String, String) = Db.EmptyValueRows()
-        Dim sections As New Dictionary(Of Integer, String) From {{17, "_Babtism"}, {26, "_Books_Infant"}, {31, "_Books_Child"}, {27, "_Toys_Infant"}, {32, "_Toys_Child"}, {23, "_First_Times"}, {14, "_First_Pram"}}
+        Dim sections As New Dictionary(Of Integer, String) From {{17, "_Babtism"}, {26, "_Books_Infant"}, {31, "_Books_Child"}, {27, "_Toys_Infant"}, {32, "_Toys_Child"}, {23, "_First_Times"}, {14, "_First_Pram"}, {15, "_When_I_Was_Born"}}
         Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Const port As Integer = 21103
