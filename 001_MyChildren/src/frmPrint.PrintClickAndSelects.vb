@@ -21,6 +21,7 @@ Partial Public Class frmPrint
             RadioButton7.Checked = False
             RadioButton8.Checked = False
             RadioButton9.Checked = False
+            RadioButton11.Checked = False
             RadioButton14.Checked = False
             RadioButton15.Checked = False
             RadioButton16.Checked = False

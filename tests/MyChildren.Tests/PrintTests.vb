@@ -241,6 +241,10 @@ Public Class PrintTests
                        ' Pictures have no printer page.
                        Assert.Equal(Not {10, 11, 33}.Contains(n), f.CheckBox1.Enabled)
                    Next
+                   ' The midwives, chosen after the infant pictures in another frame.
+                   f.RadioButton11.Checked = True
+                   f.RadioButton36.Checked = True
+                   Assert.Equal({f.RadioButton36}, buttons.Where(Function(b) b.Checked).ToArray())
                End Sub)
     End Sub
 End Class
