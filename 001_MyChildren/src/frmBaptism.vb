@@ -975,6 +975,8 @@ Partial Friend Class frmBaptism
 
         UpdatePictureFields()
         ClearPictureFields()
+        ' No picture stays selected, so the new name or picture never reaches the one shown before.
+        List2.SelectedIndex = -1
         boolNewPicture = True
         txtPicName.Focus() ' Forces the INSERT - RECORD part
 

@@ -240,8 +240,10 @@ Friend Class frmFathersNotesBirth
 #Region "Object Events"
 	Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
 		' UpdateFields must run before List1_1 is synced below, so that it still points at the
-		' previously shown note and saves the edits to that note.
+		' previously shown note and saves the edits to that note. A note chosen after New is no
+		' longer new.
 		UpdateFields()
+		m_NewRecord = False
 		ClearFields()
 		Try
 			' List1 and List1_1 are parallel lists, so the same index gives the date shown and its
@@ -330,7 +332,9 @@ Friend Class frmFathersNotesBirth
 	Private Sub cmdNewNote_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNewNote.Click
 		UpdateFields()
 		ClearFields()
-		' The new row is only inserted once a date is picked and the picker loses focus.
+		' No note stays selected, so neither a save nor Delete can reach the one shown before. The
+		' new row is only inserted once a date is picked and the picker loses focus.
+		List1.SelectedIndex = -1
 		m_NewRecord = True
 		txtNoteDate.Focus()
 	End Sub

@@ -716,6 +716,7 @@ Partial Friend Class frmHealth
             UpdateHealthInfant()
 
             ClearHealthInfant()
+            List1InfantCont.SelectedIndex = -1
 
             ' This is set only after the save above, so that save runs while the flag still has
             ' its previous value.
@@ -737,6 +738,7 @@ Partial Friend Class frmHealth
             UpdateVacInfant()
 
             ClearVacInfant()
+            List2InfantVac.SelectedIndex = -1
 
             m_NewRecord = True
 
@@ -756,6 +758,7 @@ Partial Friend Class frmHealth
             UpdateIllInfant()
 
             ClearIllInfant()
+            List3InfantIll.SelectedIndex = -1
 
             m_NewRecord = True
 
@@ -775,6 +778,7 @@ Partial Friend Class frmHealth
             UpdateHealthChild()
 
             ClearHealthChild()
+            List4ChildCont.SelectedIndex = -1
 
             m_NewRecord = True
 
@@ -794,6 +798,7 @@ Partial Friend Class frmHealth
             UpdateVacChild()
 
             ClearVacChild()
+            List5ChildVac.SelectedIndex = -1
 
             m_NewRecord = True
 
@@ -814,6 +819,7 @@ Partial Friend Class frmHealth
             UpdateIllChild()
 
             ClearIllChild()
+            List6ChildIll.SelectedIndex = -1
 
             m_NewRecord = True
 

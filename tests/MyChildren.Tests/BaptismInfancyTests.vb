@@ -151,6 +151,11 @@ Public Class BaptismInfancyTests
                    f.cboChild.SelectedIndex = 0
                    Assert.Equal("Font", f.txtPicName.Text)
                    Assert.NotNull(f.PictureBox1.Image)
+                   ' A name typed after New Picture stays off the picture shown before.
+                   f.Tab1.SelectedTab = f.TabPage7
+                   f.cmdNewPicture.PerformClick()
+                   f.txtPicName.Text = "Cake"
+                   f.cboChild.SelectedIndex = 1
                End Sub)
         Assert.Equal(File.ReadAllBytes(font), Db.Scalar("MyChildrenPic", "SELECT BabtismPicture FROM BaptismPictures WHERE PictureName = 'Font'"))
         Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM BaptismPictures WHERE PictureName = 'Font'")))
@@ -383,12 +388,13 @@ Public Class BaptismInfancyTests
                    f.cboChild.SelectedIndex = 0
                    Assert.Equal("All fine.", f.txtInfantControlNote.Text)
                    f.cmdDeleteInfantCont.PerformClick()
-                   ' An edited child check-up is saved by New.
+                   ' An edited child check-up is saved by New, and Delete after New reaches no stored one.
                    f.Tab1.SelectedTab = f.TabPage2
                    f.List4ChildCont.SelectedIndex = 0
                    f.txtChildContNote.Text = "Fit and well."
                    f.cmdNewChildCont.PerformClick()
-                   Assert.Equal("Fit and well.", Db.Scalar("MyChildren", "SELECT ControlNote FROM HealthControlChild"))
+                   f.cmdDeleteChildCont.PerformClick()
+                   Assert.Equal("Fit and well.", Db.Scalar("MyChildren", "SELECT group_concat(ControlNote) FROM HealthControlChild"))
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM HealthControlInfant"))
     End Sub

@@ -103,7 +103,7 @@ Public Class ChildhoodHelpTests
     End Sub
 
     <Fact>
-    Public Sub FathersNotes_ALeftPickerKeepsTheNotesDate_AChildWithoutNotesShowsNone()
+    Public Sub FathersNotes_TheShownNoteOutlivesALeftPickerAndNewThenDelete_AChildWithoutNotesShowsNone()
         TwoChildren()
         Db.Exec("MyChildren", "INSERT INTO FathersNotesChild (ChildNo, NoteDate, FathersNote) VALUES (1, '2024-01-02 00:00:00', 'First steps')")
         Ui.Run(Sub()
@@ -117,10 +117,18 @@ Public Class ChildhoodHelpTests
                    Ui.Raise(fn.txtNoteDate, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                    Ui.Raise(fn.dpNoteDate, "LostFocus")
                    Assert.Equal(#1/2/2024#.ToShortDateString, fn.txtNoteDate.Text)
+                   ' New then Delete reaches no stored note, and a date then picked for the note
+                   ' shown again changes it instead of adding another.
+                   fn.cmdNewNote.PerformClick()
+                   fn.cmdDeleteNote.PerformClick()
+                   Assert.Equal("First steps", fn.txtNoteText.Text)
+                   fn.dpNoteDate.Value = #1/3/2024#
+                   Ui.Raise(fn.dpNoteDate, "LostFocus")
                    fn.cboChild.SelectedIndex = 1
                    Assert.Empty(fn.List1.Items)
                    Assert.Equal("", fn.txtNoteText.Text)
                End Sub)
+        Assert.Equal(#1/3/2024#, CDate(Db.Scalar("MyChildren", "SELECT group_concat(NoteDate) FROM FathersNotesChild")))
     End Sub
 
     <Fact>
