@@ -727,8 +727,7 @@ Public Class frmHospital
 
     ''' <summary>
     ''' Each time text box sits on top of a hidden picker at the same spot. A click swaps in the
-    ''' picker, and its LostFocus copies the value back. The picker keeps its own value and is not
-    ''' loaded from the text.
+    ''' picker, which opens on the date shown, and its LostFocus copies the value back.
     ''' </summary>
     Private Sub txtDateLeft_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDateLeft.MouseDown
 
