@@ -59,6 +59,29 @@ Public Class PrintTests
         Return ftp
     End Function
 
+    ''' <summary>
+    ''' Section n written as HTML through Print Options to Anna's book set-up, whose FTP folder is
+    ''' a new folder served on this machine; checks reads that folder before it is removed.
+    ''' </summary>
+    Private Shared Sub HtmlToAnnasFtpFolder(ByVal section As Integer, ByVal port As Integer, ByVal checks As Action(Of String))
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
+        Dim ftp As Integer = FtpServer(dir, port)
+        Try
+            Ui.Run(Sub()
+                       Dim f As frmPrint = OpenPrint()
+                       CType(f.Controls.Find("RadioButton" & section, True).Single(), RadioButton).Checked = True
+                       f.CheckBox3.Checked = True
+                       f.cmdPrint.PerformClick()
+                   End Sub)
+            checks(dir)
+        Finally
+            Shell("kill " & ftp, AppWinStyle.Hide, True)
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Printer_TheBirthPrintsWhereAndWhenLabourStarted()
         Anna()
@@ -120,13 +143,9 @@ Public Class PrintTests
     <Fact>
     Public Sub Html_BirthdaysWithTheirPictureGoToTheChildsFtpFolder()
         Anna()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Const port As Integer = 21101
         Dim web As String = "http://127.0.0.1:21102/"
         Db.Exec("MyChildren", "INSERT INTO Children (ChildNo, ChildCallingName) VALUES (2, 'Bo')")
         Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (2, 'Bo', 'ftp://127.0.0.1:1/', 'http://127.0.0.1:1/', 'bo', 'x')")
-        Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, ?, 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/", web)
         Db.Exec("MyChildren", "UPDATE MyRecord SET HtmlFolderPath = ?", web)
         Db.Exec("MyChildren", "INSERT INTO BirthDays (LineCounter, ChildNo, BirthDayDate, BirthDayGuest, BirthDayNote) VALUES (7, 1, '2021-03-04 00:00:00', 'Grandma', 'Kræmmerhus cake')")
         Dim png As New MemoryStream()
@@ -134,27 +153,17 @@ Public Class PrintTests
             bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Db.Exec("MyChildrenPic", "INSERT INTO BirthDayPictures (ChildNo, BirthdayField, PictureName, PictureInDatabase, BirthdayPicture) VALUES (1, 7, 'The cake', 1, ?)", png.ToArray())
-        Dim ftp As Integer = FtpServer(dir, port)
-        Try
-            Ui.Run(Sub()
-                       Dim f As frmPrint = OpenPrint()
-                       f.RadioButton29.Checked = True
-                       f.CheckBox3.Checked = True
-                       f.cmdPrint.PerformClick()
-                   End Sub)
-            Dim page As String = Path.Combine(dir, "Anna_Birthdays.html")
-            Assert.True(File.Exists(page))
-            Assert.True(File.Exists(Path.Combine(dir, "The_cake.jpg")))
-            Dim charset As String = Text.RegularExpressions.Regex.Match(File.ReadAllText(page), "charset=([\w-]+)").Groups(1).Value
-            Dim html As String = File.ReadAllText(page, Text.Encoding.GetEncoding(charset))
-            Assert.Contains("Grandma", html)
-            Assert.Contains("Kræmmerhus cake", html)
-            Assert.Contains(web & "The_cake.jpg", html)
-            Assert.False(File.Exists(Path.Combine(Db.AppDir, "Anna_Birthdays.html")))
-        Finally
-            Shell("kill " & ftp, AppWinStyle.Hide, True)
-            Directory.Delete(dir, True)
-        End Try
+        HtmlToAnnasFtpFolder(29, 21101, Sub(dir)
+                                            Dim page As String = Path.Combine(dir, "Anna_Birthdays.html")
+                                            Assert.True(File.Exists(page))
+                                            Assert.True(File.Exists(Path.Combine(dir, "The_cake.jpg")))
+                                            Dim charset As String = Text.RegularExpressions.Regex.Match(File.ReadAllText(page), "charset=([\w-]+)").Groups(1).Value
+                                            Dim html As String = File.ReadAllText(page, Text.Encoding.GetEncoding(charset))
+                                            Assert.Contains("Grandma", html)
+                                            Assert.Contains("Kræmmerhus cake", html)
+                                            Assert.Contains(web & "The_cake.jpg", html)
+                                            Assert.False(File.Exists(Path.Combine(Db.AppDir, "Anna_Birthdays.html")))
+                                        End Sub)
     End Sub
 
     <Fact>
@@ -194,36 +203,22 @@ Public Class PrintTests
     <Fact>
     Public Sub Html_ABirthPictureKeptAsAFileIsScaledWholeIntoItsPicture()
         Anna()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "mychildren-ftp-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Const port As Integer = 21104
-        Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
         ' Red on the left half, blue on the right.
-        Dim picture As String = Path.Combine(dir, "bath.png")
+        Dim picture As String = Path.Combine(Db.AppDir, "bath.png")
         Using b As New Drawing.Bitmap(100, 100), g As Drawing.Graphics = Drawing.Graphics.FromImage(b)
             g.Clear(Drawing.Color.Blue)
             g.FillRectangle(Drawing.Brushes.Red, 0, 0, 50, 100)
             b.Save(picture, Drawing.Imaging.ImageFormat.Png)
         End Using
         Db.Exec("MyChildrenPic", "INSERT INTO BirthPictures (ChildNo, PictureName, PicturePath) VALUES (1, 'Bath', ?)", picture)
-        Dim ftp As Integer = FtpServer(dir, port)
-        Try
-            Ui.Run(Sub()
-                       Dim f As frmPrint = OpenPrint()
-                       f.RadioButton10.Checked = True
-                       f.CheckBox3.Checked = True
-                       f.cmdPrint.PerformClick()
-                   End Sub)
-            Assert.Contains("Bath.jpg", File.ReadAllText(Path.Combine(dir, "Anna_Pictures_Birth.html")))
-            Using jpg As New Drawing.Bitmap(Path.Combine(dir, "Bath.jpg"))
-                Assert.Equal(New Drawing.Size(480, 640), jpg.Size)
-                Assert.True(jpg.GetPixel(200, 320).R > 200 AndAlso jpg.GetPixel(200, 320).B < 50)
-                Assert.True(jpg.GetPixel(290, 320).B > 200 AndAlso jpg.GetPixel(290, 320).R < 50)
-            End Using
-        Finally
-            Shell("kill " & ftp, AppWinStyle.Hide, True)
-            Directory.Delete(dir, True)
-        End Try
+        HtmlToAnnasFtpFolder(10, 21104, Sub(dir)
+                                            Assert.Contains("Bath.jpg", File.ReadAllText(Path.Combine(dir, "Anna_Pictures_Birth.html")))
+                                            Using jpg As New Drawing.Bitmap(Path.Combine(dir, "Bath.jpg"))
+                                                Assert.Equal(New Drawing.Size(480, 640), jpg.Size)
+                                                Assert.True(jpg.GetPixel(200, 320).R > 200 AndAlso jpg.GetPixel(200, 320).B < 50)
+                                                Assert.True(jpg.GetPixel(290, 320).B > 200 AndAlso jpg.GetPixel(290, 320).R < 50)
+                                            End Using
+                                        End Sub)
     End Sub
 
     <Fact>
