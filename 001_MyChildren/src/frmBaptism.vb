@@ -1345,9 +1345,8 @@ Partial Friend Class frmBaptism
 
             ' Reload the pictures and id-list.
 
-            If SelectPictures() = True Then
-                LoadList2()
-            End If
+            SelectPictures()
+            LoadList2()
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCr & ex.StackTrace)
@@ -1363,7 +1362,7 @@ Partial Friend Class frmBaptism
         With Cmd1
             .Title = "Find Picture Path"
             .FilterIndex = 1
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If Len(.FileName) = 0 Then Exit Sub
             txtPicturePath.Text = Cmd1.FileName
         End With

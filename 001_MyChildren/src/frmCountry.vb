@@ -600,7 +600,7 @@ Public Class frmCountry
 
             With Cmd1
 
-                .ShowDialog()
+                If .ShowDialog() <> DialogResult.OK Then Exit Sub
 
                 If Len(.FileName) = 0 Then
 

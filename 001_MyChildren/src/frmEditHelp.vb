@@ -105,7 +105,7 @@ Public Class frmEditHelp
             Next
             'Now put the help there
             'Our Language text 
-            Text1_1.Rtf = dsLanguage1.Tables("Language1").Rows(0).Item("MyHelp").ToString
+            If dsLanguage1.Tables("Language1").Rows.Count > 0 Then Text1_1.Rtf = dsLanguage1.Tables("Language1").Rows(0).Item("MyHelp").ToString
             'English text to help both translators understand what they are translating
             Text1_0.Rtf = dsLanguage2.Tables("Language2").Rows(0).Item("MyHelp").ToString
 

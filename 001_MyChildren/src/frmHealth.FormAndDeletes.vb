@@ -453,11 +453,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectHealthInfant() Then
-
-                LoadList1()
-
-            End If
+            SelectHealthInfant()
+            LoadList1()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
@@ -568,11 +565,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectVaccinationInfant() Then
-
-                LoadList2()
-
-            End If
+            SelectVaccinationInfant()
+            LoadList2()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
@@ -599,11 +593,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectIllnessInfant() Then
-
-                LoadList3()
-
-            End If
+            SelectIllnessInfant()
+            LoadList3()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
@@ -630,11 +621,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectHealthChild() Then
-
-                LoadList4()
-
-            End If
+            SelectHealthChild()
+            LoadList4()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
@@ -662,11 +650,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectVaccinationChild() Then
-
-                LoadList5()
-
-            End If
+            SelectVaccinationChild()
+            LoadList5()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)
@@ -693,11 +678,8 @@ Partial Friend Class frmHealth
             End If
 
 
-            If SelectIllnessChild() Then
-
-                LoadList6()
-
-            End If
+            SelectIllnessChild()
+            LoadList6()
 
         Catch ex As Exception
             Debug.Print(ex.Message + vbNewLine + ex.StackTrace)

@@ -13,7 +13,7 @@ Partial Public Class frmPrint
     ''' read.
     ''' </summary>
     Public Sub WriteHTMLPicturesBirth()
-        ' Every failure is caught below and only printed. A bad row stops the loop, so later rows
+        ' Every failure is caught below and shown. A bad row stops the loop, so later rows
         ' are skipped and no page is written or opened.
         Try
             ' The page declares the encoding FileOpen writes with (Encoding.Default), so
@@ -126,12 +126,12 @@ Partial Public Class frmPrint
             myProcess.Start()
 
             ' The data set is released here. A second call without reloading dsBirthPictures fails
-            ' at the loop and is only caught and printed.
+            ' at the loop and is caught and shown.
             dsBirthPictures.Dispose()
             dsBirthPictures = Nothing
         Catch ex As Exception
-            ' Debug.Print is compiled only into debug builds, so release builds report nothing.
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -225,6 +225,7 @@ Partial Public Class frmPrint
             dsChildPictures = Nothing
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -317,6 +318,7 @@ Partial Public Class frmPrint
             dsInfancyPictures = Nothing
         Catch ex As Exception
             Debug.Print(ex.Message & vbNewLine & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

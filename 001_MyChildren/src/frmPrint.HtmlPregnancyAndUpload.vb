@@ -184,8 +184,8 @@ Partial Public Class frmPrint
 
     ''' <summary>
     ''' Reads the file from m_Path &amp; "\" &amp; strFileName, so the file must already be written
-    ''' there before this call. Every failure is caught here and nothing is returned, so callers go
-    ''' on as if the upload worked.
+    ''' there before this call. Every failure is caught and shown here and nothing is returned, so
+    ''' callers go on.
     ''' </summary>
     Public Sub UploadFTPFile(ByVal strFileName As String)
 
@@ -236,9 +236,9 @@ Partial Public Class frmPrint
             objStream.Dispose()
 
         Catch ex As Exception
-            ' Debug.Print is only compiled into debug builds. In a release build every failure in
-            ' these methods is silent, and the page simply does not appear.
+            ' A failed upload is shown, as the file then is not in the web folder.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
 
     End Sub

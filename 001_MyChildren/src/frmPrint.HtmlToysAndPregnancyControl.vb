@@ -119,10 +119,10 @@ Partial Public Class frmPrint
             dsToysToRememberInfant.Dispose()
             dsToysToRememberInfant = Nothing
         Catch ex As Exception
-            ' Debug.Print is compiled only into debug builds, so in a release build any failure is
-            ' silent. The steps after the failing one, such as upload or opening the browser, are
-            ' skipped.
+            ' A failure is shown. The steps after the failing one, such as upload or opening the
+            ' browser, are skipped.
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -221,6 +221,7 @@ Partial Public Class frmPrint
             dsToysToRememberChild.Dispose()
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -500,9 +500,8 @@ Public Class frmToys
             End If
             ClearBaby()
 
-            If SelectToysInfant() Then
-                LoadList1()
-            End If
+            SelectToysInfant()
+            LoadList1()
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)
@@ -742,9 +741,8 @@ Public Class frmToys
             End If
             ClearChild()
 
-            If SelectToysChild() Then
-                LoadList2()
-            End If
+            SelectToysChild()
+            LoadList2()
 
         Catch ex As Exception
             Debug.Print(ex.Message & vbCrLf & ex.StackTrace)

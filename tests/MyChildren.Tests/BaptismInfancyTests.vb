@@ -156,10 +156,14 @@ Public Class BaptismInfancyTests
                    f.cmdNewPicture.PerformClick()
                    f.txtPicName.Text = "Cake"
                    f.cboChild.SelectedIndex = 1
+                   Assert.Equal(File.ReadAllBytes(font), Db.Scalar("MyChildrenPic", "SELECT BabtismPicture FROM BaptismPictures WHERE PictureName = 'Font'"))
+                   Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM BaptismPictures WHERE PictureName = 'Font'")))
+                   Assert.Equal("png", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM BaptismPictures WHERE PictureName = 'Font'"))
+                   ' Deleting the only picture empties the list.
+                   f.cboChild.SelectedIndex = 0
+                   f.cmdDeletePicture.PerformClick()
+                   Assert.Empty(f.List2.Items)
                End Sub)
-        Assert.Equal(File.ReadAllBytes(font), Db.Scalar("MyChildrenPic", "SELECT BabtismPicture FROM BaptismPictures WHERE PictureName = 'Font'"))
-        Assert.True(CBool(Db.Scalar("MyChildrenPic", "SELECT PictureInDatabase FROM BaptismPictures WHERE PictureName = 'Font'")))
-        Assert.Equal("png", Db.Scalar("MyChildrenPic", "SELECT PictureType FROM BaptismPictures WHERE PictureName = 'Font'"))
     End Sub
 
     <Fact>
@@ -388,6 +392,7 @@ Public Class BaptismInfancyTests
                    f.cboChild.SelectedIndex = 0
                    Assert.Equal("All fine.", f.txtInfantControlNote.Text)
                    f.cmdDeleteInfantCont.PerformClick()
+                   Assert.Equal(0, f.List1InfantCont.Items.Count)
                    ' An edited child check-up is saved by New, and Delete after New reaches no stored one.
                    f.Tab1.SelectedTab = f.TabPage2
                    f.List4ChildCont.SelectedIndex = 0
@@ -508,6 +513,7 @@ Public Class BaptismInfancyTests
                    f.cboChild.SelectedIndex = 0
                    Assert.Equal("From grandma.", f.txtBabyNote.Text)
                    f.cmdbabyDelete.PerformClick()
+                   Assert.Empty(f.List1.Items)
                End Sub)
         Assert.Equal(0L, Db.Scalar("MyChildren", "SELECT COUNT(*) FROM ToysToRememberInfant WHERE ChildNo = 1"))
     End Sub

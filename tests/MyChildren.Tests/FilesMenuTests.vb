@@ -203,6 +203,15 @@ Public Class FilesMenuTests
                    Assert.NotNull(f.Picture1.Image)
                    f.cmdDeletePic.PerformClick()
                    Assert.Null(f.Picture1.Image)
+                   ' A flag chosen for Sweden is not given to Norway by a cancelled dialog.
+                   Dim flag As String = ImageFile("flag.png")
+                   f.List2.SelectedItem = "Sweden"
+                   Ui.ChooseFile(f.Cmd1, flag)
+                   f.cmdNewPic.PerformClick()
+                   Ui.Pump(600)
+                   f.List2.SelectedItem = "Norway"
+                   Ui.ChooseFile(f.Cmd1, "")
+                   f.cmdNewPic.PerformClick()
                End Sub)
         Assert.Equal(DBNull.Value, Db.Scalar("MyChildren", "SELECT CountryFlag FROM Country WHERE CountryName = 'Norway'"))
         Assert.IsType(Of Byte())(Db.Scalar("MyChildren", "SELECT CountryFlag FROM Country WHERE CountryName = 'Sweden'"))
@@ -257,8 +266,15 @@ Public Class FilesMenuTests
                    Assert.Contains("Fill in the mother", edit.Text1_0.Text)
                    edit.Text1_1.Text = "Skriv navnene."
                    edit.Close()
+                   Assert.Contains("Skriv navnene.", Lang("SELECT MyHelp FROM frmUser WHERE MyLanguage='Norwegian'").ToString)
+                   ' Without a help row in the own language, the English help is still shown.
+                   Db.Exec("MyChildrenLang", "DELETE FROM frmUser WHERE MyLanguage='Norwegian'")
+                   f.btnHelp.PerformClick()
+                   Ui.Pump()
+                   Ui.Raise(Forms.frmHelp.Label1, "Click")
+                   Ui.Pump()
+                   Assert.Contains("Fill in the mother", Forms.frmEditHelp.Text1_0.Text)
                End Sub)
-        Assert.Contains("Skriv navnene.", Lang("SELECT MyHelp FROM frmUser WHERE MyLanguage='Norwegian'").ToString)
         Assert.Contains("Fill in the mother", Lang("SELECT MyHelp FROM frmUser WHERE MyLanguage='English'").ToString)
     End Sub
 

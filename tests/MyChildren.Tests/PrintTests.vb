@@ -59,6 +59,16 @@ Public Class PrintTests
         Return ftp
     End Function
 
+    ''' <summary>Section n written as HTML through Print Options.</summary>
+    Private Shared Sub PrintHtml(ByVal section As Integer)
+        Ui.Run(Sub()
+                   Dim f As frmPrint = OpenPrint()
+                   CType(f.Controls.Find("RadioButton" & section, True).Single(), RadioButton).Checked = True
+                   f.CheckBox3.Checked = True
+                   f.cmdPrint.PerformClick()
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' Section n written as HTML through Print Options to Anna's book set-up, whose FTP folder is
     ''' a new folder served on this machine; checks reads that folder before it is removed.
@@ -69,12 +79,7 @@ Public Class PrintTests
         Db.Exec("MyChildren", "INSERT INTO BookSetUp (ChildNo, ChildName, FtpFolderPath, HtmlFolderPath, UserName, PassWord) VALUES (1, 'Anna', ?, 'http://127.0.0.1:21102/', 'anna', 'secret')", "ftp://127.0.0.1:" & port & "/")
         Dim ftp As Integer = FtpServer(dir, port)
         Try
-            Ui.Run(Sub()
-                       Dim f As frmPrint = OpenPrint()
-                       CType(f.Controls.Find("RadioButton" & section, True).Single(), RadioButton).Checked = True
-                       f.CheckBox3.Checked = True
-                       f.cmdPrint.PerformClick()
-                   End Sub)
+            PrintHtml(section)
             checks(dir)
         Finally
             Shell("kill " & ftp, AppWinStyle.Hide, True)
@@ -164,6 +169,10 @@ Public Class PrintTests
                                             Assert.Contains(web & "The_cake.jpg", html)
                                             Assert.False(File.Exists(Path.Combine(Db.AppDir, "Anna_Birthdays.html")))
                                         End Sub)
+        ' An upload that fails is shown.
+        Db.Exec("MyChildren", "UPDATE BookSetUp SET FtpFolderPath = 'ftp://127.0.0.1:1/' WHERE ChildNo = 1")
+        PrintHtml(29)
+        Assert.NotEmpty(Ui.Answered)
     End Sub
 
     <Fact>
@@ -218,6 +227,10 @@ Public Class PrintTests
                                                 Assert.True(jpg.GetPixel(200, 320).R > 200 AndAlso jpg.GetPixel(200, 320).B < 50)
                                                 Assert.True(jpg.GetPixel(290, 320).B > 200 AndAlso jpg.GetPixel(290, 320).R < 50)
                                             End Using
+                                            ' A picture file that has gone loses the page, and that is shown.
+                                            File.Delete(picture)
+                                            PrintHtml(10)
+                                            Assert.Single(Ui.Answered)
                                         End Sub)
     End Sub
 

@@ -58,14 +58,15 @@ Friend Module Ui
 
     ''' <summary>
     ''' Answers the next showing of a file dialog (Mono's own dialog) with the names typed into
-    ''' its file name box and Open, clicking again until the dialog has gone.
+    ''' its file name box and Open, or with none and Cancel, clicking again until the dialog has gone.
     ''' </summary>
     Friend Sub ChooseFile(ByVal dialog As FileDialog, ByVal names As String)
         Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        ' A click while Mono's dialog still makes the folder's picture thumbnails hangs it.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 500}
         Dim clicked As Boolean = False
         ' Mono opens the dialog in the folder it last used, which may be gone or very large.
-        dialog.InitialDirectory = Path.GetDirectoryName(names.Split(""""c).First(Function(n) n.Trim() <> ""))
+        If names <> "" Then dialog.InitialDirectory = Path.GetDirectoryName(names.Split(""""c).First(Function(n) n.Trim() <> ""))
         AddHandler t.Tick, Sub()
                                Dim open As Button = CType(field("openSaveButton"), Button)
                                If open Is Nothing OrElse open.FindForm() Is Nothing OrElse Not open.FindForm().Visible Then
@@ -73,7 +74,7 @@ Friend Module Ui
                                    Return
                                End If
                                CType(field("fileNameComboBox"), ComboBox).Text = names
-                               open.PerformClick()
+                               CType(field(If(names = "", "cancelButton", "openSaveButton")), Button).PerformClick()
                                clicked = True
                            End Sub
         t.Start()
