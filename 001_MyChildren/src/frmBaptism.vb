@@ -1360,9 +1360,10 @@ Partial Friend Class frmBaptism
         ' ==================================================================
 
         With Cmd1
+            .FileName = ""
             .Title = "Find Picture Path"
             .FilterIndex = 1
-            If .ShowDialog() <> DialogResult.OK Then Exit Sub
+            .ShowDialog()
             If Len(.FileName) = 0 Then Exit Sub
             txtPicturePath.Text = Cmd1.FileName
         End With

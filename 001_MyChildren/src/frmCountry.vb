@@ -600,7 +600,8 @@ Public Class frmCountry
 
             With Cmd1
 
-                If .ShowDialog() <> DialogResult.OK Then Exit Sub
+                .FileName = ""
+                .ShowDialog()
 
                 If Len(.FileName) = 0 Then
 
