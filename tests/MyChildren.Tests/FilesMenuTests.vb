@@ -208,7 +208,6 @@ Public Class FilesMenuTests
                    f.List2.SelectedItem = "Sweden"
                    Ui.ChooseFile(f.Cmd1, flag)
                    f.cmdNewPic.PerformClick()
-                   Ui.Pump(600)
                    f.List2.SelectedItem = "Norway"
                    Ui.ChooseFile(f.Cmd1, "")
                    f.cmdNewPic.PerformClick()

@@ -56,14 +56,20 @@ Friend Module Ui
         Loop
     End Sub
 
+    ''' <summary>The timer of the last ChooseFile.</summary>
+    Private chooser As System.Windows.Forms.Timer
+
     ''' <summary>
     ''' Answers the next showing of a file dialog (Mono's own dialog) with the names typed into
     ''' its file name box and Open, or with none and Cancel, clicking again until the dialog has gone.
     ''' </summary>
     Friend Sub ChooseFile(ByVal dialog As FileDialog, ByVal names As String)
+        ' The last answer's timer would otherwise answer this showing too, before it sees its own dialog gone.
+        chooser?.Stop()
         Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
         ' A click while Mono's dialog still makes the folder's picture thumbnails hangs it.
         Dim t As New System.Windows.Forms.Timer With {.Interval = 500}
+        chooser = t
         Dim clicked As Boolean = False
         ' Mono opens the dialog in the folder it last used, which may be gone or very large.
         If names <> "" Then dialog.InitialDirectory = Path.GetDirectoryName(names.Split(""""c).First(Function(n) n.Trim() <> ""))
